@@ -1,0 +1,24 @@
+Partial Public Class Won
+    Inherits System.Windows.Forms.Form
+
+    Private Sub G_Price_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles G_Price.CellEndEdit
+        With G_Price
+            ' Grid rows start at 0 but CoST rows start at 1, so grid row 0 is stored as CoST(1,
+            ' 1).
+            Dim Check As Short = .CurrentCellAddress.Y + 1
+            Dim Action As Short = .CurrentCellAddress.X
+            Dim Value As String = .CurrentCell.Value
+            Dim i As Short = Check
+
+            Select Case Action
+                Case 0
+                Case 1
+                Case 2
+                ' Only column 4 is saved; edits in any other column leave CoST unchanged.
+                Case 4 : CoST(Check, 1) = Value
+            End Select
+        End With
+        Dis_Cost()
+
+    End Sub
+End Class
