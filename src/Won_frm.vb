@@ -3,6 +3,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class Won
     Inherits System.Windows.Forms.Form
 
+    Dim s_buf() As String
     ''' <summary>
     ''' Fills G_wonlist by mode: 0 lists the materials gathered from product recipes, 1 lists the
     ''' newest registered materials and 2 lists the materials saved in N_set row 101. T_wonNo shows

@@ -28,8 +28,8 @@ Partial Public Class dbTrans
                 aa = tB3("mcode")
                 ' The key is read as six characters of product code plus the last four. For
                 ' example, "ABC1232001" gives "ABC123" and "2001".
-                P_Code = Left(aa, 6)
-                Sel_Now = Right(aa, 4)
+                P_Code = Microsoft.VisualBasic.Left(aa, 6)
+                Sel_Now = Microsoft.VisualBasic.Right(aa, 4)
                 P_mixNo = tB3("m_no") : P_Semi = tB3("s_no")
                 P_Total = P_mixNo + P_Semi
                 Md_Vol = tB3("md_vol")

@@ -63,11 +63,11 @@ Partial Public Class product
         TB_Mname1.Text = "전체"
         For X = 1 To P_mixNo
             ' Labels are cut to the first 4 characters of the name.
-            Tab_selMix.TabPages(X).Text = " " & Left(M_Name(X), 4) & " "
+            Tab_selMix.TabPages(X).Text = " " & Microsoft.VisualBasic.Left(M_Name(X), 4) & " "
         Next
         If P_IncPro > 0 Then
             For X = 1 To P_IncPro
-                Tab_selMix.TabPages(X + P_mixNo).Text = "● " & Left(P_IncName(X), 4) & " "
+                Tab_selMix.TabPages(X + P_mixNo).Text = "● " & Microsoft.VisualBasic.Left(P_IncName(X), 4) & " "
             Next
         End If
         For X = P_IncPro + P_mixNo + 1 To 9
@@ -424,10 +424,10 @@ Partial Public Class product
                 MsgBox("배합당 최대 원료수가 200개 입니다" & vbCr & "원료를 추가할 수 없습니다")
                 Exit Sub
             End If
-            W_Cmt(S_Recipe, K_Row) = "#" & Right(Won_Code, 4)
+            W_Cmt(S_Recipe, K_Row) = "#" & Microsoft.VisualBasic.Right(Won_Code, 4)
             ' The stored code is the first 6 characters plus "#" and the last 4 characters, e.g.
             ' "ABCDEF0007" becomes "ABCDEF#0007", and the "#" part is also kept as the comment.
-            W_Code(S_Recipe, K_Row) = Left(Won_Code, 6) & W_Cmt(S_Recipe, K_Row)
+            W_Code(S_Recipe, K_Row) = Microsoft.VisualBasic.Left(Won_Code, 6) & W_Cmt(S_Recipe, K_Row)
             Call Read_Won(S_Recipe)
             Call Calc_Recipe(S_Recipe)
             Md_g1_Shadow = 1
