@@ -157,7 +157,6 @@ Partial Public Class Print
         Dim img As System.Drawing.Image
         Dim unt As GraphicsUnit = GraphicsUnit.Pixel
 
-        ' FromFile throws if the file is missing, and then nothing on this page is drawn.
         img = System.Drawing.Image.FromFile("c:\Frims\welvaria.gif")
 
         Dim xx As Single = 10.0F
