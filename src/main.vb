@@ -588,8 +588,8 @@ Module main
         Cw_MSNF(i) = T(sX, 15)
         Cw_mFat(i) = T(sX, 16)
         Cw_FpDf(i) = T(sX, 17)
-        Cw_Refl(i) = T(sX, 18)
-        Cw_dens(i) = T(sX, 19)
+        Cw_Refl(i) = T(sX, 19)
+        Cw_dens(i) = T(sX, 18)
         M_kgcost(sX) = T(sX, 10)
         M_Ts(sX) = T(sX, 11)
         ' Theoretical yield is solids over the non-water share. With M_Water 60 and solids 38, it
@@ -631,15 +631,15 @@ Module main
                 Rw_Pack(FrNo) = 1
                 Rw_Add(FrNo) = 1
                 Rw_Add2(FrNo) = 1
-                Rw_TS(FrNo) = T(sSs, 11) / 100
-                Rw_Swet(FrNo) = T(sSs, 12) / 100
-                Rw_Salt(FrNo) = T(sSs, 13) / 100
-                Rw_Acid(FrNo) = T(sSs, 14) / 100
-                Rw_MSNF(FrNo) = T(sSs, 15) / 100
-                Rw_Mfat(FrNo) = T(sSs, 16) / 100
-                Rw_FpDf(FrNo) = T(sSs, 17) / 100
-                Rw_Dens(FrNo) = T(sSs, 19) / 100
-                Rw_Refl(FrNo) = T(sSs, 18) / 100
+                Rw_TS(FrNo) = T(sX, 11) / 100
+                Rw_Swet(FrNo) = T(sX, 12) / 100
+                Rw_Salt(FrNo) = T(sX, 13) / 100
+                Rw_Acid(FrNo) = T(sX, 14) / 100
+                Rw_MSNF(FrNo) = T(sX, 15) / 100
+                Rw_Mfat(FrNo) = T(sX, 16) / 100
+                Rw_FpDf(FrNo) = T(sX, 17) / 100
+                Rw_Dens(FrNo) = T(sX, 18) / 100
+                Rw_Refl(FrNo) = T(sX, 19) / 100
                 Rw_FpDf(FrNo) = T(sX, 9) / 100
                 Rw_Spec(FrNo) = " "
                 Rw_Label(FrNo) = " "
@@ -1699,7 +1699,7 @@ Module main
                 If Wcode = P_IncCode(X) Then sSs = X + 10
             Next
         End If
-        If sSs > P_mixNo And M_wonNo(sSs) > 0 And sSs < 11 Then
+        If sSs > 10 And M_wonNo(sSs) > 0 Then
             For i = 1 To M_wonNo(sSs)
                 Fc = UCase(Left(W_Code(sSs, i), 1))
                 If Fc >= "A" And Fc < "X" Then
@@ -1765,6 +1765,57 @@ Module main
                     End If
                 Next
             End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Puts the whole product into slot 0 as one list in the order of Wwk_Code, each entry as its
+    ''' share of the product. Each mix line is its mix's weight share times its own share, divided
+    ''' by the yield md names, as in Anal_P_TotalWon_Use_Recu. Semi-products add their share plainly.
+    ''' </summary>
+    Public Sub Anal_P_TotalWon_Use(md As Short)
+        Dim i As Short, m As Short, c As Short, d As Short
+        Dim Fc As String, Wc As String
+        Dim Yr As Single, Q As Single
+        For d = 1 To Wno_Huga
+            Wwk_Ratio(d) = 0
+        Next
+        For m = 1 To P_mixNo
+            Yr = 1
+            If md = 0 And Huga_yield = 1 And M_t_yield(m) > 0 Then Yr = M_t_yield(m) / 100
+            If md = 1 Then Yr = M_Yield(m) / 100
+            For c = 1 To M_wonNo(m)
+                Q = M_WtPct(m) * Cw_Ratio(m, c) / 100 / Yr
+                Wc = W_Code(m, c)
+                Fc = UCase(Left(Wc, 1))
+                If Fc >= "A" And Fc < "X" And Array.IndexOf(P_IncCode, Wc, 1, P_IncPro) > 0 Then
+                    ' Recu works only while sSs is 10 or less, and leaves it at 11 to 30.
+                    sSs = 0
+                    Anal_P_TotalWon_Use_Recu(Wc, Q, md)
+                Else
+                    For d = 1 To Wno_Huga
+                        If Wc = Wwk_Code(d) Then Wwk_Ratio(d) = Wwk_Ratio(d) + Q
+                    Next
+                End If
+            Next
+        Next
+        ' Semi-product i stands at entry i of the list.
+        For d = 1 To P_Semi
+            Wwk_Ratio(d) = Wwk_Ratio(d) + W_Qu_X(31, 5, d)
+        Next
+        M_wonNo(0) = Wno_Huga
+        W_Quan(0, 201) = 0
+        For d = 1 To Wno_Huga
+            W_Code(0, d) = Wwk_Code(d)
+            W_Quan(0, d) = Wwk_Ratio(d)
+            W_Cmt(0, d) = ""
+            W_Quan(0, 201) = W_Quan(0, 201) + Wwk_Ratio(d)
+        Next
+        For i = 1 To 6
+            For d = 1 To Wno_Huga
+                W_Qu_X(0, i, d) = Wwk_Ratio(d)
+            Next
+            W_Qu_X(0, i, 201) = W_Quan(0, 201)
         Next
     End Sub
 
