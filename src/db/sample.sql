@@ -1,0 +1,3 @@
+CREATE TABLE sweet(id INTEGER PRIMARY KEY,name TEXT,code1 TEXT,storage TEXT);
+CREATE TABLE savory(id INTEGER PRIMARY KEY,name TEXT,code1 TEXT,storage TEXT);
+CREATE TABLE fragrance(id INTEGER PRIMARY KEY,name TEXT,code1 TEXT,storage TEXT);
