@@ -555,6 +555,7 @@ Partial Class product
         'Sp_1of1.Panel2
         '
         Me.Sp_1of1.Panel2.Controls.Add(Me.Right_Main)
+        Me.Sp_1of1.Size = New System.Drawing.Size(1210, 796)
         Me.Sp_1of1.SplitterDistance = 320
         '
         'Left_Main
@@ -1169,7 +1170,8 @@ Partial Class product
         'Split_mix.Panel2
         '
         Me.Split_mix.Panel2.Controls.Add(Me.P_m_content)
-        Me.Split_mix.SplitterDistance = 520
+        Me.Split_mix.Size = New System.Drawing.Size(870, 700)
+        Me.Split_mix.SplitterDistance = 440
         '
         'Tab_wonadd
         '
@@ -1812,7 +1814,7 @@ Partial Class product
         Me.TableLayout_SelR.RowCount = 2
         Me.TableLayout_SelR.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.TableLayout_SelR.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.TableLayout_SelR.Size = New System.Drawing.Size(470, 52)
+        Me.TableLayout_SelR.Size = New System.Drawing.Size(440, 52)
         '
         'T_Mcomment1
         '
@@ -2242,7 +2244,7 @@ Partial Class product
         '
         'Op_Dollar
         '
-        Me.Op_Dollar.Location = New System.Drawing.Point(660, 3)
+        Me.Op_Dollar.Location = New System.Drawing.Point(680, 3)
         Me.Op_Dollar.Name = "Op_Dollar"
         Me.Op_Dollar.Size = New System.Drawing.Size(60, 24)
         Me.Op_Dollar.Text = "$"
@@ -2272,6 +2274,7 @@ Partial Class product
         'SplitContainer1.Panel2
         '
         Me.SplitContainer1.Panel2.Controls.Add(Me.TableLayoutPanel4)
+        Me.SplitContainer1.Size = New System.Drawing.Size(870, 760)
         Me.SplitContainer1.SplitterDistance = 420
         '
         'TableLayoutPanel5
@@ -3335,7 +3338,7 @@ Partial Class product
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1210, 950)
+        Me.ClientSize = New System.Drawing.Size(1210, 840)
         Me.Controls.Add(Me.Sp_1of1)
         Me.Controls.Add(Me.L_status)
         Me.Controls.Add(Me.Menu_Top)
