@@ -23,13 +23,13 @@ Public Module Runner
         Dim closer As New Timer With {.Interval = 50}
         AddHandler closer.Tick, AddressOf AnswerModal
         closer.Start()
-        For Each t In GetType(Runner).Assembly.GetTypes().OrderBy(Function(x) x.Name)
-            For Each m In t.GetMethods().Where(Function(x) x.GetCustomAttributes(GetType(FactAttribute), False).Length > 0)
-                Dim name = t.Name & "." & m.Name
+        For Each testClass In GetType(Runner).Assembly.GetTypes().OrderBy(Function(x) x.Name)
+            For Each testMethod In testClass.GetMethods().Where(Function(x) x.GetCustomAttributes(GetType(FactAttribute), False).Length > 0)
+                Dim name = testClass.Name & "." & testMethod.Name
                 If args.Length > 0 AndAlso Not args.Any(Function(a) name.Contains(a)) Then Continue For
                 Try
                     Fresh()
-                    m.Invoke(If(m.IsStatic, Nothing, Activator.CreateInstance(t)), Nothing)
+                    testMethod.Invoke(If(testMethod.IsStatic, Nothing, Activator.CreateInstance(testClass)), Nothing)
                     passed += 1
                     Console.WriteLine("PASS " & name)
                 Catch ex As Exception

@@ -1,0 +1,45 @@
+' Steps a user takes, done through the program's own forms as the program reaches them
+' (its default instances, My.Forms).
+Imports System.Reflection
+
+Friend Module Steps
+    Public Function Forms() As WindowsApplication1.My.MyProject.MyForms
+        Return WindowsApplication1.My.MyProject.Forms
+    End Function
+
+    ''' <summary>Types text into a box key by key: KeyPress first, then the character, as a keyboard does.</summary>
+    Public Sub Type(ByVal box As Control, ByVal text As String)
+        Dim onKey = GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each c In text
+            Dim e As New KeyPressEventArgs(c)
+            onKey.Invoke(box, New Object() {e})
+            If Not e.Handled AndAlso c <> vbCr Then box.Text &= c
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Starts the main window and logs in with the seeded user.</summary>
+    Public Function LogIn() As WindowsApplication1.product
+        Dim f = Forms.product
+        f.Show()
+        Application.DoEvents()
+        Type(f.T_Sabun, "admin")
+        Type(f.Passin, "1234")
+        Return f
+    End Function
+
+    ''' <summary>A control the form keeps Private, by name.</summary>
+    Public Function Part(ByVal form As Object, ByVal name As String) As Object
+        Return form.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form, Nothing)
+    End Function
+
+    Public Sub Check(ByVal ok As Boolean, ByVal what As String)
+        If Not ok Then Throw New Exception(what)
+    End Sub
+
+    Public Sub Same(ByVal expected As Object, ByVal actual As Object, ByVal what As String)
+        If Not Object.Equals(expected, actual) AndAlso CStr(expected) <> CStr(actual) Then
+            Throw New Exception(what & ": expected " & CStr(expected) & ", got " & CStr(actual))
+        End If
+    End Sub
+End Module
