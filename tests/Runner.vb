@@ -12,7 +12,7 @@ End Class
 
 Public Module Runner
     Public Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../.."))
-    Public RunDir As String = Path.Combine(Path.GetTempPath(), "frims-tests")
+    Public RunDir As String = Path.Combine(Root, "tests", "run")
     ''' <summary>Texts of the modal boxes the program showed during the current test.</summary>
     Public Shown As New List(Of String)
     ''' <summary>Answers for the next modal boxes: a DialogResult, or a String typed into an InputBox.</summary>
