@@ -152,6 +152,7 @@ Public Class Product2
         Read_Won(p_wonno)
         nR = 0
         ' One grid row per ingredient, plus two spare rows.
+        G_p2.Rows.Clear()
         G_p2.RowCount = M_wonNo(30) + 2
 
         Test2.Visible = False
@@ -358,9 +359,9 @@ Public Class Product2
                     .Items.Clear()
 
                     Do While tB.Read()
-                        ' The first column holds the mcode, which the click handler then uses as
-                        ' the code prefix.
-                        Dim SItems() As String = {CStr(tB!mcode), CStr(tB!p_price2), CStr(tB!p_name), CStr(tB!p_class), CStr(tB!m_title), CStr(tB!m_title2)}
+                        ' The first column holds the product code (the mcode less its 4-character
+                        ' suffix), which the click handler then uses as the code prefix.
+                        Dim SItems() As String = {Microsoft.VisualBasic.Left(tB!mcode, Len(tB!mcode) - 4), CStr(tB!p_price2), CStr(tB!p_name), CStr(tB!p_class), "", CStr(tB!m_title), CStr(tB!m_title2)}
 
                         lvt = New ListViewItem(SItems)
                         .Items.Add(lvt)

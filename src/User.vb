@@ -12,7 +12,7 @@ Public Class User
         Me.Cursor = Cursors.WaitCursor
         pp = G_userlist.GetItemAt(e.X, e.Y)
         selSerial = pp.Text
-        If Len(selSerial) > 1 Then
+        If Len(selSerial) > 0 Then
             coNn = New OleDb.OleDbConnection(Sql_U)
             coNn.Open()
             sQL = "select * from insa where serial=?"
@@ -178,7 +178,7 @@ Public Class User
             End If
 
         End If
-        MsgBox("암호는 1111 입니다, 변경후 사용하십시요")
+        MsgBox("암호는 0000 입니다, 변경후 사용하십시요")
         Dis_UserList()
 
     End Sub
