@@ -172,6 +172,7 @@ Partial Public Class product
             Ck_tyield.Checked = False
             Gr_tyield.Enabled = False '20201117
         End If
+        Op_Calc0.Checked = (Md_Calc(sX) = 1)
         If Md_A_den(sX) = 1 Then
             Op_Calc1.Checked = True
         Else
@@ -452,14 +453,14 @@ Partial Public Class product
                     For k As Int16 = 1 To 13
                         aa = "vita_" & Trim(Str(k))
                         isam = nu_didi * tB3(aa)
-                        .Item(20 + k, i + Jwm).Value = isam
-                        nu_et(19 + k) = nu_et(19 + k) + isam
+                        .Item(21 + k, i + Jwm).Value = isam
+                        nu_et(20 + k) = nu_et(20 + k) + isam
                     Next
                 End If
             Next
             .Item(0, 0).Value = "100g 당"
             .Item(0, 1).Value = P_wt & " 당"
-            For i = 1 To 32
+            For i = 1 To 33
                 .Item(i + 1, 0).Value = nu_et(i)
                 ' Totals are per 100 g, so scaling to P_wt is value * P_wt / 100.
                 .Item(i + 1, 1).Value = nu_et(i) * P_wt / 100

@@ -186,7 +186,6 @@ Partial Public Class product
         Dim Loop_No As Short
         Dim md_g, j, MD_Tn As Single
         MD_Tn = Val(T_Tank.Text)
-        If MD_Tn > 1 Then M_Tank(S_Recipe) = MD_Tn
         If e.KeyChar = Chr(13) Then
             If MD_Tn > 0 And MD_Tn <> M_Tank(S_Recipe) Then
                 Msg = "작업Tank 용량조정에 맞추어 배합량을 수정하겠습니까 ?"

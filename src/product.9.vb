@@ -184,8 +184,8 @@ Partial Public Class product
                     bit(lev) = Replace(bit(lev), ChrW(31), "|")
                     stz = Split(bit(lev), "|")
                     If stz.Length > -1 Then pWwT(lev) = stz(0)
-                    If stz.Length > 0 Then pWwR(lev) = stz(1)
-                    If stz.Length > 1 Then pWwM(lev) = stz(2)
+                    If stz.Length > 1 Then pWwR(lev) = stz(1)
+                    If stz.Length > 2 Then pWwM(lev) = stz(2)
                 End If
             Next
         End If
@@ -212,9 +212,9 @@ Partial Public Class product
                     stx(lev) = Replace(stx(lev), ChrW(31), "|")
                     chk = Split(stx(lev), "|")
                     If chk.Length > -1 Then F_Fac(lev) = chk(0)
-                    If chk.Length > 0 Then F_Line(lev) = chk(1)
-                    If chk.Length > 1 Then F_Capa(lev) = chk(2)
-                    If chk.Length > 2 Then F_Add(lev) = chk(3)
+                    If chk.Length > 1 Then F_Line(lev) = chk(1)
+                    If chk.Length > 2 Then F_Capa(lev) = chk(2)
+                    If chk.Length > 3 Then F_Add(lev) = chk(3)
                 End If
             Next
         End If

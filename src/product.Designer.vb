@@ -28,6 +28,7 @@ Partial Class product
         Dim ColumnHeader13 As System.Windows.Forms.ColumnHeader
         Dim ColumnHeader14 As System.Windows.Forms.ColumnHeader
         Dim ColumnHeader15 As System.Windows.Forms.ColumnHeader
+        Dim Column49 As New System.Windows.Forms.DataGridViewTextBoxColumn
         Dim ColumnHeader16 As System.Windows.Forms.ColumnHeader
         Dim ColumnHeader17 As System.Windows.Forms.ColumnHeader
         Dim ColumnHeader33 As System.Windows.Forms.ColumnHeader
@@ -2768,7 +2769,7 @@ Partial Class product
         '
         Me.G_Nutri.AllowUserToAddRows = False
         Me.G_Nutri.AllowUserToDeleteRows = False
-        Me.G_Nutri.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn13, Me.DataGridViewTextBoxColumn14, Me.DataGridViewTextBoxColumn15, Me.DataGridViewTextBoxColumn16, Me.Column37, Me.Column5, Me.Column38, Me.Column39, Me.Column40, Me.Column41, Me.Column42, Me.Column43, Me.Column44, Me.Column45, Me.Column46, Me.Column15, Me.Column16, Me.Column17, Me.Column18, Me.Column19, Me.Column20, Me.Column21, Me.Column22, Me.Column23, Me.Column24, Me.Column25, Me.Column26, Me.Column27, Me.Column28, Me.Column29, Me.Column30, Me.Column31, Me.Column33, Me.Column48})
+        Me.G_Nutri.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn13, Me.DataGridViewTextBoxColumn14, Me.DataGridViewTextBoxColumn15, Me.DataGridViewTextBoxColumn16, Me.Column37, Me.Column5, Me.Column38, Me.Column39, Me.Column40, Me.Column41, Me.Column42, Me.Column43, Me.Column44, Me.Column45, Me.Column46, Me.Column15, Me.Column16, Me.Column17, Me.Column18, Me.Column19, Me.Column20, Column49, Me.Column21, Me.Column22, Me.Column23, Me.Column24, Me.Column25, Me.Column26, Me.Column27, Me.Column28, Me.Column29, Me.Column30, Me.Column31, Me.Column33, Me.Column48})
         Me.G_Nutri.Dock = System.Windows.Forms.DockStyle.Fill
         Me.G_Nutri.Name = "G_Nutri"
         Me.G_Nutri.RowHeadersVisible = False
@@ -2898,6 +2899,12 @@ Partial Class product
         Me.Column20.HeaderText = "I"
         Me.Column20.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Column20.Width = 50
+        '
+        'Column49
+        '
+        Column49.HeaderText = "Cr"
+        Column49.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Column49.Width = 50
         '
         'Column21
         '
