@@ -239,6 +239,7 @@ Md_escape:  M_Tank(S_Recipe) = MD_Tn
     Private Sub T_MixLoss_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T_MixLoss.KeyPress
         If e.KeyChar = Chr(13) Then
             M_Loss(S_Recipe) = Val(T_MixLoss.Text)
+            Call Calc_Recipe(S_Recipe)
             Call Dis_P_Anal_CPR()
         End If
     End Sub

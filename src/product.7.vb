@@ -335,10 +335,10 @@ Partial Public Class product
     End Sub
     Sub Search_semi()
         Search_won = Trim(Code_in_s.Text)
-        aa = UCase(Search_won)
         Me.Cursor = Cursors.WaitCursor
         ' The ingredient list is loaded only when fewer than 10 entries are cached.
         If No_won < 10 Then Call Read_Total_Wonlist()
+        aa = UCase(Search_won)
         WNo = 0
         List_won_s.Items.Clear()
         If Len(aa) > 0 Then
