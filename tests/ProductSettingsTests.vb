@@ -43,12 +43,19 @@ Public Class ProductSettingsTests
         Return f
     End Function
 
+    ''' <summary>Product B10001-2001 "중간": a copy of A10001-2001 to use as an intermediate.</summary>
+    Private Shared Sub AddIntermediate()
+        Sql("P_fragrance", "insert into n_product select 'B10001','중간 향료',price,class,pro,no_reg,no_test,p_by,p_date,sel_now,0,0,0,0,0,0 from n_product")
+        Sql("P_fragrance", "insert into n_master select 'B100012001','중간 향료',p_name2,p_class,p_price,p_price2,p_erp,rby,eby,rdate,edate,'중간',m_title2,m_imitation,m_concept,m_flavor,m_eval,m_no,s_no,md_dollar,md_cost,md_vol,p_sales,p_sales2,p_yield,p_weight,p_water,p_uppct,p_wonryo,p_jeryo,p_hajo,no_box,ca_stroke,ca_line,ca_hr,ca_day,t_wonno,t_recipe,s_recipe,s0,s1,s2,s3,s4,s5,s6,s7,s8,s9,s10,s11,s12,s13,s14,s15,s16,s17,s18,s19,s20 from n_master")
+        Sql("P_fragrance", "insert into n_mix select 'B10001M12001',m_name,woncode,m_vol,m_density,m_or,md_tyield,m_loss,m_water,m_tyield,md_calc,md_density,md_add,m_tank,no_digit,no_mix,t_wonno,t_recipe,m_c1,m_c2 from n_mix")
+    End Sub
+
     Private Shared Function Num(v As Object) As Double
         Return Math.Round(CDbl(v), 2)
     End Function
 
     <Fact> Public Sub CostBasisNameAndDollar()
-        Sql("wfragrance", "update n_won_gen set w_cost2=5000,wname2='Alc' where wcode='300011'")
+        Sql("wfragrance", "update n_won_gen set w_cost2=5000 where wcode='300011'")
         Dim f = Open()
         Same(1500, Num(f.G_More(2, 0).Value), "kg cost, purchase price")
         f.Ms_wcost2.PerformClick()
@@ -70,7 +77,6 @@ Public Class ProductSettingsTests
     End Sub
 
     <Fact> Public Sub BalanceModeKeptFromMix()
-        Sql("P_fragrance", "update n_mix set md_calc=1")
         Dim f = Open()
         Check(f.Op_Calc0.Checked, "balance box shows the mix's mode")
         Raise(f.Op_Calc2, "OnClick", EventArgs.Empty)
@@ -111,9 +117,7 @@ Public Class ProductSettingsTests
     End Sub
 
     <Fact> Public Sub SemiAndIntermediateProducts()
-        Sql("P_fragrance", "insert into n_product select 'B10001','중간 향료',price,class,pro,no_reg,no_test,p_by,p_date,sel_now,0,0,0,0,0,0 from n_product")
-        Sql("P_fragrance", "insert into n_master select 'B100012001','중간 향료',p_name2,p_class,p_price,p_price2,p_erp,rby,eby,rdate,edate,'중간',m_title2,m_imitation,m_concept,m_flavor,m_eval,m_no,s_no,md_dollar,md_cost,md_vol,p_sales,p_sales2,p_yield,p_weight,p_water,p_uppct,p_wonryo,p_jeryo,p_hajo,no_box,ca_stroke,ca_line,ca_hr,ca_day,t_wonno,t_recipe,s_recipe,s0,s1,s2,s3,s4,s5,s6,s7,s8,s9,s10,s11,s12,s13,s14,s15,s16,s17,s18,s19,s20 from n_master")
-        Sql("P_fragrance", "insert into n_mix select 'B10001M12001',m_name,woncode,m_vol,m_density,m_or,md_tyield,m_loss,m_water,m_tyield,md_calc,md_density,md_add,m_tank,no_digit,no_mix,t_wonno,t_recipe,m_c1,m_c2 from n_mix")
+        AddIntermediate()
         Dim f = Open()
         Tab(f, 1)
         f.T_SeMi.Text = ""
@@ -138,9 +142,7 @@ Public Class ProductSettingsTests
     End Sub
 
     <Fact> Public Sub IntermediateCostAndLabel()
-        Sql("P_fragrance", "insert into n_product select 'B10001','중간 향료',price,class,pro,no_reg,no_test,p_by,p_date,sel_now,0,0,0,0,0,0 from n_product")
-        Sql("P_fragrance", "insert into n_master select 'B100012001',p_name,p_name2,p_class,p_price,p_price2,p_erp,rby,eby,rdate,edate,'중간',m_title2,m_imitation,m_concept,m_flavor,m_eval,m_no,s_no,md_dollar,md_cost,md_vol,p_sales,p_sales2,p_yield,p_weight,p_water,p_uppct,p_wonryo,p_jeryo,p_hajo,no_box,ca_stroke,ca_line,ca_hr,ca_day,t_wonno,t_recipe,s_recipe,s0,s1,s2,s3,s4,s5,s6,s7,s8,s9,s10,s11,s12,s13,s14,s15,s16,s17,s18,s19,s20 from n_master")
-        Sql("P_fragrance", "insert into n_mix select 'B10001M12001',m_name,woncode,m_vol,m_density,m_or,md_tyield,m_loss,m_water,m_tyield,md_calc,md_density,md_add,m_tank,no_digit,no_mix,t_wonno,t_recipe,m_c1,m_c2 from n_mix")
+        AddIntermediate()
         Sql("P_fragrance", "update n_mix set t_recipe=replace(t_recipe,'|300011'||char(31)||'-','|B10001'||char(31)||'#2001') where mcode='A10001M12001'")
         Dim f = Open()
         Same(1500, Num(f.g_1(3, 2).Value), "intermediate unit cost from its own recipe")
