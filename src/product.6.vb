@@ -105,6 +105,7 @@ Partial Public Class product
             ' ones that pulled them in.
             For K = P_IncPro To 1 Step -1               '조합Won  추가된것부터 계산 
                 L = K + 10
+                Read_Won(L)
                 Calc_Recipe(L)
             Next K
         End If
