@@ -206,6 +206,7 @@ Partial Public Class dbTrans
         sQL = "CREATE TABLE n_won_gen("
         sQL = sQL & "wcode varchar(8)"
         sQL = sQL & ",class nvarchar(20) NOT NULL"
+        sQL = sQL & ",class2 nvarchar(20) DEFAULT '-'"
         sQL = sQL & ",wname NVarChar(60) NOT NULL"
         sQL = sQL & ",wname2 NVarChar(60) NOT NULL"
         sQL = sQL & ",wname3 NVarChar(60) NOT NULL"

@@ -170,7 +170,7 @@ Partial Public Class dbTrans
         coNn = New OleDbConnection(Sql_W)
         coNn.Open()
         ' From here on a failing statement is skipped. For example, a null or empty s11 or s16
-        ' raises an error in LTrim or Left, and that statement is then passed over.
+        ' raises an error in Left, and the text is then left empty.
         On Error Resume Next
         sQL = "select * from wonspec order by woncode"
         coMm = New OleDbCommand(sQL, coNn)
@@ -180,8 +180,8 @@ Partial Public Class dbTrans
         Do While tB.Read
             WNo = CInt(WNo) + 1
             t1.Text = WNo
-            Won_Code = tB("woncode")
-            z1 = LTrim(tB("s11"))
+            Won_Code = tB("woncode") & ""
+            z1 = LTrim(tB("s11") & "")
             z1 = Replace(z1, "'", " ")
             ' This drops the last character of s11. The two spaces are then appended in the
             ' update.
@@ -193,12 +193,12 @@ Partial Public Class dbTrans
             coMm2 = New OleDbCommand(sQL2, coNn)
             r1 = coMm2.ExecuteNonQuery
 
-            z2 = LTrim(tB("s12"))
+            z2 = LTrim(tB("s12") & "")
             ' Here apostrophes become a typographic quote so the text is kept, while s11 and s14
             ' get a space instead.
             z2 = Replace(z2, "'", "’")
 
-            z3 = LTrim(tB("s13"))
+            z3 = LTrim(tB("s13") & "")
             z3 = Replace(z3, "'", "’")
 
             If IsDBNull(tB("s14")) = False Then
@@ -209,7 +209,7 @@ Partial Public Class dbTrans
             Else
                 z4 = "-"
             End If
-            z5 = LTrim(tB("s16"))
+            z5 = LTrim(tB("s16") & "")
             z5 = Replace(z5, "'", "’")
             z5 = Strings.Left(z5, Len(z5) - 1)
             sQL2 = " update n_won_spec set "

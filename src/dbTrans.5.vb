@@ -36,7 +36,7 @@ Partial Public Class dbTrans
                 Dim v_testcode As String
                 v_testcode = tB3.Item("mcode")
                 aa = tB3.Item("s15")
-                Dim aa2 As String
+                Dim aa2 As String = "-"
                 Dim vals As New List(Of Object)
 
                 aa2 = tB.Item("pname")

@@ -43,17 +43,17 @@ Partial Public Class dbTrans
                 aa = ""
                 ll2 = "-"
                 ll5 = "-"
-                If Not IsDBNull(tB("l2")) Then strx = tB("l2")
+                strx = tB("l2") & ""
                 ' A text is appended only when it is longer than one character, and each appended
                 ' text ends with CRLF; l2 "ab" and l3 "x" give "ab" plus CRLF.
                 If Len(strx) > 1 Then aa = aa & strx & vbCrLf
-                If Not IsDBNull(tB("l3")) Then strx = tB("l3")
+                strx = tB("l3") & ""
                 If Len(strx) > 1 Then aa = aa & strx & vbCrLf
-                If Not IsDBNull(tB("l6")) Then strx = tB("l6")
+                strx = tB("l6") & ""
                 If Len(strx) > 1 Then aa = aa & strx & vbCrLf
-                If Not IsDBNull(tB("e1")) Then strx = tB("e1")
+                strx = tB("e1") & ""
                 If Len(strx) > 1 Then aa = aa & strx & vbCrLf
-                If Not IsDBNull(tB("e2")) Then strx = tB("e2")
+                strx = tB("e2") & ""
                 If Len(strx) > 1 Then aa = aa & strx & vbCrLf
 
                 For j = 1 To 14
@@ -61,7 +61,7 @@ Partial Public Class dbTrans
                     ' names p1 to p14.
                     Wstr = "p" & Trim(Str(j))
 
-                    If Not IsDBNull(tB(Wstr)) Then strx = tB(Wstr)
+                    strx = tB(Wstr) & ""
                     strx = Replace(strx, "'", "’")
                     If Len(strx) > 1 Then aa2 = aa2 & strx & vbCrLf
                 Next j
@@ -208,6 +208,11 @@ Partial Public Class dbTrans
             t1.Text = pcode
 
         Loop
+        If Len(px) = 6 Then
+            coMm = New OleDbCommand("update n_product set no_test = " & CStr(WNo) & " where pcode=?", coNn)
+            coMm.Parameters.AddWithValue("@pcode", px)
+            i = coMm.ExecuteNonQuery
+        End If
         tB.Close()
 
         coNn.Close()
@@ -538,7 +543,7 @@ Partial Public Class dbTrans
     End Sub
 
     ''' <summary>
-    ''' For each row of 1st, sets w_tx1, w_v3 = 11, w_tx7 and w_tx8 on every n_won_spec row whose
+    ''' For each row of 1st, sets w_tx1, w_v3 = 11, w_tx7 and w_tx8 on every n_won_gen row whose
     ''' w_tx3 equals kfda.
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -559,13 +564,13 @@ Partial Public Class dbTrans
 
             P_Code = tB("kfda")
 
-            sQL3 = "select * from n_won_spec where w_tx3 = ?"
+            sQL3 = "select * from n_won_gen where w_tx3 = ?"
             coMm3 = New OleDbCommand(sQL3, coNn)
             coMm3.Parameters.AddWithValue("@w_tx3", P_Code)
             tB3 = coMm3.ExecuteReader
             Do While tB3.Read
 
-                sQL2 = " update n_won_spec set "
+                sQL2 = " update n_won_gen set "
 
                 sQL2 &= " w_tx1= ?"
 
