@@ -1,5 +1,5 @@
-' The test runner: runs every Public Sub marked <Fact> in this assembly one by one on the main
-' thread, each on fresh databases made from src/db/*.sql in a new run folder, answers the
+' The test runner: runs every Public Sub marked <Fact> in this assembly one by one, each in a
+' process of its own on fresh databases made from src/db/*.sql in a new run folder, answers the
 ' program's modal boxes, and closes with the line "N passed, N failed".
 Imports System.IO
 Imports System.Reflection
@@ -18,31 +18,38 @@ Public Module Runner
     ''' <summary>Answers for the next modal boxes: a DialogResult, or a String typed into an InputBox.</summary>
     Public Answers As New Queue(Of Object)
 
+    ''' <summary>Runs each test in a process of its own, as the program starts anew each time.</summary>
     Public Function Main(args As String()) As Integer
+        If args.Length = 2 AndAlso args(0) = "--one" Then Return RunOne(args(1))
         Dim passed = 0, failed = 0
-        Dim closer As New Timer With {.Interval = 50}
-        AddHandler closer.Tick, AddressOf AnswerModal
-        closer.Start()
         For Each testClass In GetType(Runner).Assembly.GetTypes().OrderBy(Function(x) x.Name)
             For Each testMethod In testClass.GetMethods().Where(Function(x) x.GetCustomAttributes(GetType(FactAttribute), False).Length > 0)
                 Dim name = testClass.Name & "." & testMethod.Name
                 If args.Length > 0 AndAlso Not args.Any(Function(a) name.Contains(a)) Then Continue For
-                Try
-                    Fresh()
-                    testMethod.Invoke(If(testMethod.IsStatic, Nothing, Activator.CreateInstance(testClass)), Nothing)
-                    passed += 1
-                    Console.WriteLine("PASS " & name)
-                Catch ex As Exception
-                    failed += 1
-                    Console.WriteLine("FAIL " & name & ": " & If(ex.InnerException, ex).ToString())
-                End Try
-                For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-                    f.Dispose()
-                Next
+                Dim one = Process.Start(New ProcessStartInfo(Process.GetCurrentProcess().MainModule.FileName, _
+                    """" & GetType(Runner).Assembly.Location & """ --one " & name) With {.UseShellExecute = False})
+                one.WaitForExit()
+                If one.ExitCode = 0 Then passed += 1 Else failed += 1
             Next
         Next
         Console.WriteLine(passed & " passed, " & failed & " failed")
         Return If(failed = 0, 0, 1)
+    End Function
+
+    Private Function RunOne(ByVal name As String) As Integer
+        Dim closer As New Timer With {.Interval = 50}
+        AddHandler closer.Tick, AddressOf AnswerModal
+        closer.Start()
+        Dim testClass = GetType(Runner).Assembly.GetType("Tests." & name.Split("."c)(0))
+        Try
+            Fresh()
+            testClass.GetMethod(name.Split("."c)(1)).Invoke(Activator.CreateInstance(testClass), Nothing)
+            Console.WriteLine("PASS " & name)
+            Return 0
+        Catch ex As Exception
+            Console.WriteLine("FAIL " & name & ": " & If(ex.InnerException, ex).ToString())
+            Return 1
+        End Try
     End Function
 
     ''' <summary>Makes the run folder anew, with every database and data file the start command makes.</summary>
