@@ -311,12 +311,12 @@ Partial Public Class product
             If Len(T_Find_Title.Text) > 0 Or Len(T_Find_code2.Text) > 0 Or
                 Len(T_Find_concept.Text) > 0 Or Len(T_Find_flavor.Text) > 0 Then
 
-                sqL = "select * from n_master where "
-                If Len(T_Find_Title.Text) > 1 Then sqL = sqL + "  m_title like ? "
-                If Len(T_Find_code2.Text) > 1 Then sqL = sqL + "  m_title2 like ? "
+                sqL = "select * from n_master where 1=1 "
+                If Len(T_Find_Title.Text) > 1 Then sqL = sqL + "and  m_title like ? "
+                If Len(T_Find_code2.Text) > 1 Then sqL = sqL + "and  m_title2 like ? "
 
                 If Len(T_Find_concept.Text) > 0 Or Len(T_Find_flavor.Text) > 0 Then
-                    sqL = sqL + " m_eval >2 "
+                    sqL = sqL + "and m_eval >2 "
                     If Len(T_Find_concept.Text) > 1 Then sqL = sqL + "and  m_concept like ? "
                     If Len(T_Find_flavor.Text) > 0 Then sqL = sqL + "and  m_flavor like ? "
                 End If

@@ -1,0 +1,119 @@
+' Jobs P1-P6 of the main window: log in/out, product lists and searches, opening a product and
+' its versions, new product/version, save and delete, and editing a mix in g_1.
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+
+Public Class ProductTests
+    Private Shared Sub Raise(c As Object, name As String, e As EventArgs)
+        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub ClickItem(lv As ListView, i As Integer)
+        Dim r = lv.Items(i).Bounds
+        Raise(lv, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + r.Height \ 2, 0))
+    End Sub
+
+    Private Shared Function Texts(lv As ListView) As String
+        Return String.Join(" ", lv.Items.Cast(Of ListViewItem)().Select(Function(x) x.Text))
+    End Function
+
+    ''' <summary>Puts the current cell of g_1 on (col, row), as a click does.</summary>
+    Private Shared Sub Cell(f As WindowsApplication1.product, col As Integer, row As Integer)
+        f.g_1.CurrentCell = f.g_1(col, row)
+    End Sub
+
+    ''' <summary>Types a value into a g_1 cell and ends the edit.</summary>
+    Private Shared Sub Edit(f As WindowsApplication1.product, col As Integer, row As Integer, v As String)
+        Cell(f, col, row)
+        f.g_1.CurrentCell.Value = v
+        Raise(f.g_1, "OnCellEndEdit", New DataGridViewCellEventArgs(col, row))
+    End Sub
+
+    Private Shared Function G(f As WindowsApplication1.product, col As Integer, row As Integer) As String
+        Return CStr(f.g_1(col, row).Value)
+    End Function
+
+    Private Shared Function Db(sql As String, Optional file As String = "c:\Frims\P_fragrance.mdb") As Object
+        Using cn As New SqliteConnection("Data Source=" & file & ";Journal Mode=WAL")
+            cn.Open()
+            Using cm As New SqliteCommand(sql, cn)
+                If sql.StartsWith("select") Then Return cm.ExecuteScalar()
+                Return cm.ExecuteNonQuery()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>Logs in and opens the seeded product A10001 from the recent list.</summary>
+    Private Shared Function Open() As WindowsApplication1.product
+        Dim f = LogIn()
+        ClickItem(f.L_Product, 0)
+        Return f
+    End Function
+
+    <Fact> Public Sub LogInAndOut()
+        Dim f = LogIn()
+        Check(Part(f, "Left_Main").Visible AndAlso f.Menu_Top.Enabled, "logged in")
+        f.LogOutToolStripMenuItem.PerformClick()
+        Check(Not Part(f, "Left_Main").Visible AndAlso Not f.Menu_Top.Enabled AndAlso f.T_Sabun.Text = "", "logged out")
+    End Sub
+
+    <Fact> Public Sub ListsProducts()
+        Db("update n_master set p_sales=1")
+        Dim f = LogIn()
+        Same("A10001", Texts(f.L_Product), "recent after login")
+        f.B_20new.PerformClick()
+        Same("A10001", Texts(f.L_Product), "newest")
+        f.B_10class.PerformClick()
+        Same("|-,향료", Texts(f.L_Product), "classes")
+        f.B_20class.PerformClick()
+        Same("|검토,향료", Texts(f.L_Product), "pro and class")
+        ClickItem(f.L_Product, 0)
+        Same("A10001", Texts(f.L_Product), "group's products")
+        f.B_10pro_ing.PerformClick()
+        Same("A100012001", Texts(f.L_Product), "on sale")
+        f.B_20.PerformClick()
+        Same("A10001", Texts(f.L_Product), "recent")
+    End Sub
+
+    <Fact> Public Sub SearchesProductsAndVersions()
+        Db("update n_master set m_title2='AB-1'")
+        Dim f = LogIn()
+        f.L_Product.Items.Clear()
+        Type(f.T_findproduct, "샘플" & vbCr)
+        Same("A10001", Texts(f.L_Product), "by name")
+        f.T_findproduct.Text = ""
+        f.T_Find_code1.Text = "1000"
+        f.B_P_search.PerformClick()
+        Same("A10001", Texts(f.L_Product), "by code")
+        f.T_Find_code1.Text = ""
+        f.T_Find_Title.Text = "샘플"
+        f.T_Find_code2.Text = "AB"
+        f.B_P_search.PerformClick()
+        Same("A100012001", Texts(f.L_Product), "versions by title and code")
+        f.T_Find_code2.Text = "XY"
+        f.B_P_search.PerformClick()
+        Same("", Texts(f.L_Product), "both conditions hold")
+    End Sub
+
+    <Fact> Public Sub OpensProductAndVersions()
+        Db("update insa set p20='X1,A10001,'", "c:\Frims\Use.mdb")
+        Db("create table t as select * from n_master; update t set mcode='A100018001',m_eval=3; insert into n_master select * from t;" &
+           "create table u as select * from n_mix; update u set mcode='A10001M18001',t_recipe=replace(t_recipe,'300011','669042'); insert into n_mix select * from u")
+        Dim f = LogIn()
+        ClickItem(f.L_Product, 0)
+        Check(f.Right_Main.Visible, "product shown")
+        Same(1, Part(f, "Left_Main").SelectedIndex, "history tab")
+        Check(f.Text.Contains("A10001-2001"), "title " & f.Text)
+        Same("주정", G(f, 6, 2), "first line name")
+        Same("A100012001", Texts(f.L_mixHistory), "versions")
+        Same("A100018001", Texts(f.L_Mix_Rhistory), "rated versions")
+        Check(CStr(Db("select p20 from insa", "c:\Frims\Use.mdb")).StartsWith("A10001,X1,"), "recent list")
+        ClickItem(f.L_Mix_Rhistory, 0)
+        Check(f.Text.Contains("A10001-8001"), "rated version opened " & f.Text)
+        Same("정제수", G(f, 6, 2), "its recipe")
+        ClickItem(f.L_mixHistory, 0)
+        Same("주정", G(f, 6, 2), "version opened")
+        Same("2001", Db("select sel_now from n_product"), "version kept")
+    End Sub
+End Class
