@@ -93,7 +93,7 @@ Partial Public Class product
 
         rstr = ""
         For xi = 1 To 10
-            rstr = rstr & "|  " & F_Fac(xi) & Chr(31) & F_Line(xi) & Chr(31) & F_Capa(xi) & Chr(31) & F_Add(xi)
+            rstr = rstr & "|  " & Trim(F_Fac(xi)) & Chr(31) & F_Line(xi) & Chr(31) & F_Capa(xi) & Chr(31) & F_Add(xi)
         Next xi
         Txt_Huga(20) = rstr
 
@@ -197,7 +197,7 @@ Partial Public Class product
             sQL &= " '" & Sq(aa) & "'"
             sQL &= ",'" & Sq(M_Name(sX)) & "'"
             sQL &= ",'" & Sq(M_wonCode(sX)) & "'"
-            sQL &= "," & M_Vol(sX)
+            sQL &= "," & IIf(Md_Vol = 1, M_Vol(sX), M_Wt(sX))
             sQL &= "," & M_Density(sX)
             sQL &= "," & M_OverRun(sX)
             sQL &= ",0,0,0,100"

@@ -116,4 +116,41 @@ Public Class ProductTests
         Same("주정", G(f, 6, 2), "version opened")
         Same("2001", Db("select sel_now from n_product"), "version kept")
     End Sub
+
+    ' Also: a new version's n_mix row keeps the mix weight in weight mode (the seeded mix has density
+    ' 0.8, so its volume differs), and the factory grid reads back unchanged after save and reload.
+    <Fact> Public Sub RegistersSavesAndDeletes()
+        Db("update n_mix set m_density=0.8")
+        Dim f = Open()
+        f.Right_Main.SelectedIndex = 1
+        f.T_pname.Text = "새 이름"
+        CType(f.Controls.Find("B_Save_Pspec", True)(0), Button).PerformClick()
+        Same("새 이름", Db("select pname from n_product"), "header saved")
+        f.T_title2.Text = "T2"
+        f.g_Fac.CurrentCell = f.g_Fac(0, 0)
+        f.g_Fac.CurrentCell.Value = "공장"
+        Raise(f.g_Fac, "OnCellEndEdit", New DataGridViewCellEventArgs(0, 0))
+        f.저장ToolStripMenuItem.PerformClick()
+        Same("T2", Db("select m_title2 from n_master"), "version saved")
+        ClickItem(f.L_mixHistory, 0)
+        f.저장ToolStripMenuItem.PerformClick()
+        Check(CStr(Db("select s20 from n_master")).StartsWith("|  공장" & Chr(31)), "factory kept")
+        Check(Runner.Shown.Contains("제품정보 저장 완료"), "save told")
+        Runner.Answers.Enqueue("둘째 배합")
+        f.B_recipeAdd.PerformClick()
+        Same("둘째 배합", Db("select m_title from n_master where mcode='A100018002'"), "version added")
+        Same(100, Db("select m_vol from n_mix where mcode='A10001M18002'"), "new mix weight")
+        Runner.Answers.Enqueue(DialogResult.Yes) : Runner.Answers.Enqueue(DialogResult.Yes)
+        f.B_recipedelete.PerformClick()
+        Same(0, Db("select count(*) from n_mix where mcode like '%8002'"), "version deleted")
+        Same("A100012001", Texts(f.L_mixHistory), "versions left")
+        Runner.Answers.Enqueue("새 제품")
+        f.NewProductToolStripMenuItem.PerformClick()
+        Same("새 제품", Db("select pname from n_product where pcode='A10002'"), "new product")
+        Same(1, Db("select count(*) from n_mix where mcode='A10002M18001'"), "its mix")
+        Runner.Answers.Enqueue(DialogResult.Yes) : Runner.Answers.Enqueue(DialogResult.Yes)
+        f.ToolStrip_delproduct.PerformClick()
+        Same(0, Db("select count(*) from n_master where mcode like 'A10002%'"), "product deleted")
+        Same("A10001", Db("select group_concat(pcode) from n_product"), "other product kept")
+    End Sub
 End Class
