@@ -384,7 +384,7 @@ Partial Public Class product
         Dim Rn As Integer
         Dim i As Short
         With g_1
-            .RowCount = Rw_Wno + 1
+            .RowCount = Rw_Wno + yTy + 1
             T_wonNo.Text = Rw_Wno
             For i = 1 To Rw_Wno
                 Rn = i - 1 + yTy

@@ -19,7 +19,7 @@ Partial Public Class product
         If Len(aa) > 0 Then
             For m = 1 To No_won
                 sN = InStr(1, Lw_Name(m), aa, CompareMethod.Text)
-                If sN > 1 Then
+                If sN > 0 Then
                     WNo = WNo + 1
                     ' Each entry must hold at least six "|"-separated fields; fields 4 and 5 are
                     ' placed in swapped column order.

@@ -262,7 +262,7 @@ Partial Public Class product
     Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tool_mix_Insert.Click
         'insert
         K_Row = g_1.CurrentCellAddress.Y + 1 - yTy
-        Won_Insert(S_Recipe, K_Row)
+        Won_Insert(" ", K_Row)
     End Sub
 
     Public Sub Won_Delete()
@@ -454,10 +454,10 @@ Partial Public Class product
         Dim K As Short
         '원료기입
         If e.KeyChar = Chr(13) Then
-            ' Slots from the current count up to 200 are reset before the new count is set. Rows
+            ' Slots after the current count up to 200 are reset before the new count is set. Rows
             ' added by a larger count then start with the same code that B_insertline inserts.
             If M_wonNo(S_Recipe) < 0 Then M_wonNo(S_Recipe) = 0
-            For K = M_wonNo(S_Recipe) To 200
+            For K = M_wonNo(S_Recipe) + 1 To 200
                 W_Code(S_Recipe, K) = "300000"
                 W_Quan(S_Recipe, K) = 0
                 W_Name(K) = " "

@@ -335,10 +335,10 @@ Partial Public Class product
     End Sub
     Sub Search_semi()
         Search_won = Trim(Code_in_s.Text)
-        aa = UCase(Search_won)
         Me.Cursor = Cursors.WaitCursor
         ' The ingredient list is loaded only when fewer than 10 entries are cached.
         If No_won < 10 Then Call Read_Total_Wonlist()
+        aa = UCase(Search_won)
         WNo = 0
         List_won_s.Items.Clear()
         If Len(aa) > 0 Then
@@ -346,7 +346,7 @@ Partial Public Class product
                 ' The match is case-insensitive. Each Lw_Name entry must hold at least 6
                 ' "|"-separated fields, and the first field is the code.
                 sN = InStr(1, Lw_Name(X), aa, CompareMethod.Text)
-                If sN > 1 Then
+                If sN > 0 Then
                     WNo = WNo + 1
                     Dim mLine() As String = Split(Lw_Name(X), "|")
                     Dim M(5) As String

@@ -153,4 +153,104 @@ Public Class ProductTests
         Same(0, Db("select count(*) from n_master where mcode like 'A10002%'"), "product deleted")
         Same("A10001", Db("select group_concat(pcode) from n_product"), "other product kept")
     End Sub
+    ''' <summary>Names of the lines of the shown mix, from grid row 2 on.</summary>
+    Private Shared Function Names(f As WindowsApplication1.product) As String
+        Dim s = ""
+        For r = 2 To 1 + CInt(f.T_wonNo.Text)
+            s &= Trim(G(f, 6, r)) & ","
+        Next
+        Return s
+    End Function
+
+    ' Adding finds a material by the start of its code (Won_search, Search_semi); the context
+    ' menu's insert makes a blank line as the row header's does.
+    <Fact> Public Sub AddsInsertsAndDeletesLines()
+        Dim f = Open()
+        Cell(f, 6, 4)
+        Raise(f.g_1, "OnDoubleClick", EventArgs.Empty)
+        Check(f.Tab_wonadd.Visible, "add panel shown")
+        f.Code_In.Text = "30001"
+        Same(4, f.List_won.Items.Count, "found by code")
+        Type(f.Code_In, vbCr)
+        Same("주정,메모," & Trim(f.List_won.Items(0).SubItems(3).Text) & ",", Names(f), "replaced by the first")
+        Raise(f.g_1, "OnDoubleClick", EventArgs.Empty)
+        f.Code_In.Text = "이소"
+        f.B_SearchWa.PerformClick()
+        ClickItem(f.List_won, 0)
+        Same("주정,메모,이소프로필미리스테이트,", Names(f), "replaced by the clicked")
+        f.Code_in_s.Text = "30001"
+        Same(4, f.List_won_s.Items.Count, "semi found by code")
+        Cell(f, 6, 2)
+        f.B_insertline.PerformClick()
+        Same(",주정,메모,이소프로필미리스테이트,", Names(f), "note line inserted")
+        Raise(f.g_1, "OnRowHeaderMouseDoubleClick", New DataGridViewCellMouseEventArgs(-1, 2, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+        f.Tool_mix_Insert.PerformClick()
+        Cell(f, 5, 1)
+        Raise(f.g_1, "OnClick", EventArgs.Empty)
+        Same("", Trim(G(f, 5, 2) & G(f, 5, 3)), "blank lines")
+        Cell(f, 6, 5)
+        f.B_delWon.PerformClick()
+        Check(Not Names(f).Contains("주정") AndAlso f.T_wonNo.Text = "5", "line deleted")
+        f.B_unDo.PerformClick()
+        Check(Names(f).Contains("주정"), "line restored")
+        Cell(f, 6, 2)
+        f.Tool_Mix_delete.PerformClick()
+        Same(5, f.T_wonNo.Text, "line count")
+    End Sub
+    ' Setting the line count keeps the last line (T_wonNo + Enter); the raw cache view (L_status)
+    ' shows every entry.
+    <Fact> Public Sub ArrangesLines()
+        Dim f = Open()
+        Edit(f, 8, 2, "60")
+        f.B_sort2.PerformClick()
+        Same("메모,정제수,주정,", Names(f), "sorted by quantity")
+        Edit(f, 0, 4, "1")
+        Same("주정,메모,정제수,", Names(f), "moved to the top")
+        f.B_sort_P.PerformClick()
+        Same("메모,정제수,주정,", Names(f), "sorted by W_Add2 and quantity")
+        Edit(f, 6, 3, "메모2")
+        Same("메모,메모2,주정,", Names(f), "note line")
+        Cell(f, 6, 4)
+        Raise(f.g_1, "OnClick", EventArgs.Empty)
+        f.Tool_mix_set100.PerformClick()
+        f.T_wonNo.Text = "4"
+        Type(f.T_wonNo, vbCr)
+        Same("메모,메모2,주정,,", Names(f), "line added")
+        f.저장ToolStripMenuItem.PerformClick()
+        Same("300011", Db("select woncode from n_mix"), "balance line")
+        Raise(f.L_status, "OnClick", EventArgs.Empty)
+        Same(f.T_wonNo.Text, G(f, 0, CInt(f.T_wonNo.Text) + 1), "raw cache view to its last entry")
+    End Sub
+
+    <Fact> Public Sub EditsQuantitiesAndMixes()
+        Db("update n_mix set m_tank=200")
+        Dim f = Open()
+        Edit(f, 8, 2, "70")
+        Same("35|130", G(f, 14, 2) & "|" & G(f, 8, 4), "% and balance line")
+        Edit(f, 15, 2, "5")
+        Same("55", G(f, 8, 2), "quantity from delta")
+        Edit(f, 14, 2, "40")
+        Same("80", G(f, 8, 2), "quantity from %")
+        f.T_mix_rno.Text = "2"
+        Type(f.T_mix_rno, vbCr)
+        Same("80", G(f, 9, 2), "new trial column")
+        f.T_nodigit.Value = 1
+        f.T_Mcomment1.Text = "믹스 설명"
+        Raise(f.CK_view1, "OnClick", EventArgs.Empty)
+        Same(0, Db("select op_1 from insa", "c:\Frims\Use.mdb"), "column option kept")
+        f.배합복사ToolStripMenuItem.PerformClick()
+        f.Menu_recipe.Items.Find("배합비지우기", False)(0).PerformClick()
+        Same("0", G(f, 8, 2), "quantities cleared")
+        f.T_mixno.Text = "2"
+        Type(f.T_mixno, vbCr)
+        f.Tab_selMix.SelectedIndex = 2
+        Raise(f.Tab_selMix, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        f.배합붙이기ToolStripMenuItem.DropDownItems.Find("Paste_all", False)(0).PerformClick()
+        Runner.Answers.Enqueue("둘째")
+        f.Mix이름변경ToolStripMenuItem.PerformClick()
+        Same(" 둘째 ", f.Tab_selMix.TabPages(2).Text, "mix renamed")
+        f.저장ToolStripMenuItem.PerformClick()
+        Same("둘째|3|1", Db("select m_name||'|'||t_wonno||'|'||no_digit from n_mix where mcode='A10001M22001'"), "pasted mix saved")
+        Same("믹스 설명", Db("select m_c1 from n_mix where mcode='A10001M12001'"), "comment saved")
+    End Sub
 End Class
