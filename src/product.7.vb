@@ -346,7 +346,7 @@ Partial Public Class product
                 ' The match is case-insensitive. Each Lw_Name entry must hold at least 6
                 ' "|"-separated fields, and the first field is the code.
                 sN = InStr(1, Lw_Name(X), aa, CompareMethod.Text)
-                If sN > 1 Then
+                If sN > 0 Then
                     WNo = WNo + 1
                     Dim mLine() As String = Split(Lw_Name(X), "|")
                     Dim M(5) As String

@@ -1,0 +1,256 @@
+' Jobs P1-P6 of the main window: log in/out, product lists and searches, opening a product and
+' its versions, new product/version, save and delete, and editing a mix in g_1.
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+
+Public Class ProductTests
+    Private Shared Sub Raise(c As Object, name As String, e As EventArgs)
+        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub ClickItem(lv As ListView, i As Integer)
+        Dim r = lv.Items(i).Bounds
+        Raise(lv, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + r.Height \ 2, 0))
+    End Sub
+
+    Private Shared Function Texts(lv As ListView) As String
+        Return String.Join(" ", lv.Items.Cast(Of ListViewItem)().Select(Function(x) x.Text))
+    End Function
+
+    ''' <summary>Puts the current cell of g_1 on (col, row), as a click does.</summary>
+    Private Shared Sub Cell(f As WindowsApplication1.product, col As Integer, row As Integer)
+        f.g_1.CurrentCell = f.g_1(col, row)
+    End Sub
+
+    ''' <summary>Types a value into a g_1 cell and ends the edit.</summary>
+    Private Shared Sub Edit(f As WindowsApplication1.product, col As Integer, row As Integer, v As String)
+        Cell(f, col, row)
+        f.g_1.CurrentCell.Value = v
+        Raise(f.g_1, "OnCellEndEdit", New DataGridViewCellEventArgs(col, row))
+    End Sub
+
+    Private Shared Function G(f As WindowsApplication1.product, col As Integer, row As Integer) As String
+        Return CStr(f.g_1(col, row).Value)
+    End Function
+
+    Private Shared Function Db(sql As String, Optional file As String = "c:\Frims\P_fragrance.mdb") As Object
+        Using cn As New SqliteConnection("Data Source=" & file & ";Journal Mode=WAL")
+            cn.Open()
+            Using cm As New SqliteCommand(sql, cn)
+                If sql.StartsWith("select") Then Return cm.ExecuteScalar()
+                Return cm.ExecuteNonQuery()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>Logs in and opens the seeded product A10001 from the recent list.</summary>
+    Private Shared Function Open() As WindowsApplication1.product
+        Dim f = LogIn()
+        ClickItem(f.L_Product, 0)
+        Return f
+    End Function
+
+    <Fact> Public Sub LogInAndOut()
+        Dim f = LogIn()
+        Check(Part(f, "Left_Main").Visible AndAlso f.Menu_Top.Enabled, "logged in")
+        f.LogOutToolStripMenuItem.PerformClick()
+        Check(Not Part(f, "Left_Main").Visible AndAlso Not f.Menu_Top.Enabled AndAlso f.T_Sabun.Text = "", "logged out")
+    End Sub
+
+    <Fact> Public Sub ListsProducts()
+        Db("update n_master set p_sales=1")
+        Dim f = LogIn()
+        Same("A10001", Texts(f.L_Product), "recent after login")
+        f.B_20new.PerformClick()
+        Same("A10001", Texts(f.L_Product), "newest")
+        f.B_10class.PerformClick()
+        Same("|-,향료", Texts(f.L_Product), "classes")
+        f.B_20class.PerformClick()
+        Same("|검토,향료", Texts(f.L_Product), "pro and class")
+        ClickItem(f.L_Product, 0)
+        Same("A10001", Texts(f.L_Product), "group's products")
+        f.B_10pro_ing.PerformClick()
+        Same("A100012001", Texts(f.L_Product), "on sale")
+        f.B_20.PerformClick()
+        Same("A10001", Texts(f.L_Product), "recent")
+    End Sub
+
+    <Fact> Public Sub SearchesProductsAndVersions()
+        Db("update n_master set m_title2='AB-1'")
+        Dim f = LogIn()
+        f.L_Product.Items.Clear()
+        Type(f.T_findproduct, "샘플" & vbCr)
+        Same("A10001", Texts(f.L_Product), "by name")
+        f.T_findproduct.Text = ""
+        f.T_Find_code1.Text = "1000"
+        f.B_P_search.PerformClick()
+        Same("A10001", Texts(f.L_Product), "by code")
+        f.T_Find_code1.Text = ""
+        f.T_Find_Title.Text = "샘플"
+        f.T_Find_code2.Text = "AB"
+        f.B_P_search.PerformClick()
+        Same("A100012001", Texts(f.L_Product), "versions by title and code")
+        f.T_Find_code2.Text = "XY"
+        f.B_P_search.PerformClick()
+        Same("", Texts(f.L_Product), "both conditions hold")
+    End Sub
+
+    <Fact> Public Sub OpensProductAndVersions()
+        Db("update insa set p20='X1,A10001,'", "c:\Frims\Use.mdb")
+        Db("create table t as select * from n_master; update t set mcode='A100018001',m_eval=3; insert into n_master select * from t;" &
+           "create table u as select * from n_mix; update u set mcode='A10001M18001',t_recipe=replace(t_recipe,'300011','669042'); insert into n_mix select * from u")
+        Dim f = LogIn()
+        ClickItem(f.L_Product, 0)
+        Check(f.Right_Main.Visible, "product shown")
+        Same(1, Part(f, "Left_Main").SelectedIndex, "history tab")
+        Check(f.Text.Contains("A10001-2001"), "title " & f.Text)
+        Same("주정", G(f, 6, 2), "first line name")
+        Same("A100012001", Texts(f.L_mixHistory), "versions")
+        Same("A100018001", Texts(f.L_Mix_Rhistory), "rated versions")
+        Check(CStr(Db("select p20 from insa", "c:\Frims\Use.mdb")).StartsWith("A10001,X1,"), "recent list")
+        ClickItem(f.L_Mix_Rhistory, 0)
+        Check(f.Text.Contains("A10001-8001"), "rated version opened " & f.Text)
+        Same("정제수", G(f, 6, 2), "its recipe")
+        ClickItem(f.L_mixHistory, 0)
+        Same("주정", G(f, 6, 2), "version opened")
+        Same("2001", Db("select sel_now from n_product"), "version kept")
+    End Sub
+
+    ' Also: a new version's n_mix row keeps the mix weight in weight mode (the seeded mix has density
+    ' 0.8, so its volume differs), and the factory grid reads back unchanged after save and reload.
+    <Fact> Public Sub RegistersSavesAndDeletes()
+        Db("update n_mix set m_density=0.8")
+        Dim f = Open()
+        f.Right_Main.SelectedIndex = 1
+        f.T_pname.Text = "새 이름"
+        CType(f.Controls.Find("B_Save_Pspec", True)(0), Button).PerformClick()
+        Same("새 이름", Db("select pname from n_product"), "header saved")
+        f.T_title2.Text = "T2"
+        f.g_Fac.CurrentCell = f.g_Fac(0, 0)
+        f.g_Fac.CurrentCell.Value = "공장"
+        Raise(f.g_Fac, "OnCellEndEdit", New DataGridViewCellEventArgs(0, 0))
+        f.저장ToolStripMenuItem.PerformClick()
+        Same("T2", Db("select m_title2 from n_master"), "version saved")
+        ClickItem(f.L_mixHistory, 0)
+        f.저장ToolStripMenuItem.PerformClick()
+        Check(CStr(Db("select s20 from n_master")).StartsWith("|  공장" & Chr(31)), "factory kept")
+        Check(Runner.Shown.Contains("제품정보 저장 완료"), "save told")
+        Runner.Answers.Enqueue("둘째 배합")
+        f.B_recipeAdd.PerformClick()
+        Same("둘째 배합", Db("select m_title from n_master where mcode='A100018002'"), "version added")
+        Same(100, Db("select m_vol from n_mix where mcode='A10001M18002'"), "new mix weight")
+        Runner.Answers.Enqueue(DialogResult.Yes) : Runner.Answers.Enqueue(DialogResult.Yes)
+        f.B_recipedelete.PerformClick()
+        Same(0, Db("select count(*) from n_mix where mcode like '%8002'"), "version deleted")
+        Same("A100012001", Texts(f.L_mixHistory), "versions left")
+        Runner.Answers.Enqueue("새 제품")
+        f.NewProductToolStripMenuItem.PerformClick()
+        Same("새 제품", Db("select pname from n_product where pcode='A10002'"), "new product")
+        Same(1, Db("select count(*) from n_mix where mcode='A10002M18001'"), "its mix")
+        Runner.Answers.Enqueue(DialogResult.Yes) : Runner.Answers.Enqueue(DialogResult.Yes)
+        f.ToolStrip_delproduct.PerformClick()
+        Same(0, Db("select count(*) from n_master where mcode like 'A10002%'"), "product deleted")
+        Same("A10001", Db("select group_concat(pcode) from n_product"), "other product kept")
+    End Sub
+    ''' <summary>Names of the lines of the shown mix, from grid row 2 on.</summary>
+    Private Shared Function Names(f As WindowsApplication1.product) As String
+        Dim s = ""
+        For r = 2 To 1 + CInt(f.T_wonNo.Text)
+            s &= Trim(G(f, 6, r)) & ","
+        Next
+        Return s
+    End Function
+
+    ' Adding finds a material by the start of its code (Won_search, Search_semi); the context
+    ' menu's insert makes a blank line as the row header's does.
+    <Fact> Public Sub AddsInsertsAndDeletesLines()
+        Dim f = Open()
+        Cell(f, 6, 4)
+        Raise(f.g_1, "OnDoubleClick", EventArgs.Empty)
+        Check(f.Tab_wonadd.Visible, "add panel shown")
+        f.Code_In.Text = "30001"
+        Same(4, f.List_won.Items.Count, "found by code")
+        Type(f.Code_In, vbCr)
+        Same("주정,메모," & Trim(f.List_won.Items(0).SubItems(3).Text) & ",", Names(f), "replaced by the first")
+        Raise(f.g_1, "OnDoubleClick", EventArgs.Empty)
+        f.Code_In.Text = "이소"
+        f.B_SearchWa.PerformClick()
+        ClickItem(f.List_won, 0)
+        Same("주정,메모,이소프로필미리스테이트,", Names(f), "replaced by the clicked")
+        f.Code_in_s.Text = "30001"
+        Same(4, f.List_won_s.Items.Count, "semi found by code")
+        Cell(f, 6, 2)
+        f.B_insertline.PerformClick()
+        Same(",주정,메모,이소프로필미리스테이트,", Names(f), "note line inserted")
+        Raise(f.g_1, "OnRowHeaderMouseDoubleClick", New DataGridViewCellMouseEventArgs(-1, 2, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+        f.Tool_mix_Insert.PerformClick()
+        Cell(f, 5, 1)
+        Raise(f.g_1, "OnClick", EventArgs.Empty)
+        Same("", Trim(G(f, 5, 2) & G(f, 5, 3)), "blank lines")
+        Cell(f, 6, 5)
+        f.B_delWon.PerformClick()
+        Check(Not Names(f).Contains("주정") AndAlso f.T_wonNo.Text = "5", "line deleted")
+        f.B_unDo.PerformClick()
+        Check(Names(f).Contains("주정"), "line restored")
+        Cell(f, 6, 2)
+        f.Tool_Mix_delete.PerformClick()
+        Same(5, f.T_wonNo.Text, "line count")
+    End Sub
+    ' Setting the line count keeps the last line (T_wonNo + Enter); the raw cache view (L_status)
+    ' shows every entry.
+    <Fact> Public Sub ArrangesLines()
+        Dim f = Open()
+        Edit(f, 8, 2, "60")
+        f.B_sort2.PerformClick()
+        Same("메모,정제수,주정,", Names(f), "sorted by quantity")
+        Edit(f, 0, 4, "1")
+        Same("주정,메모,정제수,", Names(f), "moved to the top")
+        f.B_sort_P.PerformClick()
+        Same("메모,정제수,주정,", Names(f), "sorted by W_Add2 and quantity")
+        Edit(f, 6, 3, "메모2")
+        Same("메모,메모2,주정,", Names(f), "note line")
+        Cell(f, 6, 4)
+        Raise(f.g_1, "OnClick", EventArgs.Empty)
+        f.Tool_mix_set100.PerformClick()
+        f.T_wonNo.Text = "4"
+        Type(f.T_wonNo, vbCr)
+        Same("메모,메모2,주정,,", Names(f), "line added")
+        f.저장ToolStripMenuItem.PerformClick()
+        Same("300011", Db("select woncode from n_mix"), "balance line")
+        Raise(f.L_status, "OnClick", EventArgs.Empty)
+        Same(f.T_wonNo.Text, G(f, 0, CInt(f.T_wonNo.Text) + 1), "raw cache view to its last entry")
+    End Sub
+
+    <Fact> Public Sub EditsQuantitiesAndMixes()
+        Db("update n_mix set m_tank=200")
+        Dim f = Open()
+        Edit(f, 8, 2, "70")
+        Same("35|130", G(f, 14, 2) & "|" & G(f, 8, 4), "% and balance line")
+        Edit(f, 15, 2, "5")
+        Same("55", G(f, 8, 2), "quantity from delta")
+        Edit(f, 14, 2, "40")
+        Same("80", G(f, 8, 2), "quantity from %")
+        f.T_mix_rno.Text = "2"
+        Type(f.T_mix_rno, vbCr)
+        Same("80", G(f, 9, 2), "new trial column")
+        f.T_nodigit.Value = 1
+        f.T_Mcomment1.Text = "믹스 설명"
+        Raise(f.CK_view1, "OnClick", EventArgs.Empty)
+        Same(0, Db("select op_1 from insa", "c:\Frims\Use.mdb"), "column option kept")
+        f.배합복사ToolStripMenuItem.PerformClick()
+        f.Menu_recipe.Items.Find("배합비지우기", False)(0).PerformClick()
+        Same("0", G(f, 8, 2), "quantities cleared")
+        f.T_mixno.Text = "2"
+        Type(f.T_mixno, vbCr)
+        f.Tab_selMix.SelectedIndex = 2
+        Raise(f.Tab_selMix, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        f.배합붙이기ToolStripMenuItem.DropDownItems.Find("Paste_all", False)(0).PerformClick()
+        Runner.Answers.Enqueue("둘째")
+        f.Mix이름변경ToolStripMenuItem.PerformClick()
+        Same(" 둘째 ", f.Tab_selMix.TabPages(2).Text, "mix renamed")
+        f.저장ToolStripMenuItem.PerformClick()
+        Same("둘째|3|1", Db("select m_name||'|'||t_wonno||'|'||no_digit from n_mix where mcode='A10001M22001'"), "pasted mix saved")
+        Same("믹스 설명", Db("select m_c1 from n_mix where mcode='A10001M12001'"), "comment saved")
+    End Sub
+End Class
