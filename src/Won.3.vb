@@ -69,7 +69,7 @@ Partial Public Class Won
         '
         coNn.Close()
         '
-        aa = "http://10.1.1.11/asp/frims/frims_won.asp?wcode=" & Won_Code & "&wname=" & Won_Name
+        aa = New Uri(My.Settings.List, "frims_won.asp?wcode=").ToString & Won_Code & "&wname=" & Won_Name
         Web_won.Navigate(aa)
         '
         Text = Won_Code & " : " & Won_Name
@@ -292,7 +292,7 @@ Partial Public Class Won
             sC = "##,##0.00;##,##0.00; "
         End If
         ' The converted cost is cost × rate × shipping factor, e.g. 25 × 1.5 × 1.1 = 41.25.
-        X = (Cu_Cur(Md_Currency) * Cu_Fob(Md_fob))
+        Dim X As Single = Cu_Cur(Md_Currency) * Cu_Fob(Md_fob)
         With G_Price
             For y = 0 To 4
                 .Item(3, y).Value = CoST(y + 1, 1) * X

@@ -42,7 +42,7 @@ Partial Public Class Won
                             If w_vx.Length > -1 Then
                                 W_Code(0, j) = w_vx(0)
                             End If
-                            If w_vx.Length > 0 Then
+                            If w_vx.Length > 1 Then
                                 W_Qu_X(0, 1, j) = w_vx(1)
                             End If
                         End If
@@ -56,7 +56,7 @@ Partial Public Class Won
                 ' Each code is tallied inside En_won: its first use appends ",code", and every
                 ' later use appends "A" to it. For example, three uses of W1 give ",W1AA", so the
                 ' count is one plus the number of trailing A's.
-                For j = 1 To M_wonNo(0)
+                For j = 0 To M_wonNo(0) - 1
                     ' InStr returns 0 when the code is absent. En_won starts with a space, so a
                     ' real match is never at position 1, and "> 1" means the code was already
                     ' tallied.
@@ -425,7 +425,7 @@ lbl_out1:
     Private Sub Tab_detail_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Tab_detail.MouseClick
         sX = Tab_detail.SelectedIndex
         If sX = 4 Then
-            aa = "http://intranet.example/asp/frims/frims_won.asp?wcode=" & Won_Code & "&wname=" & Won_Name
+            aa = New Uri(My.Settings.List, "frims_won.asp?wcode=").ToString & Won_Code & "&wname=" & Won_Name
             Web_won.Navigate(aa)
         End If
     End Sub

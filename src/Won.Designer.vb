@@ -1712,7 +1712,7 @@ Partial Class Won
         Me.Web_won.Name = "Web_won"
         Me.Web_won.Size = New System.Drawing.Size(451, 647)
         Me.Web_won.TabIndex = 1
-        Me.Web_won.Url = New System.Uri("http://10.1.1.11/asp/frims/frims_won.asp?wcode=100101", System.UriKind.Absolute)
+        Me.Web_won.Url = New System.Uri(My.Settings.List, "frims_won.asp?wcode=100101")
         '
         'SaveToolStripMenuItem
         '

@@ -154,7 +154,7 @@ rr:
             Else
                 aa2 = Microsoft.VisualBasic.Right(aa, 5)
                 aa3 = Val(aa2) + 1
-                Won_Code = Microsoft.VisualBasic.Left(aa, 1) & Trim(Str(aa3))
+                Won_Code = Microsoft.VisualBasic.Left(aa, 1) & Format(aa3, "00000")
             End If
 
 
@@ -375,7 +375,7 @@ rr:
         B_Processing.Visible = True
         coNn = New System.Data.OleDb.OleDbConnection(Sql_P)
         coNn.Open()
-        Dim un As String
+        Dim un As String, nP As Integer
         sN = 0
         un = "where t_wonno > 0"
         If R_state1.Checked = True Then un = "where p_sales > 0 "
@@ -416,7 +416,7 @@ rr:
                             If sFindw.Length > 1 Then W_Qu_X(0, 1, j) = sFindw(1)
                         End If
                     Next
-                    For j = 1 To M_wonNo(0)
+                    For j = 0 To M_wonNo(0) - 1
                         If Won_Code = W_Code(0, j) Then
                             sN = sN + 1
                             Dim vol, vol2, vol3, v4 As Single
@@ -434,8 +434,7 @@ rr:
                         End If
                     Next
                 End If
-                ' sN counts matching products, not products scanned.
-                B_Processing.Value = (sN / No_pro) * 100
+                nP = nP + 1 : B_Processing.Value = (nP / No_pro) * 100
 
                 ' Lets the B_stop click run, so ck_stop can be seen on the next line.
                 Application.DoEvents()

@@ -46,7 +46,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://203.0.113.11/asp/Frims/List.asp")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost/asp/Frims/List.asp")>  _
         Public Property List() As Global.System.Uri
             Get
                 Return CType(Me("List"),Global.System.Uri)
