@@ -333,7 +333,7 @@ Partial Class Won
         Me.TableLayout_search1.Margin = New System.Windows.Forms.Padding(0)
         Me.TableLayout_search1.Name = "TableLayout_search1"
         Me.TableLayout_search1.RowCount = 2
-        Me.TableLayout_search1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 106.0!))
+        Me.TableLayout_search1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 126.0!))
         Me.TableLayout_search1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayout_search1.Size = New System.Drawing.Size(521, 723)
         Me.TableLayout_search1.TabIndex = 1
