@@ -333,7 +333,7 @@ Partial Class Won
         Me.TableLayout_search1.Margin = New System.Windows.Forms.Padding(0)
         Me.TableLayout_search1.Name = "TableLayout_search1"
         Me.TableLayout_search1.RowCount = 2
-        Me.TableLayout_search1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 106.0!))
+        Me.TableLayout_search1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 126.0!))
         Me.TableLayout_search1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayout_search1.Size = New System.Drawing.Size(521, 723)
         Me.TableLayout_search1.TabIndex = 1
@@ -1712,7 +1712,7 @@ Partial Class Won
         Me.Web_won.Name = "Web_won"
         Me.Web_won.Size = New System.Drawing.Size(451, 647)
         Me.Web_won.TabIndex = 1
-        Me.Web_won.Url = New System.Uri("http://10.1.1.11/asp/frims/frims_won.asp?wcode=100101", System.UriKind.Absolute)
+        Me.Web_won.Url = New System.Uri(My.Settings.List, "frims_won.asp?wcode=100101")
         '
         'SaveToolStripMenuItem
         '
