@@ -10,7 +10,7 @@ Partial Public Class Print
 
         Dx = mL + 3 * cTc
         Recipe_Title = "제품 개요"
-
+        Print_Obj = 5
         D_isoTitle(1, Recipe_Title, T_2, 1, e)
         nY = sY_Body
         CuX = Dx : CuY = nY

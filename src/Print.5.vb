@@ -4,7 +4,7 @@ Imports Excel = Microsoft.Office.Interop.Excel   ' excel
 Partial Public Class Print
     Inherits System.Windows.Forms.Form
 
-    Public Sub CK_Title(ByRef sX As Short)
+    Public Sub CK_Title(ByVal sX As Short)
         ' Row 201 of each recipe holds its totals, so the merged list must stay within 201 rows.
         ' Each sub-recipe adds its line count plus 3 rows (header, total, blank); two sub-recipes
         ' of 10 lines give 26 rows.
@@ -76,11 +76,11 @@ Partial Public Class Print
                 Next
                 i = i + 1 : w_nameCB(i) = "== 합 계 ==" '2009-12-11 
                 For jJ = 1 To 6 '20100215 
-                    W_Qu_X(sX, jJ, i) = W_Qu_X(n, jJ, 201)
+                    W_Qu_X(sX, jJ, i) = W_Qu_X(nNo, jJ, 201)
                 Next
 
-                Cw_Ratio(sX, i) = Cw_Ratio(n, 201)
-                Cw_Cost(sX, i) = Cw_Cost(n, 201)
+                Cw_Ratio(sX, i) = Cw_Ratio(nNo, 201)
+                Cw_Cost(sX, i) = Cw_Cost(nNo, 201)
                 ary(1, i) = Cw_TotS(201) : ary(2, i) = Cw_Swet(201) : ary(3, i) = Cw_Acid(201)
                 ary(4, i) = Cw_MSNF(201) : ary(5, i) = Cw_mFat(201) : ary(6, i) = Cw_Salt(201)
                 ary(7, i) = Cw_dens(201) : ary(8, i) = Cw_Refl(201)

@@ -46,6 +46,7 @@ Partial Public Class Print
         If Print_Obj > 110 And Print_Obj < 140 Then
             If User_option(7) <> Print_Obj Then User_option(7) = Print_Obj
         End If
+        If CK_inmix.Checked Then sX = 30
         CK_Title(sX)
         Get_Title()
         D_isoTitle(1, Recipe_Title, T_2, 1, e)

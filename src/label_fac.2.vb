@@ -257,7 +257,7 @@ Partial Public Class label_fac
             T_fontsize6.Text = tB("n26")
             If tB("n27") = 1 Then ck_bold1.Checked = True Else ck_bold1.Checked = False
             If tB("n28") = 1 Then Ck_bold2.Checked = True Else Ck_bold2.Checked = False
-            If tB("n29") = 1 Then Ck_bold2.Checked = True Else Ck_bold2.Checked = False
+            If tB("n29") = 1 Then Ck_bold3.Checked = True Else Ck_bold3.Checked = False
             T_fontname1.Text = tB("c10") : T_fontname2.Text = tB("c11")
             T_fontname3.Text = tB("c12") : T_fontname4.Text = tB("c13")
             T_fontname5.Text = tB("c14") : T_fontname6.Text = tB("c15")

@@ -588,10 +588,10 @@ L0:
 
         ' HasMorePages is never set, so each job prints one sheet of at most 14 positions.
         For i_j = 1 To 14
-            main.iX = Len(Sname(i_j)) + Len(Scode(i_j)) + Len(Storage(i_j))
+            If i_j >= Lstart Then main.iX = Len(Sname(i_j - Lstart + 1)) + Len(Scode(i_j - Lstart + 1)) + Len(Storage(i_j - Lstart + 1))
 
-            ' A position is skipped when it lies outside Lstart..Llast, or when entry i_j holds
-            ' fewer than 2 characters across name, code and storage together.
+            ' A position is skipped when it lies outside Lstart..Llast, or when the entry it prints
+            ' holds fewer than 2 characters across name, code and storage together.
             If i_j < Lstart Or i_j > Llast Or main.iX < 2 Then
             Else
                 If OP_mini = 0 Then
