@@ -157,6 +157,7 @@ Partial Public Class Print
         result = PrintDialog1.ShowDialog()
         ' The document is printed only when the dialog returns OK. Cancel prints nothing.
         If (result = Windows.Forms.DialogResult.OK) Then
+           docToPrint.PrintController = New Printing.StandardPrintController ' a preview leaves its own controller here
            docToPrint.Print()
         End If
         Cursor = Cursors.Default

@@ -10,6 +10,7 @@ Partial Public Class label_fac
         PrintDialog1.Document = docToPrint
         Dim result As DialogResult = PrintDialog1.ShowDialog
         If result = DialogResult.OK Then
+            docToPrint.PrintController = New Printing.StandardPrintController ' a preview leaves its own controller here
             docToPrint.Print()
             ' The batch is logged only after Print() returns.
             coNn = New OleDb.OleDbConnection(Sql_L1) : coNn.Open()

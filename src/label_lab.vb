@@ -563,6 +563,7 @@ L0:
         PrintDialog1.Document = docToPrint
         result = PrintDialog1.ShowDialog
         If (result = DialogResult.OK) Then
+            docToPrint.PrintController = New Printing.StandardPrintController ' a preview leaves its own controller here
             docToPrint.Print()
         End If
     End Sub
