@@ -80,7 +80,7 @@ Partial Public Class Print
         nY = nY + y_Spc
 
         X_no = 4
-        Y_no = 10
+        Y_no = 11
         Xn(2) = 30
         Xn(3) = 80
         Xn(4) = 60
@@ -99,16 +99,16 @@ Partial Public Class Print
         S_no = 1
         D_Txt(1, e)
 
-        ' Y_no becomes the highest index from 11 to 20 whose joined text is longer than 4
-        ' characters; if none qualify it stays 10, so at least rows 1 to 10 print.
+        ' Y_no becomes one more than the highest index from 11 to 20 whose joined text is longer
+        ' than 4 characters; if none qualify it stays 11, so at least rows 1 to 10 print.
         For i = 11 To 20
             If Len(pWwT(i) + pWwR(i) + pWwM(i)) > 4 Then
-                Y_no = i
+                Y_no = i + 1
             End If
         Next
 
         ' Row i goes to S_no i + 1 because S_no 1 holds the column headings.
-        For i = 1 To Y_no
+        For i = 1 To Y_no - 1
             Ts(1, i + 1) = pWwT(i) : Ts(2, i + 1) = pWwR(i) : Ts(3, i + 1) = pWwM(i)
             S_no = i + 1
             D_Txt(1, e)
@@ -117,8 +117,8 @@ Partial Public Class Print
         nY = smY
         D_Box(e, 1, 1, 1)
 
-        ' The heading plus Y_no rows take Y_no + 1 lines, and one more line leaves a gap.
-        nY = nY + (Y_no + 2) * y_Spc
+        ' The heading plus Y_no - 1 rows take Y_no lines, and one more line leaves a gap.
+        nY = nY + (Y_no + 1) * y_Spc
         CuX = Dx
         CuY = nY
         TxT = "3. 검사 기록 : 제품 검사일지"
