@@ -1,6 +1,5 @@
 ' The print form's sheets and the factory and lab labels, reached from the main window.
 Imports System.Drawing.Printing
-Imports System.IO
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 Imports M = WindowsApplication1.main
@@ -95,15 +94,22 @@ Public Class PrintTests
         Same("주정", M.w_nameCB(1), "first row")
         Check(Ink(page(0), New Rectangle(60, 280, 700, 100)) > 100, "rows drawn")
         Click(p, "B_PreView")
-        Dim dir = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        Dim before = If(Directory.Exists(dir), Directory.GetFiles(dir).Length, 0)
+        Dim before = LastJob()
         Click(p, "B_print")
         For i = 1 To 100
-            If Directory.Exists(dir) AndAlso Directory.GetFiles(dir).Length > before Then Exit For
+            If LastJob() > before Then Exit For
             Threading.Thread.Sleep(100)
         Next
-        Check(Directory.GetFiles(dir).Length > before, "a PDF in " & dir & " after a preview")
+        Check(LastJob() > before, "a job done by the PDF printer after a preview")
     End Sub
+
+    ''' <summary>The number of the last job the PDF printer has done (cups-pdf wrote its PDF).</summary>
+    Private Function LastJob() As Integer
+        Dim lp = Process.Start(New ProcessStartInfo("lpstat", "-W completed -o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim jobs = Text.RegularExpressions.Regex.Matches(lp.StandardOutput.ReadToEnd(), "PDF-(\d+)")
+        lp.WaitForExit()
+        Return jobs.Cast(Of Text.RegularExpressions.Match)().Select(Function(j) CInt(j.Groups(1).Value)).DefaultIfEmpty(0).Max()
+    End Function
 
     <Fact> Public Sub ProductSheetsPreview()
         Dim p = OpenPrint()
