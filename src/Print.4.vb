@@ -80,7 +80,7 @@ Partial Public Class Print
         nY = nY + y_Spc
 
         X_no = 4
-        Y_no = 10
+        Y_no = 11
         Xn(2) = 30
         Xn(3) = 80
         Xn(4) = 60
@@ -99,11 +99,11 @@ Partial Public Class Print
         S_no = 1
         D_Txt(1, e)
 
-        ' Y_no becomes the highest index from 11 to 20 whose joined text is longer than 4
-        ' characters; if none qualify it stays 10, so at least rows 1 to 9 print.
+        ' Y_no becomes one more than the highest index from 11 to 20 whose joined text is longer
+        ' than 4 characters; if none qualify it stays 11, so at least rows 1 to 10 print.
         For i = 11 To 20
-            If Len(pWwT(i) + pWwT(i) + pWwM(i)) > 4 Then
-                Y_no = i
+            If Len(pWwT(i) + pWwR(i) + pWwM(i)) > 4 Then
+                Y_no = i + 1
             End If
         Next
 
@@ -228,12 +228,12 @@ Partial Public Class Print
 
         ' Y_no is not reset first, so if no row qualifies it keeps its earlier value.
         For i = 1 To 20
-            jH = Len(pWwT(i) + pWwT(i) + pWwM(i)) > 4
+            jH = Len(pWwT(i) + pWwR(i) + pWwM(i)) > 4
             If jH = True Then Y_no = i
 
         Next
 
-        For i = 1 To Y_no - 1
+        For i = 1 To Y_no
             ' No heading row here, so row i prints at S_no i starting on the current nY.
             Ts(1, i) = pWwT(i) : Ts(2, i) = pWwR(i) : Ts(3, i) = pWwM(i)
             S_no = i
