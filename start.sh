@@ -9,7 +9,8 @@ for f in src/db/*; do
   case $f in
     *.sql) d='c:\Frims\'$n.mdb; [ $n = sample ] && d='\\fileserver.example\db_intra\sample.mdb'
            [ -e "run/$d" ] || sqlite3 "run/$d" < "$f" || exit 1 ;;
-    *) [ -e "run/c:\\Frims\\$n" ] || cp "$f" "run/c:\\Frims\\$n" ;;
+    *) d='c:\Frims\'$n; [ $n = Frims.txt ] && d='c:\frims\Frims.txt'
+       [ -e "run/$d" ] || cp "$f" "run/$d" ;;
   esac
 done
 # Mono takes its culture from LC_ALL, else LANG; ko-KR writes dates as yyyy-MM-dd.

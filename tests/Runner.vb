@@ -62,7 +62,7 @@ Public Module Runner
         For Each f In Directory.GetFiles(Path.Combine(Root, "src", "db"))
             Dim leaf = Path.GetFileNameWithoutExtension(f)
             If Path.GetExtension(f) <> ".sql" Then
-                File.Copy(f, Path.Combine(RunDir, "c:\Frims\" & Path.GetFileName(f)))
+                File.Copy(f, Path.Combine(RunDir, If(leaf = "Frims", "c:\frims\", "c:\Frims\") & Path.GetFileName(f)))
                 Continue For
             End If
             Dim target = If(leaf = "sample", "\\fileserver.example\db_intra\sample.mdb", "c:\Frims\" & leaf & ".mdb")
