@@ -209,7 +209,8 @@ Partial Public Class dbTrans
 
         Loop
         If Len(px) = 6 Then
-            coMm = New OleDbCommand("update n_product set no_test = " & CStr(WNo) & " where pcode=?", coNn)
+            coMm = New OleDbCommand("update n_product set no_test = ? where pcode=?", coNn)
+            coMm.Parameters.AddWithValue("@no_test", WNo)
             coMm.Parameters.AddWithValue("@pcode", px)
             i = coMm.ExecuteNonQuery
         End If
