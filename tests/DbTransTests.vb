@@ -2,7 +2,6 @@
 ' the order its code implies, converted rows checked. The tool's tables do not exist yet on an old
 ' database, so each test drops the ones the schema files make (after the login, which reads them)
 ' before the CREATE buttons run.
-Imports Mono.Data.Sqlite
 
 Public Class DbTransTests
     <Fact> Public Sub RawMaterials()
@@ -75,11 +74,4 @@ Public Class DbTransTests
         Next
     End Sub
 
-    ''' <summary>Runs SQL on a database of the run folder and gives the first value it returns.</summary>
-    Private Function Db(ByVal leaf As String, ByVal sql As String) As Object
-        Using cn As New SqliteConnection("Data Source=c:\Frims\" & leaf & ".mdb;Journal Mode=WAL")
-            cn.Open()
-            Return New SqliteCommand(sql, cn).ExecuteScalar()
-        End Using
-    End Function
 End Class

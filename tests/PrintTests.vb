@@ -1,7 +1,6 @@
 ' The print form's sheets and the factory and lab labels, reached from the main window.
 Imports System.Drawing.Printing
 Imports System.Reflection
-Imports Mono.Data.Sqlite
 Imports M = WindowsApplication1.main
 
 Public Class PrintTests
@@ -63,16 +62,7 @@ Public Class PrintTests
         Next
     End Function
 
-    Private Function Sql(ByVal db As String, ByVal q As String) As Object
-        Using cn As New SqliteConnection("Data Source=" & db & ";Journal Mode=WAL")
-            cn.Open()
-            Using c As New SqliteCommand(q, cn)
-                Return c.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    Private Const Lab = "c:\Frims\SPCLABEL.mdb"
+    Private Const Lab = "SPCLABEL"
 
     <Fact> Public Sub PickRecipeAndTestQuantity()
         Dim p = OpenPrint()
@@ -161,8 +151,8 @@ Public Class PrintTests
         CType(Part(p, "T_Fontsize"), TextBox).Text = "12"
         CType(Part(p, "T_linespace"), TextBox).Text = "1.8"
         Click(p, "B_save")
-        Same(12, Sql("c:\Frims\Use.mdb", "select op_15 from insa where sabun='admin'"), "font size")
-        Same(1.8, Sql("c:\Frims\Use.mdb", "select op_14 from insa where sabun='admin'"), "line spacing")
+        Same(12, Db("Use", "select op_15 from insa where sabun='admin'"), "font size")
+        Same(1.8, Db("Use", "select op_14 from insa where sabun='admin'"), "line spacing")
     End Sub
 
     Private Function OpenFac() As WindowsApplication1.label_fac
@@ -176,7 +166,7 @@ Public Class PrintTests
     End Function
 
     <Fact> Public Sub FactoryLabelLoadsSettingsAndProduct()
-        Sql(Lab, "update setv set n10=7,n28=0,n29=1")
+        Db(Lab, "update setv set n10=7,n28=0,n29=1")
         Dim l = OpenFac()
         Same("7", CType(Part(l, "T_top0"), TextBox).Text, "setting")
         Check(Not CType(Part(l, "Ck_bold2"), CheckBox).Checked AndAlso CType(Part(l, "Ck_bold3"), CheckBox).Checked, "bold 2 and 3 from n28 and n29")
@@ -190,10 +180,10 @@ Public Class PrintTests
         CType(Part(l, "T_name0"), TextBox).Text = "바닐라"
         Runner.Answers.Enqueue("873")
         Click(l, "B_save_p")
-        Same("바닐라", Sql(Lab, "select kname from code where id=1"), "product saved")
+        Same("바닐라", Db(Lab, "select kname from code where id=1"), "product saved")
         Runner.Answers.Enqueue("873")
         Click(l, "B_RegistPro")
-        Same(2, Sql(Lab, "select count(*) from code"), "alias registered")
+        Same(2, Db(Lab, "select count(*) from code"), "alias registered")
     End Sub
 
     <Fact> Public Sub FactoryLabelPrintsItsPagesAndLogsTheLot()
@@ -204,7 +194,7 @@ Public Class PrintTests
         Same(5, page.Length, "pages")
         Check(Ink(page(4), New Rectangle(0, 0, 827, 400)) > 50, "label drawn")
         Click(l, "B_print")
-        Check(CStr(Sql(Lab, "select history from code where id=1")).StartsWith(" ■ "), "lot logged")
+        Check(CStr(Db(Lab, "select history from code where id=1")).StartsWith(" ■ "), "lot logged")
     End Sub
 
     <Fact> Public Sub LabLabelPrintsFromTheStartPosition()

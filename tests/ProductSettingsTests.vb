@@ -2,17 +2,8 @@
 ' label and nutrition, Excel exports and the other forms, on the seeded product A10001-2001
 ' (mix 1: 300011 주정 50, note line, 669042 정제수 50; tank 100; all costs 3000).
 Imports System.Reflection
-Imports Mono.Data.Sqlite
 
 Public Class ProductSettingsTests
-    Private Shared Sub Sql(db As String, text As String)
-        Using cn As New SqliteConnection("Data Source=c:\Frims\" & db & ".mdb")
-            cn.Open()
-            Using cm As New SqliteCommand(text, cn)
-                cm.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
 
     ''' <summary>Raises a control's protected On... method, as the user's click or edit does.</summary>
     Private Shared Sub Raise(c As Object, name As String, e As EventArgs)
@@ -45,9 +36,9 @@ Public Class ProductSettingsTests
 
     ''' <summary>Product B10001-2001 "중간": a copy of A10001-2001 to use as an intermediate.</summary>
     Private Shared Sub AddIntermediate()
-        Sql("P_fragrance", "insert into n_product select 'B10001','중간 향료',price,class,pro,no_reg,no_test,p_by,p_date,sel_now,0,0,0,0,0,0 from n_product")
-        Sql("P_fragrance", "insert into n_master select 'B100012001','중간 향료',p_name2,p_class,p_price,p_price2,p_erp,rby,eby,rdate,edate,'중간',m_title2,m_imitation,m_concept,m_flavor,m_eval,m_no,s_no,md_dollar,md_cost,md_vol,p_sales,p_sales2,p_yield,p_weight,p_water,p_uppct,p_wonryo,p_jeryo,p_hajo,no_box,ca_stroke,ca_line,ca_hr,ca_day,t_wonno,t_recipe,s_recipe,s0,s1,s2,s3,s4,s5,s6,s7,s8,s9,s10,s11,s12,s13,s14,s15,s16,s17,s18,s19,s20 from n_master")
-        Sql("P_fragrance", "insert into n_mix select 'B10001M12001',m_name,woncode,m_vol,m_density,m_or,md_tyield,m_loss,m_water,m_tyield,md_calc,md_density,md_add,m_tank,no_digit,no_mix,t_wonno,t_recipe,m_c1,m_c2 from n_mix")
+        Db("P_fragrance", "insert into n_product select 'B10001','중간 향료',price,class,pro,no_reg,no_test,p_by,p_date,sel_now,0,0,0,0,0,0 from n_product")
+        Db("P_fragrance", "insert into n_master select 'B100012001','중간 향료',p_name2,p_class,p_price,p_price2,p_erp,rby,eby,rdate,edate,'중간',m_title2,m_imitation,m_concept,m_flavor,m_eval,m_no,s_no,md_dollar,md_cost,md_vol,p_sales,p_sales2,p_yield,p_weight,p_water,p_uppct,p_wonryo,p_jeryo,p_hajo,no_box,ca_stroke,ca_line,ca_hr,ca_day,t_wonno,t_recipe,s_recipe,s0,s1,s2,s3,s4,s5,s6,s7,s8,s9,s10,s11,s12,s13,s14,s15,s16,s17,s18,s19,s20 from n_master")
+        Db("P_fragrance", "insert into n_mix select 'B10001M12001',m_name,woncode,m_vol,m_density,m_or,md_tyield,m_loss,m_water,m_tyield,md_calc,md_density,md_add,m_tank,no_digit,no_mix,t_wonno,t_recipe,m_c1,m_c2 from n_mix")
     End Sub
 
     Private Shared Function Num(v As Object) As Double
@@ -55,7 +46,7 @@ Public Class ProductSettingsTests
     End Function
 
     <Fact> Public Sub CostBasisNameAndDollar()
-        Sql("wfragrance", "update n_won_gen set w_cost2=5000 where wcode='300011'")
+        Db("wfragrance", "update n_won_gen set w_cost2=5000 where wcode='300011'")
         Dim f = Open()
         Same(1500, Num(f.G_More(2, 0).Value), "kg cost, purchase price")
         f.Ms_wcost2.PerformClick()
@@ -143,7 +134,7 @@ Public Class ProductSettingsTests
 
     <Fact> Public Sub IntermediateCostAndLabel()
         AddIntermediate()
-        Sql("P_fragrance", "update n_mix set t_recipe=replace(t_recipe,'|300011'||char(31)||'-','|B10001'||char(31)||'#2001') where mcode='A10001M12001'")
+        Db("P_fragrance", "update n_mix set t_recipe=replace(t_recipe,'|300011'||char(31)||'-','|B10001'||char(31)||'#2001') where mcode='A10001M12001'")
         Dim f = Open()
         Same(1500, Num(f.g_1(3, 2).Value), "intermediate unit cost from its own recipe")
         Same(750, Num(f.G_More(2, 0).Value), "kg cost")
@@ -154,7 +145,7 @@ Public Class ProductSettingsTests
     End Sub
 
     <Fact> Public Sub ProductInfoCopyPaste()
-        Sql("P_fragrance", "update n_master set s1='액상',s19='|  pH',s20='|  1공장'||char(31)||'A'||char(31)||'100'||char(31)||'-'")
+        Db("P_fragrance", "update n_master set s1='액상',s19='|  pH',s20='|  1공장'||char(31)||'A'||char(31)||'100'||char(31)||'-'")
         Dim f = Open()
         Tab(f, 2)
         Same("액상", f.G_pInfo(1, 0).Value, "product type")
@@ -182,11 +173,13 @@ Public Class ProductSettingsTests
     <Fact> Public Sub NutritionSums()
         Dim cols = "wcode,wname,water,calorie,cabo,protein,fat,ash,satfat,transfat,chol,dietary,sugar"
         Dim vals = "'300011','주정',0,700,0,0,0,0,0,0,0,0,0"
+        Dim v As New List(Of Object)
         For k = 1 To 13
             cols &= ",mine_" & k & ",vita_" & k
-            vals &= "," & 2 * k & "," & 2 * (100 + k)
+            vals &= ",@p" & v.Count & ",@p" & v.Count + 1
+            v.AddRange(New Object() {2 * k, 2 * (100 + k)})
         Next
-        Sql("wfragrance", "insert into n_nutrition(" & cols & ") values(" & vals & ")")
+        Db("wfragrance", "insert into n_nutrition(" & cols & ") values(" & vals & ")", v.ToArray())
         Dim f = Open()
         Tab(f, 4)
         Same(350, Num(f.G_Nutri(2, 0).Value), "kcal per 100 g")

@@ -1,7 +1,6 @@
 ' Jobs P1-P6 of the main window: log in/out, product lists and searches, opening a product and
 ' its versions, new product/version, save and delete, and editing a mix in g_1.
 Imports System.Reflection
-Imports Mono.Data.Sqlite
 
 Public Class ProductTests
     Private Shared Sub Raise(c As Object, name As String, e As EventArgs)
@@ -34,16 +33,6 @@ Public Class ProductTests
         Return CStr(f.g_1(col, row).Value)
     End Function
 
-    Private Shared Function Db(sql As String, Optional file As String = "c:\Frims\P_fragrance.mdb") As Object
-        Using cn As New SqliteConnection("Data Source=" & file & ";Journal Mode=WAL")
-            cn.Open()
-            Using cm As New SqliteCommand(sql, cn)
-                If sql.StartsWith("select") Then Return cm.ExecuteScalar()
-                Return cm.ExecuteNonQuery()
-            End Using
-        End Using
-    End Function
-
     ''' <summary>Logs in and opens the seeded product A10001 from the recent list.</summary>
     Private Shared Function Open() As WindowsApplication1.product
         Dim f = LogIn()
@@ -59,7 +48,7 @@ Public Class ProductTests
     End Sub
 
     <Fact> Public Sub ListsProducts()
-        Db("update n_master set p_sales=1")
+        Db("P_fragrance", "update n_master set p_sales=1")
         Dim f = LogIn()
         Same("A10001", Texts(f.L_Product), "recent after login")
         f.B_20new.PerformClick()
@@ -77,7 +66,7 @@ Public Class ProductTests
     End Sub
 
     <Fact> Public Sub SearchesProductsAndVersions()
-        Db("update n_master set m_title2='AB-1'")
+        Db("P_fragrance", "update n_master set m_title2='AB-1'")
         Dim f = LogIn()
         f.L_Product.Items.Clear()
         Type(f.T_findproduct, "샘플" & vbCr)
@@ -97,8 +86,8 @@ Public Class ProductTests
     End Sub
 
     <Fact> Public Sub OpensProductAndVersions()
-        Db("update insa set p20='X1,A10001,'", "c:\Frims\Use.mdb")
-        Db("create table t as select * from n_master; update t set mcode='A100018001',m_eval=3; insert into n_master select * from t;" &
+        Db("Use", "update insa set p20='X1,A10001,'")
+        Db("P_fragrance", "create table t as select * from n_master; update t set mcode='A100018001',m_eval=3; insert into n_master select * from t;" &
            "create table u as select * from n_mix; update u set mcode='A10001M18001',t_recipe=replace(t_recipe,'300011','669042'); insert into n_mix select * from u")
         Dim f = LogIn()
         ClickItem(f.L_Product, 0)
@@ -108,50 +97,50 @@ Public Class ProductTests
         Same("주정", G(f, 6, 2), "first line name")
         Same("A100012001", Texts(f.L_mixHistory), "versions")
         Same("A100018001", Texts(f.L_Mix_Rhistory), "rated versions")
-        Check(CStr(Db("select p20 from insa", "c:\Frims\Use.mdb")).StartsWith("A10001,X1,"), "recent list")
+        Check(CStr(Db("Use", "select p20 from insa")).StartsWith("A10001,X1,"), "recent list")
         ClickItem(f.L_Mix_Rhistory, 0)
         Check(f.Text.Contains("A10001-8001"), "rated version opened " & f.Text)
         Same("정제수", G(f, 6, 2), "its recipe")
         ClickItem(f.L_mixHistory, 0)
         Same("주정", G(f, 6, 2), "version opened")
-        Same("2001", Db("select sel_now from n_product"), "version kept")
+        Same("2001", Db("P_fragrance", "select sel_now from n_product"), "version kept")
     End Sub
 
     ' Also: a new version's n_mix row keeps the mix weight in weight mode (the seeded mix has density
     ' 0.8, so its volume differs), and the factory grid reads back unchanged after save and reload.
     <Fact> Public Sub RegistersSavesAndDeletes()
-        Db("update n_mix set m_density=0.8")
+        Db("P_fragrance", "update n_mix set m_density=0.8")
         Dim f = Open()
         f.Right_Main.SelectedIndex = 1
         f.T_pname.Text = "새 이름"
         CType(f.Controls.Find("B_Save_Pspec", True)(0), Button).PerformClick()
-        Same("새 이름", Db("select pname from n_product"), "header saved")
+        Same("새 이름", Db("P_fragrance", "select pname from n_product"), "header saved")
         f.T_title2.Text = "T2"
         f.g_Fac.CurrentCell = f.g_Fac(0, 0)
         f.g_Fac.CurrentCell.Value = "공장"
         Raise(f.g_Fac, "OnCellEndEdit", New DataGridViewCellEventArgs(0, 0))
         f.저장ToolStripMenuItem.PerformClick()
-        Same("T2", Db("select m_title2 from n_master"), "version saved")
+        Same("T2", Db("P_fragrance", "select m_title2 from n_master"), "version saved")
         ClickItem(f.L_mixHistory, 0)
         f.저장ToolStripMenuItem.PerformClick()
-        Check(CStr(Db("select s20 from n_master")).StartsWith("|  공장" & Chr(31)), "factory kept")
+        Check(CStr(Db("P_fragrance", "select s20 from n_master")).StartsWith("|  공장" & Chr(31)), "factory kept")
         Check(Runner.Shown.Contains("제품정보 저장 완료"), "save told")
         Runner.Answers.Enqueue("둘째 배합")
         f.B_recipeAdd.PerformClick()
-        Same("둘째 배합", Db("select m_title from n_master where mcode='A100018002'"), "version added")
-        Same(100, Db("select m_vol from n_mix where mcode='A10001M18002'"), "new mix weight")
+        Same("둘째 배합", Db("P_fragrance", "select m_title from n_master where mcode='A100018002'"), "version added")
+        Same(100, Db("P_fragrance", "select m_vol from n_mix where mcode='A10001M18002'"), "new mix weight")
         Runner.Answers.Enqueue(DialogResult.Yes) : Runner.Answers.Enqueue(DialogResult.Yes)
         f.B_recipedelete.PerformClick()
-        Same(0, Db("select count(*) from n_mix where mcode like '%8002'"), "version deleted")
+        Same(0, Db("P_fragrance", "select count(*) from n_mix where mcode like '%8002'"), "version deleted")
         Same("A100012001", Texts(f.L_mixHistory), "versions left")
         Runner.Answers.Enqueue("새 제품")
         f.NewProductToolStripMenuItem.PerformClick()
-        Same("새 제품", Db("select pname from n_product where pcode='A10002'"), "new product")
-        Same(1, Db("select count(*) from n_mix where mcode='A10002M18001'"), "its mix")
+        Same("새 제품", Db("P_fragrance", "select pname from n_product where pcode='A10002'"), "new product")
+        Same(1, Db("P_fragrance", "select count(*) from n_mix where mcode='A10002M18001'"), "its mix")
         Runner.Answers.Enqueue(DialogResult.Yes) : Runner.Answers.Enqueue(DialogResult.Yes)
         f.ToolStrip_delproduct.PerformClick()
-        Same(0, Db("select count(*) from n_master where mcode like 'A10002%'"), "product deleted")
-        Same("A10001", Db("select group_concat(pcode) from n_product"), "other product kept")
+        Same(0, Db("P_fragrance", "select count(*) from n_master where mcode like 'A10002%'"), "product deleted")
+        Same("A10001", Db("P_fragrance", "select group_concat(pcode) from n_product"), "other product kept")
     End Sub
     ''' <summary>Names of the lines of the shown mix, from grid row 2 on.</summary>
     Private Shared Function Names(f As WindowsApplication1.product) As String
@@ -217,13 +206,13 @@ Public Class ProductTests
         Type(f.T_wonNo, vbCr)
         Same("메모,메모2,주정,,", Names(f), "line added")
         f.저장ToolStripMenuItem.PerformClick()
-        Same("300011", Db("select woncode from n_mix"), "balance line")
+        Same("300011", Db("P_fragrance", "select woncode from n_mix"), "balance line")
         Raise(f.L_status, "OnClick", EventArgs.Empty)
         Same(f.T_wonNo.Text, G(f, 0, CInt(f.T_wonNo.Text) + 1), "raw cache view to its last entry")
     End Sub
 
     <Fact> Public Sub EditsQuantitiesAndMixes()
-        Db("update n_mix set m_tank=200")
+        Db("P_fragrance", "update n_mix set m_tank=200")
         Dim f = Open()
         Edit(f, 8, 2, "70")
         Same("35|130", G(f, 14, 2) & "|" & G(f, 8, 4), "% and balance line")
@@ -237,7 +226,7 @@ Public Class ProductTests
         f.T_nodigit.Value = 1
         f.T_Mcomment1.Text = "믹스 설명"
         Raise(f.CK_view1, "OnClick", EventArgs.Empty)
-        Same(0, Db("select op_1 from insa", "c:\Frims\Use.mdb"), "column option kept")
+        Same(0, Db("Use", "select op_1 from insa"), "column option kept")
         f.배합복사ToolStripMenuItem.PerformClick()
         f.Menu_recipe.Items.Find("배합비지우기", False)(0).PerformClick()
         Same("0", G(f, 8, 2), "quantities cleared")
@@ -250,7 +239,7 @@ Public Class ProductTests
         f.Mix이름변경ToolStripMenuItem.PerformClick()
         Same(" 둘째 ", f.Tab_selMix.TabPages(2).Text, "mix renamed")
         f.저장ToolStripMenuItem.PerformClick()
-        Same("둘째|3|1", Db("select m_name||'|'||t_wonno||'|'||no_digit from n_mix where mcode='A10001M22001'"), "pasted mix saved")
-        Same("믹스 설명", Db("select m_c1 from n_mix where mcode='A10001M12001'"), "comment saved")
+        Same("둘째|3|1", Db("P_fragrance", "select m_name||'|'||t_wonno||'|'||no_digit from n_mix where mcode='A10001M22001'"), "pasted mix saved")
+        Same("믹스 설명", Db("P_fragrance", "select m_c1 from n_mix where mcode='A10001M12001'"), "comment saved")
     End Sub
 End Class

@@ -1,6 +1,7 @@
 ' Steps a user takes, done through the program's own forms as the program reaches them
 ' (its default instances, My.Forms).
 Imports System.Reflection
+Imports Mono.Data.Sqlite
 
 Friend Module Steps
     Public Function Forms() As WindowsApplication1.My.MyProject.MyForms
@@ -31,6 +32,19 @@ Friend Module Steps
     ''' <summary>A control the form keeps Private, by name.</summary>
     Public Function Part(ByVal form As Object, ByVal name As String) As Object
         Return form.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form, Nothing)
+    End Function
+
+    ''' <summary>Runs SQL on c:\Frims\leaf.mdb of the run folder, values bound to @p0, @p1, ..., and gives
+    ''' the first value it returns. WAL, as the Jet stand-in opens the files: else opening waits on the
+    ''' program's open readers.</summary>
+    Public Function Db(ByVal leaf As String, ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Using cn As New SqliteConnection("Data Source=c:\Frims\" & leaf & ".mdb;Journal Mode=WAL"), cm As New SqliteCommand(sql, cn)
+            cn.Open()
+            For i = 0 To values.Length - 1
+                cm.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return cm.ExecuteScalar()
+        End Using
     End Function
 
     Public Sub Check(ByVal ok As Boolean, ByVal what As String)

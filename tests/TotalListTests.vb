@@ -3,7 +3,6 @@
 ' Mix 1: weight 600, loss 20 (yield 80), 100001 60, 100002 30, B10000#2001 10.
 ' Mix 2: weight 300, 100002 50, 100003 50. Semi-product 200001: weight 100. Shares 60/30/10.
 ' B10000#2001: loss 50 (yield 50), 100001 40 (density 1.2, refraction 1.5), 100004 60 (0.9, 1.3).
-Imports Mono.Data.Sqlite
 
 Public Class TotalListTests
     ' md 1, per 100 of finished product: 100001 = 60*.6/.8 + 60*.1/.8*.4/.5 = 45 + 6.
@@ -57,17 +56,6 @@ Public Class TotalListTests
         Dim b = f.L_Product.Items(0).Bounds
         GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.L_Product, {New MouseEventArgs(MouseButtons.Left, 1, b.X + 2, b.Y + 2, 0)})
         Return f
-    End Function
-
-    ' WAL, as the Jet stand-in opens the files: else opening waits on the program's open readers.
-    Private Function Db(leaf As String, sql As String, ParamArray v() As Object) As Object
-        Using cn As New SqliteConnection("Data Source=c:\Frims\" & leaf & ".mdb;Journal Mode=WAL"), cm As New SqliteCommand(sql, cn)
-            cn.Open()
-            For i = 0 To v.Length - 1
-                cm.Parameters.AddWithValue("@p" & i, v(i))
-            Next
-            Return cm.ExecuteScalar()
-        End Using
     End Function
 
     Private Sub SameList(expected As String, n As Integer, code As Func(Of Integer, Object), qty As Func(Of Integer, Object))

@@ -1,6 +1,5 @@
 ' Users (User, 사용자관리) and the second product browser (Product2, 제품2), opened from the main window's menu.
 Imports System.Reflection
-Imports Mono.Data.Sqlite
 
 Public Class UserTests
     Private Function Menu(ByVal text As String) As Form
@@ -18,13 +17,6 @@ Public Class UserTests
         Application.DoEvents()
     End Sub
 
-    Private Function Sql(ByVal db As String, ByVal text As String) As Object
-        Using cn As New SqliteConnection("Data Source=c:\Frims\" & db & ".mdb;Journal Mode=WAL")
-            cn.Open()
-            Return New SqliteCommand(text, cn).ExecuteScalar()
-        End Using
-    End Function
-
     ' U1: list, add, show (serial 2: serials under 10 are selectable), save and delete a user;
     ' the message gives the password the new user is stored with.
     <Fact> Public Sub UserJob()
@@ -34,21 +26,21 @@ Public Class UserTests
         Runner.Answers.Enqueue("kim01")
         Part(f, "B_Reg_User").PerformClick()
         Application.DoEvents()
-        Check(Runner.Shown.Last().Contains(Sql("Use", "select pass from insa where sabun='kim01'")), "password told: " & Runner.Shown.Last())
+        Check(Runner.Shown.Last().Contains(Db("Use", "select pass from insa where sabun='kim01'")), "password told: " & Runner.Shown.Last())
         Click(list, list.Items(1))
         Same("kim01", Part(f, "T_uid").Text, "user shown")
         Part(f, "T_uname").Text = "김철수"
         Part(f, "B_SaveUser").PerformClick()
-        Same("김철수", Sql("Use", "select name from insa where serial=2"), "name saved")
+        Same("김철수", Db("Use", "select name from insa where serial=2"), "name saved")
         Runner.Answers.Enqueue(DialogResult.Yes)
         Part(f, "B_deleteuser").PerformClick()
-        Same(0L, Sql("Use", "select count(*) from insa where serial=2"), "user deleted")
+        Same(0L, Db("Use", "select count(*) from insa where serial=2"), "user deleted")
         Same(1, list.Items.Count, "list after delete")
     End Sub
 
     ' Q1: search a product, list its versions, show one, switch to its shorter second mix, delete it.
     <Fact> Public Sub Product2Job()
-        Sql("P_fragrance", "update n_master set m_no=2; insert into n_mix(mcode,m_name,no_mix,t_wonno,t_recipe) values('A10001M22001','둘째',1,1,'|669042'||char(31)||'-'||char(31)||'70'||char(31)||'0'||char(31)||'0'||char(31)||'0'||char(31)||'0'||char(31)||'0')")
+        Db("P_fragrance", "update n_master set m_no=2; insert into n_mix(mcode,m_name,no_mix,t_wonno,t_recipe) values('A10001M22001','둘째',1,1,'|669042'||char(31)||'-'||char(31)||'70'||char(31)||'0'||char(31)||'0'||char(31)||'0'||char(31)||'0'||char(31)||'0')")
         Dim f = Menu("제품2")
         Type(Part(f, "T_findproduct"), "샘플" & vbCr)
         Dim found = Part(f, "L_Product"), versions = Part(f, "L_mixHistory"), grid = Part(f, "G_p2"), tabs = Part(f, "Tab_selmix")
@@ -65,7 +57,7 @@ Public Class UserTests
         Runner.Answers.Enqueue(DialogResult.Yes)
         Runner.Answers.Enqueue(DialogResult.Yes)
         Part(f, "B_del_product2").PerformClick()
-        Same(0L, Sql("P_fragrance", "select (select count(*) from n_product)+(select count(*) from n_master)+(select count(*) from n_mix)"), "rows left")
+        Same(0L, Db("P_fragrance", "select (select count(*) from n_product)+(select count(*) from n_master)+(select count(*) from n_mix)"), "rows left")
     End Sub
 
     ' A version found by its title sits under the headers and leads to its product's recipe.
