@@ -19,10 +19,6 @@ Public Class PrintTests
         Return Forms.Print
     End Function
 
-    Private Sub Raise(ByVal c As Object, ByVal name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
-    End Sub
-
     Private Sub Click(ByVal form As Object, ByVal name As String)
         Raise(Part(form, name), "OnClick", EventArgs.Empty)
         Application.DoEvents()

@@ -5,17 +5,6 @@ Imports System.Reflection
 
 Public Class ProductSettingsTests
 
-    ''' <summary>Raises a control's protected On... method, as the user's click or edit does.</summary>
-    Private Shared Sub Raise(c As Object, name As String, e As EventArgs)
-        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Sub ClickItem(lv As ListView, i As Integer)
-        Dim r = lv.Items(i).Bounds
-        Raise(lv, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + 2, 0))
-    End Sub
-
     Private Shared Sub Edit(g As DataGridView, col As Integer, row As Integer, text As String)
         g.CurrentCell = g(col, row)
         g(col, row).Value = text
@@ -26,13 +15,6 @@ Public Class ProductSettingsTests
         f.Right_Main.SelectedIndex = i
         Raise(f.Right_Main, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
     End Sub
-
-    ''' <summary>Logs in and opens the first recent product (A10001).</summary>
-    Private Shared Function Open() As WindowsApplication1.product
-        Dim f = LogIn()
-        ClickItem(f.L_Product, 0)
-        Return f
-    End Function
 
     ''' <summary>Product B10001-2001 "중간": a copy of A10001-2001 to use as an intermediate.</summary>
     Private Shared Sub AddIntermediate()

@@ -3,15 +3,6 @@
 Imports System.Reflection
 
 Public Class ProductTests
-    Private Shared Sub Raise(c As Object, name As String, e As EventArgs)
-        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Sub ClickItem(lv As ListView, i As Integer)
-        Dim r = lv.Items(i).Bounds
-        Raise(lv, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + r.Height \ 2, 0))
-    End Sub
 
     Private Shared Function Texts(lv As ListView) As String
         Return String.Join(" ", lv.Items.Cast(Of ListViewItem)().Select(Function(x) x.Text))
@@ -31,13 +22,6 @@ Public Class ProductTests
 
     Private Shared Function G(f As WindowsApplication1.product, col As Integer, row As Integer) As String
         Return CStr(f.g_1(col, row).Value)
-    End Function
-
-    ''' <summary>Logs in and opens the seeded product A10001 from the recent list.</summary>
-    Private Shared Function Open() As WindowsApplication1.product
-        Dim f = LogIn()
-        ClickItem(f.L_Product, 0)
-        Return f
     End Function
 
     <Fact> Public Sub LogInAndOut()

@@ -34,6 +34,25 @@ Friend Module Steps
         Return form.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form, Nothing)
     End Function
 
+    ''' <summary>Raises a control's protected On... method, as the user's click or edit does.</summary>
+    Public Sub Raise(ByVal c As Object, ByVal name As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks item i of a list.</summary>
+    Public Sub ClickItem(ByVal lv As ListView, ByVal i As Integer)
+        Dim r = lv.Items(i).Bounds
+        Raise(lv, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + r.Height \ 2, 0))
+    End Sub
+
+    ''' <summary>Logs in and opens the first recent product (the seeded A10001).</summary>
+    Public Function Open() As WindowsApplication1.product
+        Dim f = LogIn()
+        ClickItem(f.L_Product, 0)
+        Return f
+    End Function
+
     ''' <summary>Runs SQL on c:\Frims\leaf.mdb of the run folder, values bound to @p0, @p1, ..., and gives
     ''' the first value it returns. WAL, as the Jet stand-in opens the files: else opening waits on the
     ''' program's open readers.</summary>

@@ -10,13 +10,6 @@ Public Class UserTests
         Return Application.OpenForms.Cast(Of Form)().Last()
     End Function
 
-    Private Sub Click(ByVal c As Control, Optional ByVal item As ListViewItem = Nothing)
-        Dim r = If(item Is Nothing, New Rectangle(), item.Bounds)
-        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, _
-            New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)})
-        Application.DoEvents()
-    End Sub
-
     ' U1: list, add, show (serial 2: serials under 10 are selectable), save and delete a user;
     ' the message gives the password the new user is stored with.
     <Fact> Public Sub UserJob()
@@ -27,7 +20,7 @@ Public Class UserTests
         Part(f, "B_Reg_User").PerformClick()
         Application.DoEvents()
         Check(Runner.Shown.Last().Contains(Db("Use", "select pass from insa where sabun='kim01'")), "password told: " & Runner.Shown.Last())
-        Click(list, list.Items(1))
+        ClickItem(list, 1)
         Same("kim01", Part(f, "T_uid").Text, "user shown")
         Part(f, "T_uname").Text = "김철수"
         Part(f, "B_SaveUser").PerformClick()
@@ -45,13 +38,13 @@ Public Class UserTests
         Type(Part(f, "T_findproduct"), "샘플" & vbCr)
         Dim found = Part(f, "L_Product"), versions = Part(f, "L_mixHistory"), grid = Part(f, "G_p2"), tabs = Part(f, "Tab_selmix")
         Same("A10001", found.Items(0).Text, "product found")
-        Click(found, found.Items(0))
+        ClickItem(found, 0)
         Same("2001", versions.Items(0).SubItems(1).Text, "version listed")
-        Click(versions, versions.Items(0))
+        ClickItem(versions, 0)
         Same("주정", grid.Item(0, 0).Value, "recipe shown")
         Check(Part(f, "T_info").Text.Contains("품목신고"), "info shown")
         tabs.SelectedIndex = 1
-        Click(tabs)
+        Raise(tabs, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Same("정제수", grid.Item(0, 0).Value, "mix 2 shown")
         Same(Nothing, grid.Item(0, 1).Value, "no line left from mix 1")
         Runner.Answers.Enqueue(DialogResult.Yes)
@@ -66,8 +59,8 @@ Public Class UserTests
         Type(Part(f, "T_Find_Title"), "샘플" & vbCr)
         Dim found = Part(f, "L_Product"), versions = Part(f, "L_mixHistory")
         Same("샘플", found.Items(0).SubItems(5).Text, "title under 이 력 명")
-        Click(found, found.Items(0))
-        Click(versions, versions.Items(0))
+        ClickItem(found, 0)
+        ClickItem(versions, 0)
         Same("주정", Part(f, "G_p2").Item(0, 0).Value, "recipe shown")
     End Sub
 End Class
