@@ -4,17 +4,8 @@ Imports System.Reflection
 Imports M = WindowsApplication1.main
 
 Public Class PrintTests
-    ''' <summary>Logs in and opens the seeded product from the list.</summary>
-    Private Function OpenProduct() As WindowsApplication1.product
-        Dim f = LogIn()
-        Dim list As ListView = Part(f, "L_Product")
-        Dim at = list.Items(0).Bounds
-        Raise(list, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, at.X + 5, at.Y + 5, 0))
-        Return f
-    End Function
-
     Private Function OpenPrint() As WindowsApplication1.Print
-        CType(Part(OpenProduct(), "PrintToolStripMenuItem"), ToolStripMenuItem).PerformClick()
+        CType(Part(Open(), "PrintToolStripMenuItem"), ToolStripMenuItem).PerformClick()
         Application.DoEvents()
         Return Forms.Print
     End Function
@@ -152,7 +143,7 @@ Public Class PrintTests
     End Sub
 
     Private Function OpenFac() As WindowsApplication1.label_fac
-        Click(OpenProduct(), "B_label_fac")
+        Click(Open(), "B_label_fac")
         Dim l = Forms.label_fac
         Type(Part(l, "T_search"), "샘플" & vbCr)
         Dim list As ListView = Part(l, "L_product")
@@ -194,7 +185,7 @@ Public Class PrintTests
     End Sub
 
     <Fact> Public Sub LabLabelPrintsFromTheStartPosition()
-        Click(OpenProduct(), "B_label_lab")
+        Click(Open(), "B_label_lab")
         Dim l = Forms.label_lab
         Click(l, "B_team1")
         Same("샘플", CType(Part(l, "G_list"), DataGridView).Item(1, 0).Value, "team sample listed")
