@@ -12,7 +12,6 @@ Public Class PrintTests
 
     Private Sub Click(ByVal form As Object, ByVal name As String)
         Raise(Part(form, name), "OnClick", EventArgs.Empty)
-        Application.DoEvents()
     End Sub
 
     Private Sub PickTab(ByVal p As WindowsApplication1.Print, ByVal i As Integer)

@@ -5,12 +5,6 @@ Imports System.Reflection
 
 Public Class ProductSettingsTests
 
-    Private Shared Sub Edit(g As DataGridView, col As Integer, row As Integer, text As String)
-        g.CurrentCell = g(col, row)
-        g(col, row).Value = text
-        Raise(g, "OnCellEndEdit", New DataGridViewCellEventArgs(col, row))
-    End Sub
-
     Private Shared Sub Tab(f As WindowsApplication1.product, i As Integer)
         f.Right_Main.SelectedIndex = i
         Raise(f.Right_Main, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))

@@ -15,9 +15,7 @@ Public Class ProductTests
 
     ''' <summary>Types a value into a g_1 cell and ends the edit.</summary>
     Private Shared Sub Edit(f As WindowsApplication1.product, col As Integer, row As Integer, v As String)
-        Cell(f, col, row)
-        f.g_1.CurrentCell.Value = v
-        Raise(f.g_1, "OnCellEndEdit", New DataGridViewCellEventArgs(col, row))
+        Steps.Edit(f.g_1, col, row, v)
     End Sub
 
     Private Shared Function G(f As WindowsApplication1.product, col As Integer, row As Integer) As String

@@ -46,6 +46,13 @@ Friend Module Steps
         Raise(lv, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + r.Height \ 2, 0))
     End Sub
 
+    ''' <summary>Types a value into a grid cell and ends the edit.</summary>
+    Public Sub Edit(ByVal g As DataGridView, ByVal col As Integer, ByVal row As Integer, ByVal v As String)
+        g.CurrentCell = g(col, row)
+        g(col, row).Value = v
+        Raise(g, "OnCellEndEdit", New DataGridViewCellEventArgs(col, row))
+    End Sub
+
     ''' <summary>Logs in and opens the first recent product (the seeded A10001).</summary>
     Public Function Open() As WindowsApplication1.product
         Dim f = LogIn()
