@@ -342,7 +342,7 @@ Public Class Product2
             Col_pro_title.Width = 150
             Col_pro_title.Text = "이 력 명"
 
-            If Len(T_Find_Title.Text) > 0 Or Len(T_Find_code2.Text) > 0 Then
+            If Len(T_Find_Title.Text) > 1 Or Len(T_Find_code2.Text) > 1 Then
                 sQL = "select * from n_master where "
                 ' Each history filter needs at least 2 characters to apply.
                 If Len(T_Find_Title.Text) > 1 Then sQL = sQL & "  m_title like ? "

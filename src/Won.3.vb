@@ -61,6 +61,7 @@ Partial Public Class Won
             For y = 1 To 5
                 aa = "w_COST" & Trim(Str(y))
                 CoST(y, 1) = tB(aa)
+                CoST(y, 4) = CoST(y, 1)
             Next y
             '
             Won_Price = CoST(1, 1)
@@ -373,9 +374,10 @@ Partial Public Class Won
                 sQL &= ",w_COST" & Trim(Str(y)) & "=" & Val(aa)
                 ' History shifts only when a price differs from the loaded one, so saving
                 ' unchanged prices keeps the history intact.
-                If Val(aa) <> CoST(y, 1) Then 'ราคาเดิม
+                If Val(aa) <> CoST(y, 4) Then 'ราคาเดิม
                     CoST(y, 3) = CoST(y, 2) ''ราคา ซื้อ แพงกว่า
-                    CoST(y, 2) = CoST(y, 1) ''ราคา นำไปคำนวณ
+                    CoST(y, 2) = CoST(y, 4) ''ราคา นำไปคำนวณ
+                    CoST(y, 4) = Val(aa)
                 End If
             Next
             sQL &= ",M_CUR=" & Md_Currency

@@ -56,7 +56,7 @@ Partial Public Class Won
                 ' Each code is tallied inside En_won: its first use appends ",code", and every
                 ' later use appends "A" to it. For example, three uses of W1 give ",W1AA", so the
                 ' count is one plus the number of trailing A's.
-                For j = 0 To M_wonNo(0) - 1
+                For j = 1 To M_wonNo(0) - 1
                     ' InStr returns 0 when the code is absent. En_won starts with a space, so a
                     ' real match is never at position 1, and "> 1" means the code was already
                     ' tallied.

@@ -416,7 +416,7 @@ rr:
                             If sFindw.Length > 1 Then W_Qu_X(0, 1, j) = sFindw(1)
                         End If
                     Next
-                    For j = 0 To M_wonNo(0) - 1
+                    For j = 1 To M_wonNo(0) - 1
                         If Won_Code = W_Code(0, j) Then
                             sN = sN + 1
                             Dim vol, vol2, vol3, v4 As Single

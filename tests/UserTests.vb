@@ -53,10 +53,11 @@ Public Class UserTests
         Same(0L, Db("P_fragrance", "select (select count(*) from n_product)+(select count(*) from n_master)+(select count(*) from n_mix)"), "rows left")
     End Sub
 
-    ' A version found by its title sits under the headers and leads to its product's recipe.
+    ' One letter is no search. A version found by its title sits under the headers and leads to its product's recipe.
     <Fact> Public Sub VersionSearch()
         Dim f = Menu("제품2")
-        Type(Part(f, "T_Find_Title"), "샘플" & vbCr)
+        Type(Part(f, "T_Find_Title"), "샘" & vbCr)
+        Type(Part(f, "T_Find_Title"), "플" & vbCr)
         Dim found = Part(f, "L_Product"), versions = Part(f, "L_mixHistory")
         Same("샘플", found.Items(0).SubItems(5).Text, "title under 이 력 명")
         ClickItem(found, 0)
