@@ -211,6 +211,7 @@ Module main
             For i = 1 To M_wonNo(0)
                 W_Quan(0, i) = W_Quan(0, i) / W_Quan(0, 201) * 100
             Next
+            W_Quan(0, 201) = 100
         End If
         WaterRatio = 1
         ' With Huga_Water on, matched lines are zeroed and the rest scaled by 100 / (100 - share).
@@ -218,7 +219,7 @@ Module main
         ' is used. A share of 100 makes the ratio 0, and the division then yields Infinity or NaN.
         If Huga_Water = 1 Then
             For i = 1 To M_wonNo(0)
-                If W_Code(0, i) = "669042" Or W_Quan(0, i) = "100001" Then
+                If W_Code(0, i) = "669042" Or W_Code(0, i) = "100001" Then
                     WaterRatio = (100 - W_Quan(0, i)) / 100
                     W_Code(0, i) = " "
                     W_Quan(0, i) = 0
@@ -227,11 +228,11 @@ Module main
             For i = 1 To M_wonNo(0)
                 W_Quan(0, i) = W_Quan(0, i) / WaterRatio
             Next
-            ' Entries whose Wwk_Code is longer than two characters are packed to the front, and
+            ' Entries whose code is longer than two characters are packed to the front, and
             ' M_wonNo(0) becomes the kept count.
             Cnt = 0
             For i = 1 To M_wonNo(0)
-                If Len(Wwk_Code(i)) > 2 Then
+                If Len(W_Code(0, i)) > 2 Then
                     Cnt = Cnt + 1
                     W_Code(0, Cnt) = W_Code(0, i)
                     W_Quan(0, Cnt) = W_Quan(0, i)
@@ -1769,9 +1770,10 @@ Module main
     End Sub
 
     ''' <summary>
-    ''' Puts the whole product into slot 0 as one list in the order of Wwk_Code, each entry as its
-    ''' share of the product. Each mix line is its mix's weight share times its own share, divided
-    ''' by the yield md names, as in Anal_P_TotalWon_Use_Recu. Semi-products add their share plainly.
+    ''' Puts the whole product into slot 0 as one list in the order of Wwk_Code, each entry that has
+    ''' a share as its share of the product. Each mix line is its mix's weight share times its own
+    ''' share, divided by the yield md names, as in Anal_P_TotalWon_Use_Recu. Semi-products add
+    ''' their share plainly.
     ''' </summary>
     Public Sub Anal_P_TotalWon_Use(md As Short)
         Dim i As Short, m As Short, c As Short, d As Short
@@ -1788,7 +1790,13 @@ Module main
                 Q = M_WtPct(m) * Cw_Ratio(m, c) / 100 / Yr
                 Wc = W_Code(m, c)
                 Fc = UCase(Left(Wc, 1))
-                If Fc >= "A" And Fc < "X" And Array.IndexOf(P_IncCode, Wc, 1, P_IncPro) > 0 Then
+                cK_Find = 0
+                If Fc >= "A" And Fc < "X" Then
+                    For i = 1 To P_IncPro
+                        If Wc = P_IncCode(i) Then cK_Find = 1
+                    Next
+                End If
+                If cK_Find = 1 Then
                     ' Recu works only while sSs is 10 or less, and leaves it at 11 to 30.
                     sSs = 0
                     Anal_P_TotalWon_Use_Recu(Wc, Q, md)
@@ -1803,17 +1811,20 @@ Module main
         For d = 1 To P_Semi
             Wwk_Ratio(d) = Wwk_Ratio(d) + W_Qu_X(31, 5, d)
         Next
-        M_wonNo(0) = Wno_Huga
+        M_wonNo(0) = 0
         W_Quan(0, 201) = 0
         For d = 1 To Wno_Huga
-            W_Code(0, d) = Wwk_Code(d)
-            W_Quan(0, d) = Wwk_Ratio(d)
-            W_Cmt(0, d) = ""
-            W_Quan(0, 201) = W_Quan(0, 201) + Wwk_Ratio(d)
+            If Wwk_Ratio(d) <> 0 Then
+                M_wonNo(0) = M_wonNo(0) + 1
+                W_Code(0, M_wonNo(0)) = Wwk_Code(d)
+                W_Quan(0, M_wonNo(0)) = Wwk_Ratio(d)
+                W_Cmt(0, M_wonNo(0)) = ""
+                W_Quan(0, 201) = W_Quan(0, 201) + Wwk_Ratio(d)
+            End If
         Next
         For i = 1 To 6
-            For d = 1 To Wno_Huga
-                W_Qu_X(0, i, d) = Wwk_Ratio(d)
+            For d = 1 To M_wonNo(0)
+                W_Qu_X(0, i, d) = W_Quan(0, d)
             Next
             W_Qu_X(0, i, 201) = W_Quan(0, 201)
         Next

@@ -435,6 +435,7 @@ Partial Public Class product
                 For jJ = 1 To M_wonNo(S_Recipe)
                     W_iN(S_Recipe, jJ) = jJ
                 Next
+                sX = S_Recipe : Call Calc_Recipe(sX) : S_Recipe = sX
             Case 1
                 W_Add(S_Recipe, Ck_wn) = Val(Strx)
                 For jX = 1 To Rw_Wno
@@ -443,6 +444,7 @@ Partial Public Class product
                     If Rw_Code(jX) = W_Code(S_Recipe, Ck_wn) Then Rw_Add(jX) = Val(Strx) '원료추가
                 Next
                 sX = S_Recipe : Cn = 0 : Call Sort_Won(sX, Cn) : S_Recipe = sX
+                sX = S_Recipe : Call Read_Won(sX) : Call Calc_Recipe(sX) : S_Recipe = sX
 
             Case 3
                 W_Cost(Ck_wn) = Val(Strx)
@@ -473,10 +475,12 @@ Partial Public Class product
                 ' For example, 2.5 of 1000 gives 25.
                 If Md_Calc(S_Recipe) = 1 Then Ta11o = M_Tquan(S_Recipe) * (Val(Strx)) / 100 Else Ta11o = M_Tank(S_Recipe) * (Val(Strx)) / 100
                 W_Qu_X(S_Recipe, S_Multi, Ck_wn) = Ta11o
+                sX = S_Recipe : Call Calc_Recipe(sX) : S_Recipe = sX
 
             Case 15  '증감량
                 ' The typed value is added to W_Qu_K, not to the current quantity.
                 W_Qu_X(S_Recipe, S_Multi, Ck_wn) = W_Qu_K(S_Recipe, S_Multi, Ck_wn) + Val(Strx)
+                sX = S_Recipe : Call Calc_Recipe(sX) : S_Recipe = sX
         End Select
         ' A full redisplay follows every edit, and the flag it sets keeps its own writes from
         ' coming back into this handler.

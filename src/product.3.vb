@@ -16,7 +16,7 @@ Partial Public Class product
         P_Total = P_mixNo + P_Semi
         With G_s
 
-            .RowCount = 2
+            For Each r As DataGridViewRow In .Rows : r.SetValues(New Object(.ColumnCount - 1) {}) : Next
             .RowCount = 22
             For i = 1 To P_mixNo
                 .Item(0, i - 1).Value = M_Anal(i)
@@ -279,7 +279,7 @@ Partial Public Class product
 
         sN = 0 ' record  point
 
-        If Len(T_findproduct.Text) > 0 Or Len(T_Find_code1.Text) > 0 Then
+        If Len(T_findproduct.Text) > 0 Or Len(T_Find_code1.Text) > 1 Then
             Col_pro_name.Width = 133 : Col_pro_no.Width = 40 : Col_pro_title.Width = 70 : Col_pro_title.Text = "등록일"
             Dim sqlHead As String = "select * from n_product where "
             If Len(T_findproduct.Text) > 0 Then sQL = sqlHead + " pname like ?"
@@ -362,9 +362,9 @@ Partial Public Class product
         sN = 0 ' record  point
 
 
-        sQL = "select * from n_product where "
+        sQL = "select * from n_product "
 
-        If Len(T_Find_Pro2.Text) > 0 Then sQL = sQL + " pname like ?"
+        If Len(T_Find_Pro2.Text) > 0 Then sQL = sQL + " where pname like ?"
         sQL = sQL + " order by class,pname"
 
         coMm = New OleDbCommand(sQL, coNn)

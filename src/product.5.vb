@@ -12,7 +12,7 @@ Partial Public Class product
 
         Me.Cursor = Cursors.WaitCursor
         If No_won < 10 Then Call Read_Total_Wonlist()
-        WNo = 0
+        WNo = 0 : Ls_Code = ""
         List_won.Items.Clear()
         aa = Search_won
         Dim m As Short, ax() As String

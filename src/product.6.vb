@@ -210,6 +210,7 @@ Partial Public Class product
         Menu_Top.Enabled = False
         T_Sabun.Text = ""
         Passin.Text = ""
+        Read_Users()
         T_Sabun.Select()
         T_Sabun.Focus()
         Me.Text = " Frims 2010"
@@ -358,6 +359,8 @@ Partial Public Class product
         Dim K, wo As Short
         'recordset =  log 정보
         User_password = UCase(Passin.Text + e.KeyChar)
+        ' Enter is not part of the password.
+        If e.KeyChar = Chr(13) Then User_password = UCase(Passin.Text)
         wo = 0
         For K = 1 To No_user
             If User_sabun = UCase(UL_sabun(K)) Then
@@ -417,7 +420,7 @@ Partial Public Class product
             Log_in()
         End If
         L_status.Text = User_name & " L-" & User_level
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(13) And wo = 0 Then
             MsgBox("암호또는 ID가 잘못되었습니다")
             Passin.Focus()
         End If

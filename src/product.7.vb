@@ -339,7 +339,7 @@ Partial Public Class product
         ' The ingredient list is loaded only when fewer than 10 entries are cached.
         If No_won < 10 Then Call Read_Total_Wonlist()
         aa = UCase(Search_won)
-        WNo = 0
+        WNo = 0 : Ls_Code = ""
         List_won_s.Items.Clear()
         If Len(aa) > 0 Then
             For X As Short = 1 To No_won

@@ -44,7 +44,7 @@ Partial Public Class product
             coMm.Parameters.AddWithValue("?", "%" & aa & "%")
         End If
         tB = coMm.ExecuteReader
-        WNo = 0
+        WNo = 0 : Ls_Code = ""
         Dim lv As ListViewItem
         List_won.Items.Clear()
         Do While tB.Read
@@ -106,6 +106,7 @@ Partial Public Class product
         coMm.Parameters.AddWithValue("?", P_Code & Sel_Now)
         coMm.ExecuteNonQuery()
         coNn.Close()
+        P_Name = T_pname.Text : P_class = T_class.Text : P_Price = Val(T_price.Text) : P_Produc = T_P_produc.Text
         Me.Text = P_Name & " : " & Mix_title & " (" & P_Code & "-" & Sel_Now & ")"
         MsgBox("제품 정보 변경", MsgBoxStyle.Exclamation, "변경완료")
         Me.Cursor = Cursors.Default
@@ -280,6 +281,12 @@ Partial Public Class product
         g_Fac.RowCount = 11
         G_Pspec.RowCount = 11
 
+        Read_Users()
+        T_Sabun.Select()
+        T_Sabun.Focus()
+    End Sub
+    ''' <summary>Reads the users and their passwords that login checks.</summary>
+    Sub Read_Users()
         No_user = 0
         coNn = New OleDbConnection(Sql_U) : coNn.Open()
 
@@ -298,8 +305,6 @@ Partial Public Class product
         tB.Close()
 
         coNn.Close()
-        T_Sabun.Select()
-        T_Sabun.Focus()
     End Sub
     Private Sub L_Mix_Rhistory_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Me.Cursor = Cursors.WaitCursor

@@ -567,6 +567,7 @@ Partial Class product
         Me.Left_Main.Controls.Add(Me.TabPage11)
         Me.Left_Main.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Left_Main.Name = "Left_Main"
+        Me.Left_Main.Size = New System.Drawing.Size(320, 796)
         Me.Left_Main.Visible = False
         '
         'TabPage4
@@ -1015,6 +1016,7 @@ Partial Class product
         Me.Right_Main.Controls.Add(Me.TabPage18)
         Me.Right_Main.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Right_Main.Name = "Right_Main"
+        Me.Right_Main.Size = New System.Drawing.Size(886, 796)
         Me.Right_Main.Visible = False
         '
         'TabPage1

@@ -94,12 +94,19 @@ Public Class ProductSettingsTests
         Check(f.Panel_semi.Visible, "semi panel open")
         f.Code_in_s.Text = "주정"
         ClickItem(f.List_won_s, 0)
-        Edit(f.G_s, 6, 2, "25")
+        ' Typed and committed with Enter, which moves on to the next row.
+        f.G_s.CurrentCell = f.G_s(6, 2)
+        f.G_s.BeginEdit(True)
+        f.G_s.EditingControl.Text = "25"
+        GetType(DataGridView).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.G_s, {Keys.Enter})
         Same(1800, Num(f.G_More(5, 0).Value), "product kg cost with the semi-product")
 
         Tab(f, 0)
         f.g_1.CurrentCell = f.g_1(6, 2)
         Raise(f.g_1, "OnDoubleClick", EventArgs.Empty)
+        f.T_Find_Pro2.Text = ""
+        Type(f.T_Find_Pro2, vbCr)
+        Same(2, f.L_product2.Items.Count, "empty search lists all")
         f.T_Find_Pro2.Text = "중간"
         Type(f.T_Find_Pro2, vbCr)
         ClickItem(f.L_product2, 0)
@@ -141,9 +148,22 @@ Public Class ProductSettingsTests
         Tab(f, 3)
         Same("주정", f.g_Label(0, 0).Value, "first label line")
         Same(50, Num(f.g_Label(1, 0).Value), "its share")
-        Check(f.TL_auto_ingre.Text.Contains("주정"), "ingredient text")
+        Same("주정,정제수", f.TL_auto_ingre.Text, "ingredient text, no note line")
         Raise(f.Ck_delwater, "OnClick", EventArgs.Empty)
         Same(100, Num(f.g_Label(1, 0).Value), "share without water")
+        Same("합계", f.g_Label(0, 1).Value, "water line dropped")
+        Same("주정", f.TL_auto_ingre.Text, "ingredient text without water")
+    End Sub
+
+    ' A mix loss of 20 gives lines per 125; 수율 적용 gives them, and their total, per 100.
+    <Fact> Public Sub LabelWithYield()
+        Db("P_fragrance", "update n_mix set m_loss=20")
+        Dim f = Open()
+        Tab(f, 3)
+        Same(125, Num(f.g_Label(1, 2).Value), "total before")
+        Raise(f.Ck_yield, "OnClick", EventArgs.Empty)
+        Same(50, Num(f.g_Label(1, 0).Value), "line per 100")
+        Same(100, Num(f.g_Label(1, 2).Value), "total of the lines")
     End Sub
 
     <Fact> Public Sub NutritionSums()

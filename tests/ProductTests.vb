@@ -22,11 +22,20 @@ Public Class ProductTests
         Return CStr(f.g_1(col, row).Value)
     End Function
 
+    ' Enter after the login is no wrong password; after log out, the password now stored counts.
     <Fact> Public Sub LogInAndOut()
         Dim f = LogIn()
-        Check(Part(f, "Left_Main").Visible AndAlso f.Menu_Top.Enabled, "logged in")
+        Type(f.Passin, vbCr)
+        Check(Part(f, "Left_Main").Visible AndAlso f.Menu_Top.Enabled AndAlso Runner.Shown.Count = 0, "logged in")
+        Db("Use", "update insa set pass='5678'")
         f.LogOutToolStripMenuItem.PerformClick()
         Check(Not Part(f, "Left_Main").Visible AndAlso Not f.Menu_Top.Enabled AndAlso f.T_Sabun.Text = "", "logged out")
+        Type(f.T_Sabun, "admin")
+        Type(f.Passin, "1234" & vbCr)
+        Check(Not f.Menu_Top.Enabled AndAlso Runner.Shown.Contains("암호또는 ID가 잘못되었습니다"), "old password refused")
+        f.Passin.Text = ""
+        Type(f.Passin, "5678")
+        Check(f.Menu_Top.Enabled, "new password taken")
     End Sub
 
     <Fact> Public Sub ListsProducts()
@@ -57,6 +66,9 @@ Public Class ProductTests
         f.T_Find_code1.Text = "1000"
         f.B_P_search.PerformClick()
         Same("A10001", Texts(f.L_Product), "by code")
+        f.T_Find_code1.Text = "1"
+        f.B_P_search.PerformClick()
+        Same("0", f.T_Pno.Text, "one character is no code search")
         f.T_Find_code1.Text = ""
         f.T_Find_Title.Text = "샘플"
         f.T_Find_code2.Text = "AB"
@@ -97,6 +109,7 @@ Public Class ProductTests
         f.T_pname.Text = "새 이름"
         CType(f.Controls.Find("B_Save_Pspec", True)(0), Button).PerformClick()
         Same("새 이름", Db("P_fragrance", "select pname from n_product"), "header saved")
+        Check(f.Text.StartsWith("새 이름 :"), "title " & f.Text)
         f.T_title2.Text = "T2"
         f.g_Fac.CurrentCell = f.g_Fac(0, 0)
         f.g_Fac.CurrentCell.Value = "공장"
@@ -109,7 +122,7 @@ Public Class ProductTests
         Check(Runner.Shown.Contains("제품정보 저장 완료"), "save told")
         Runner.Answers.Enqueue("둘째 배합")
         f.B_recipeAdd.PerformClick()
-        Same("둘째 배합", Db("P_fragrance", "select m_title from n_master where mcode='A100018002'"), "version added")
+        Same("둘째 배합|새 이름", Db("P_fragrance", "select m_title||'|'||p_name from n_master where mcode='A100018002'"), "version added")
         Same(100, Db("P_fragrance", "select m_vol from n_mix where mcode='A10001M18002'"), "new mix weight")
         Runner.Answers.Enqueue(DialogResult.Yes) : Runner.Answers.Enqueue(DialogResult.Yes)
         f.B_recipedelete.PerformClick()
@@ -149,6 +162,11 @@ Public Class ProductTests
         f.B_SearchWa.PerformClick()
         ClickItem(f.List_won, 0)
         Same("주정,메모,이소프로필미리스테이트,", Names(f), "replaced by the clicked")
+        Cell(f, 6, 2)
+        Raise(f.g_1, "OnDoubleClick", EventArgs.Empty)
+        f.Code_In.Text = "zzzz"
+        Type(f.Code_In, vbCr)
+        Same("주정,메모,이소프로필미리스테이트,", Names(f), "no hit changes nothing")
         f.Code_in_s.Text = "30001"
         Same(4, f.List_won_s.Items.Count, "semi found by code")
         Cell(f, 6, 2)
@@ -168,15 +186,17 @@ Public Class ProductTests
         f.Tool_Mix_delete.PerformClick()
         Same(5, f.T_wonNo.Text, "line count")
     End Sub
-    ' Setting the line count keeps the last line (T_wonNo + Enter); the raw cache view (L_status)
-    ' shows every entry.
+    ' A line's cells move with it when a position or add flag is typed. Setting the line count
+    ' keeps the last line (T_wonNo + Enter); the raw cache view (L_status) shows every entry.
     <Fact> Public Sub ArrangesLines()
         Dim f = Open()
         Edit(f, 8, 2, "60")
         f.B_sort2.PerformClick()
         Same("메모,정제수,주정,", Names(f), "sorted by quantity")
         Edit(f, 0, 4, "1")
-        Same("주정,메모,정제수,", Names(f), "moved to the top")
+        Same("주정,메모,정제수,|60", Names(f) & "|" & G(f, 14, 2), "moved to the top with its %")
+        Edit(f, 1, 2, "1")
+        Same("메모,정제수,주정,|60", Names(f) & "|" & G(f, 14, 4), "add flag sorts it last with its %")
         f.B_sort_P.PerformClick()
         Same("메모,정제수,주정,", Names(f), "sorted by W_Add2 and quantity")
         Edit(f, 6, 3, "메모2")
@@ -199,9 +219,9 @@ Public Class ProductTests
         Edit(f, 8, 2, "70")
         Same("35|130", G(f, 14, 2) & "|" & G(f, 8, 4), "% and balance line")
         Edit(f, 15, 2, "5")
-        Same("55", G(f, 8, 2), "quantity from delta")
+        Same("55|145", G(f, 8, 2) & "|" & G(f, 8, 4), "quantity from delta, balance line")
         Edit(f, 14, 2, "40")
-        Same("80", G(f, 8, 2), "quantity from %")
+        Same("80|120", G(f, 8, 2) & "|" & G(f, 8, 4), "quantity from %, balance line")
         f.T_mix_rno.Text = "2"
         Type(f.T_mix_rno, vbCr)
         Same("80", G(f, 9, 2), "new trial column")

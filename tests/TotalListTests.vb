@@ -3,12 +3,13 @@
 ' Mix 1: weight 600, loss 20 (yield 80), 100001 60, 100002 30, B10000#2001 10.
 ' Mix 2: weight 300, 100002 50, 100003 50. Semi-product 200001: weight 100. Shares 60/30/10.
 ' B10000#2001: loss 50 (yield 50), 100001 40 (density 1.2, refraction 1.5), 100004 60 (0.9, 1.3).
+' The intermediate itself is spread into its lines, so it has no entry of its own.
 
 Public Class TotalListTests
     ' md 1, per 100 of finished product: 100001 = 60*.6/.8 + 60*.1/.8*.4/.5 = 45 + 6.
     <Fact> Public Sub OpenListsInputPerProduct()
         Open("|100002,50|100003,50")
-        SameList("|200001,10|B10000#2001,0|100001,51|100002,37.5|100004,9|100003,15", M_wonNo(0), Function(j) W_Code(0, j), Function(j) W_Quan(0, j))
+        SameList("|200001,10|100001,51|100002,37.5|100004,9|100003,15", M_wonNo(0), Function(j) W_Code(0, j), Function(j) W_Quan(0, j))
         Near(122.5, W_Quan(0, 201), "total")
     End Sub
 
@@ -18,7 +19,7 @@ Public Class TotalListTests
         f.저장ToolStripMenuItem.PerformClick()
         Dim rcp = CStr(Db("P_fragrance", "select t_recipe from n_master where mcode='C100002001'"))
         Dim v = rcp.Split("|"c)
-        SameList("|200001,10|B10000#2001,0|100001,38.4|100002,33|100004,3.6|100003,15", v.Length - 1, Function(j) v(j).Split(","c)(0), Function(j) v(j).Split(","c)(1))
+        SameList("|200001,10|100001,38.4|100002,33|100004,3.6|100003,15", v.Length - 1, Function(j) v(j).Split(","c)(0), Function(j) v(j).Split(","c)(1))
     End Sub
 
     ' With a second intermediate D10000#2001 (100003 100: density 1.1, refraction 1.4) in mix 2,
