@@ -496,7 +496,7 @@ lbl_out1:
     End Sub
 
     Private Sub B_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Save.Click
-        Save_won() : Save_NamePrice() : M_wonrefresh = 1
+        Save_won() : Save_NamePrice() : M_wonrefresh = 1 : Dis_Cost()
     End Sub
     Private Sub B_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_close.Click
         Me.Close()
