@@ -351,6 +351,7 @@ Partial Public Class product
         With g_Label
             ' After the loop, i equals M_wonNo(0) + 1, so the total goes in the row right after
             ' the last ingredient. With no ingredients it goes in row 0.
+            .RowCount = 1
             .RowCount = M_wonNo(0) + 2
             For i = 1 To M_wonNo(0)
                 .Item(0, i - 1).Value = W_Name2(i)

@@ -151,7 +151,7 @@ Public Class ProductSettingsTests
         Same("주정,정제수", f.TL_auto_ingre.Text, "ingredient text, no note line")
         Raise(f.Ck_delwater, "OnClick", EventArgs.Empty)
         Same(100, Num(f.g_Label(1, 0).Value), "share without water")
-        Same("합계", f.g_Label(0, 1).Value, "water line dropped")
+        Same("합계|", f.g_Label(0, 1).Value & "|" & f.g_Label(0, 2).Value, "water line dropped")
         Same("주정", f.TL_auto_ingre.Text, "ingredient text without water")
     End Sub
 
