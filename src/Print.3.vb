@@ -136,10 +136,10 @@ Partial Public Class Print
 
         X_no = 5 : Y_no = 4
         I = 0
-        ' Only plant names longer than one character are counted. The table grows past its default
-        ' 3 body rows only when more than 2 plants are counted.
+        ' I is the last plant whose name is longer than one character. The table grows past its
+        ' default 3 body rows only when that plant is past the second.
         For bx = 1 To 4
-            If Len(F_Fac(bx)) > 1 Then I = I + 1
+            If Len(F_Fac(bx)) > 1 Then I = bx
         Next
         If I > 2 Then Y_no = I + 1
         nY = nY
@@ -155,7 +155,7 @@ Partial Public Class Print
         Ts(4, 1) = "비고" : A_c(4) = 1
         S_no = 1 : D_Txt(1, e)
 
-        For X = 1 To 4
+        For X = 1 To Y_no - 1
             If Len(F_Fac(X)) > 1 Then Ts(1, X + 1) = F_Fac(X)
             If Len(F_Line(X)) > 1 Then Ts(2, X + 1) = F_Line(X)
             If Len(F_Capa(X)) > 1 Then Ts(3, X + 1) = F_Capa(X)
