@@ -98,8 +98,10 @@ Partial Public Class Print
             Print_Mix_Structure(e)
         End If
 
-        ' Lines per page must be at least 1, since the ingredient count is divided by it.
+        ' Lines per page is kept at least 1, since the ingredient count is divided by it; a blank
+        ' or zero box prints one row a page.
         LnT = Val(T_linePg.Text)
+        If LnT < 1 Then LnT = 1
         y_Spc = Val(T_linespace.Text) * Font_Size
         nY = nY + 10
 

@@ -113,6 +113,25 @@ Public Class PrintTests
         Check(Ink(Pages(p, "docBrief")(0), New Rectangle(70, 65, 150, 40)) > 20, "brief title after a spec")
     End Sub
 
+    <Fact> Public Sub BriefPlantTableHoldsItsLastPlant()
+        Dim p = OpenPrint()
+        For i = 1 To 4
+            M.F_Fac(i) = "공장 " & i : M.F_Line(i) = "라인"
+        Next
+        Dim a = Pages(p, "docBrief")(0)
+        M.F_Fac(3) = "" : M.F_Line(3) = ""
+        Dim b = Pages(p, "docBrief")(0)
+        Dim rows = Enumerable.Range(0, a.Height).Where(Function(y) Differ(a, b, New Rectangle(0, y, a.Width, 1))).ToArray()
+        Check(rows.Last() - rows.First() < 30, "only the blank plant's row changes: " & rows.First() & " to " & rows.Last())
+    End Sub
+
+    <Fact> Public Sub BlankLinesPerPagePrints()
+        Dim p = OpenPrint()
+        PickTab(p, 1)
+        CType(Part(p, "T_linePg"), TextBox).Text = ""
+        Same(4, Pages(p, "docToPrint").Length, "a row a page, then the totals")
+    End Sub
+
     <Fact> Public Sub AllMixesKeepThePickedRecipeAndEachTotal()
         Dim p = OpenPrint()
         PickTab(p, 1)
