@@ -169,8 +169,9 @@ Partial Public Class Print
             ' CInt throws on text that is not a number; the Catch below then shows the message and
             ' no preview opens.
             Font_Size = CInt(T_Fontsize.Text)
-            ' Kept in User_option(15) so the next activation shows the same size.
-            User_option(15) = Font_Size
+            ' Kept in User_option(15) and User_Txtoption(1) so the next activation shows the same
+            ' size and font.
+            User_option(15) = Font_Size : User_Txtoption(1) = Font_Name
             Pg_No = 0
             '화면에 인쇄 미리보기하기
             PrintPreviewDialog1.Document = docToPrint
