@@ -118,9 +118,11 @@ Public Class Product2
                     tB = coMm.ExecuteReader
 
                     If tB.Read() Then mP2_name(K) = CStr(tB!m_name)
+                    tB.Close()
                     ' Tab K-1 shows mix K, labelled with the first 4 characters of its name.
                     Tab_selmix.TabPages.Item(K - 1).Text = " " & Microsoft.VisualBasic.Left(mP2_name(K), 4) & " "
                 Next
+                coNn.Close()
 
                 ' Labels of tabs past the mix count are cleared, up to tab 9.
                 For T = P2_mixno + 1 To 9
