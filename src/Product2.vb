@@ -35,11 +35,11 @@ Public Class Product2
 
         L_mixHistory.Items.Clear()
 
-        ' Histories are the master rows whose mcode starts with the product code, best evaluated
-        ' first.
+        ' Histories are the master rows whose mcode is the product code plus a 4-character suffix,
+        ' best evaluated first.
         sQL = "select * from n_master where mcode like ? order by m_eval desc, mcode desc"
         coMm = New OleDbCommand(sQL, coNn)
-        coMm.Parameters.AddWithValue("?", P2_code & "%")
+        coMm.Parameters.AddWithValue("?", P2_code & "____")
         tB = coMm.ExecuteReader
 
         Do While tB.Read()
@@ -403,16 +403,16 @@ Public Class Product2
         coMm.Parameters.AddWithValue("?", P2_code)
         tB = coMm.ExecuteReader
 
-        ' Prefix match removes every master and mix row starting with P2_code, including those of
-        ' any other code that begins with the same characters.
+        ' Master rows are P2_code plus a 4-character history suffix and mix rows P2_code, "M", mix
+        ' number and suffix, so another code that begins with P2_code is not matched.
         sQL = "delete from n_master where mcode like ?"
         coMm = New OleDbCommand(sQL, coNn)
-        coMm.Parameters.AddWithValue("?", P2_code & "%")
+        coMm.Parameters.AddWithValue("?", P2_code & "____")
         tB = coMm.ExecuteReader
 
         sQL = "delete from n_mix where mcode like ?"
         coMm = New OleDbCommand(sQL, coNn)
-        coMm.Parameters.AddWithValue("?", P2_code & "%")
+        coMm.Parameters.AddWithValue("?", P2_code & "M%")
         tB = coMm.ExecuteReader
 
         coNn.Close()

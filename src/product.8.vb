@@ -456,7 +456,7 @@ Partial Public Class product
             'n_master 에 insert
             sQL = "select * from n_master where mcode like ? order by mcode desc"
             coMm = New OleDbCommand(sQL, coNn)
-            coMm.Parameters.AddWithValue("?", P_Code & "%")
+            coMm.Parameters.AddWithValue("?", P_Code & "____")
             tB = coMm.ExecuteReader
             If tB.Read Then
                 aa = tB("mcode")

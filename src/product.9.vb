@@ -16,19 +16,19 @@ Partial Public Class product
             coNn = New OleDb.OleDbConnection(Sql_P)
             coNn.Open()
             aa = P_Code + Sel_Now
-            ' The product row is matched exactly, but master and mix rows match any mcode that
-            ' begins with P_Code.
+            ' The product row is matched exactly; master rows are P_Code plus a 4-character history
+            ' suffix and mix rows P_Code, "M", mix number and suffix, so no other product's rows match.
             sQL = "delete from n_product where pcode = ?"
             coMm = New OleDb.OleDbCommand(sQL, coNn)
             coMm.Parameters.AddWithValue("?", P_Code)
             tB = coMm.ExecuteReader
             sQL = "delete from n_master where mcode like ?"
             coMm = New OleDb.OleDbCommand(sQL, coNn)
-            coMm.Parameters.AddWithValue("?", P_Code & "%")
+            coMm.Parameters.AddWithValue("?", P_Code & "____")
             tB = coMm.ExecuteReader
             sQL = "delete from n_mix where mcode like ?"
             coMm = New OleDb.OleDbCommand(sQL, coNn)
-            coMm.Parameters.AddWithValue("?", P_Code & "%")
+            coMm.Parameters.AddWithValue("?", P_Code & "M%")
             tB = coMm.ExecuteReader
             coNn.Close()
             Msg = P_Name + " 삭제 완료 !"

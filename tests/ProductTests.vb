@@ -132,10 +132,14 @@ Public Class ProductTests
         f.NewProductToolStripMenuItem.PerformClick()
         Same("새 제품", Db("P_fragrance", "select pname from n_product where pcode='A10002'"), "new product")
         Same(1, Db("P_fragrance", "select count(*) from n_mix where mcode='A10002M18001'"), "its mix")
+        Db("P_fragrance", "create table p as select * from n_product where pcode='A10001'; update p set pcode='A100020'; insert into n_product select * from p;" &
+           "create table t as select * from n_master where mcode='A100012001'; update t set mcode='A1000202001'; insert into n_master select * from t;" &
+           "create table u as select * from n_mix where mcode='A10001M12001'; update u set mcode='A100020M12001'; insert into n_mix select * from u")
         Runner.Answers.Enqueue(DialogResult.Yes) : Runner.Answers.Enqueue(DialogResult.Yes)
         f.ToolStrip_delproduct.PerformClick()
-        Same(0, Db("P_fragrance", "select count(*) from n_master where mcode like 'A10002%'"), "product deleted")
-        Same("A10001", Db("P_fragrance", "select group_concat(pcode) from n_product"), "other product kept")
+        Same(0, Db("P_fragrance", "select count(*) from n_master where mcode like 'A10002____'"), "product deleted")
+        Same("A10001,A100020", Db("P_fragrance", "select group_concat(pcode) from n_product"), "other products kept")
+        Same(2, Db("P_fragrance", "select (select count(*) from n_master where mcode='A1000202001')+(select count(*) from n_mix where mcode='A100020M12001')"), "its rows kept")
     End Sub
     ''' <summary>Names of the lines of the shown mix, from grid row 2 on.</summary>
     Private Shared Function Names(f As WindowsApplication1.product) As String

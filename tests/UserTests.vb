@@ -31,15 +31,20 @@ Public Class UserTests
         Same(1, list.Items.Count, "list after delete")
     End Sub
 
-    ' Q1: search a product, list its versions, show one, switch to its shorter second mix, delete it.
+    ' Q1: search a product, list its versions, show one, switch to its shorter second mix, delete it;
+    ' another product whose code begins with its code (A100010) is neither listed nor deleted.
     <Fact> Public Sub Product2Job()
-        Db("P_fragrance", "update n_master set m_no=2; insert into n_mix(mcode,m_name,no_mix,t_wonno,t_recipe) values('A10001M22001','둘째',1,1,'|669042'||char(31)||'-'||char(31)||'70'||char(31)||'0'||char(31)||'0'||char(31)||'0'||char(31)||'0'||char(31)||'0')")
+        Db("P_fragrance", "create table p as select * from n_product; update p set pcode='A100010',pname='다른'; insert into n_product select * from p;" &
+           "create table t as select * from n_master; update t set mcode='A1000102001'; insert into n_master select * from t;" &
+           "create table u as select * from n_mix; update u set mcode='A100010M12001'; insert into n_mix select * from u")
+        Db("P_fragrance", "update n_master set m_no=2 where mcode='A100012001'; insert into n_mix(mcode,m_name,no_mix,t_wonno,t_recipe) values('A10001M22001','둘째',1,1,'|669042'||char(31)||'-'||char(31)||'70'||char(31)||'0'||char(31)||'0'||char(31)||'0'||char(31)||'0'||char(31)||'0')")
         Dim f = Menu("제품2")
         Type(Part(f, "T_findproduct"), "샘플" & vbCr)
         Dim found = Part(f, "L_Product"), versions = Part(f, "L_mixHistory"), grid = Part(f, "G_p2"), tabs = Part(f, "Tab_selmix")
         Same("A10001", found.Items(0).Text, "product found")
         ClickItem(found, 0)
         Same("2001", versions.Items(0).SubItems(1).Text, "version listed")
+        Same(1, versions.Items.Count, "its versions only")
         ClickItem(versions, 0)
         Same("주정", grid.Item(0, 0).Value, "recipe shown")
         Check(Part(f, "T_info").Text.Contains("품목신고"), "info shown")
@@ -50,7 +55,7 @@ Public Class UserTests
         Runner.Answers.Enqueue(DialogResult.Yes)
         Runner.Answers.Enqueue(DialogResult.Yes)
         Part(f, "B_del_product2").PerformClick()
-        Same(0L, Db("P_fragrance", "select (select count(*) from n_product)+(select count(*) from n_master)+(select count(*) from n_mix)"), "rows left")
+        Same("A100010 A1000102001 A100010M12001", Db("P_fragrance", "select (select group_concat(pcode) from n_product)||' '||(select group_concat(mcode) from n_master)||' '||(select group_concat(mcode) from n_mix)"), "rows left")
     End Sub
 
     ' One letter is no search. A version found by its title sits under the headers and leads to its product's recipe.
