@@ -202,8 +202,8 @@ Partial Public Class product
     Private Sub T_Mtyield_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         If e.KeyChar = Chr(13) Then
             M_t_yield(S_Recipe) = T_Mtyield.Text
-            Calc_Recipe(sX)
-            Dis_Recipe(sX)
+            Calc_Recipe(S_Recipe)
+            Dis_Recipe(S_Recipe)
         End If
     End Sub
     Private Sub product_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
