@@ -202,8 +202,8 @@ Partial Public Class product
     Private Sub T_Mtyield_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         If e.KeyChar = Chr(13) Then
             M_t_yield(S_Recipe) = T_Mtyield.Text
-            Calc_Recipe(sX)
-            Dis_Recipe(sX)
+            Calc_Recipe(S_Recipe)
+            Dis_Recipe(S_Recipe)
         End If
     End Sub
     Private Sub product_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -456,7 +456,7 @@ Partial Public Class product
             'n_master 에 insert
             sQL = "select * from n_master where mcode like ? order by mcode desc"
             coMm = New OleDbCommand(sQL, coNn)
-            coMm.Parameters.AddWithValue("?", P_Code & "%")
+            coMm.Parameters.AddWithValue("?", P_Code & "____")
             tB = coMm.ExecuteReader
             If tB.Read Then
                 aa = tB("mcode")
