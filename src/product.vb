@@ -59,8 +59,9 @@ Partial Public Class product
     Friend WithEvents B_label_lab As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' Fills both version lists from n_master rows whose mcode starts with P_Code. Both lists are
-    ''' cleared first, so calling this again replaces the rows rather than adding duplicates.
+    ''' Fills both version lists from n_master rows whose mcode is P_Code plus a 4-character version.
+    ''' Both lists are cleared first, so calling this again replaces the rows rather than adding
+    ''' duplicates.
     ''' </summary>
     Sub Dis_mixHistory()
         ''加入history list
@@ -70,9 +71,9 @@ Partial Public Class product
         L_Mix_Rhistory.Items.Clear()
         sQL = "select * from n_master where mcode like ? order by mcode desc"
         coMm = New OleDbCommand(sQL, coNn)
-        ' OleDb matches ? placeholders by position, not by name. The trailing % makes this a
-        ' prefix match, and any % or _ inside P_Code also acts as a wildcard.
-        coMm.Parameters.AddWithValue("@mcode", P_Code & "%")
+        ' OleDb matches ? placeholders by position, not by name. The four _ match the version
+        ' suffix only, so another code that begins with P_Code is not listed.
+        coMm.Parameters.AddWithValue("@mcode", P_Code & "____")
         tB = coMm.ExecuteReader
 
         ' Counts every matching row, including those placed in the high-rated list.
@@ -127,7 +128,7 @@ Partial Public Class product
         L_mixhistory2.Items.Clear()
         sQL = "select * from n_master where mcode like ? order by mcode desc"
         coMm = New OleDbCommand(sQL, coNn)
-        coMm.Parameters.AddWithValue("@mcode", P_Code2 & "%")
+        coMm.Parameters.AddWithValue("@mcode", P_Code2 & "____")
         tB = coMm.ExecuteReader
 
         While tB.Read
