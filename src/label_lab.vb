@@ -139,8 +139,8 @@ L0:
         Dim TB2 As OleDbDataReader = coMm.ExecuteReader
 
         i = 0
-        ' At most 49 rows are loaded, into entries 1 to 49. Entries above the last row read keep
-        ' whatever they held before.
+        ' At most 49 rows are loaded, into entries 1 to 49. Entries above the last row read are
+        ' cleared up to entry 50, so none is left from an earlier, longer list.
         Do Until Not (TB2.Read() And i < 49)
             i = i + 1
             Scode(i) = TB2.Item("code1")
@@ -153,6 +153,11 @@ L0:
             Sname(i) = Replace((Sname(i)), "Pow.", "Powder")
             Sname(i) = Replace((Sname(i)), "Comp.", "Compound")
         Loop
+        For j = i + 1 To 50
+            Scode(j) = ""
+            Sname(j) = ""
+            Storage(j) = ""
+        Next j
         TB2.Close()
         coNn.Close()
         Cursor = Cursors.Default
