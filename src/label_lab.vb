@@ -714,7 +714,7 @@ L0:
                 Font_Name = T_fontname4.Text
                 Font_Size = CInt(T_fontsize4.Text)
 
-                ' The date line always uses regular style, and Ck_date is not read while drawing.
+                ' The date line always uses regular style, and is drawn only when Ck_date is checked.
                 printFont = New Font(Font_Name, Font_Size)
 
                 ch_left = Strings.Left(T_align4.Text, 1)
@@ -733,7 +733,7 @@ L0:
                 outtx = ix_left + pTx + os_c
                 TxT = T_year.Text
                 outty = ict + os_y + Val(T_topcell4.Text) * cTc
-                e.Graphics.DrawString(TxT, printFont, Brushes.Black, outtx, outty, ft)
+                If Ck_date.Checked Then e.Graphics.DrawString(TxT, printFont, Brushes.Black, outtx, outty, ft)
 
             End If
         Next

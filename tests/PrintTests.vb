@@ -191,4 +191,17 @@ Public Class PrintTests
         Click(l, "bs3")
         Check(Ink(Pages(l, "docToPrint")(0), New Rectangle(0, 0, 827, 1169)) > 20, "entry 1 printed at position 3")
     End Sub
+
+    <Fact> Public Sub LabLabelShowsOnlyTheNewTeamAndTheDateAsSet()
+        Click(Open(), "B_label_lab")
+        Dim l = Forms.label_lab
+        Click(l, "B_team1")
+        Dim g As DataGridView = Part(l, "G_list")
+        Edit(g, 1, 1, "바닐라")
+        Click(l, "B_team3")
+        Same("", g.Item(1, 1).Value, "no entry left from the longer list")
+        Dim dated = Ink(Pages(l, "docToPrint")(0), New Rectangle(0, 0, 827, 1169))
+        CType(Part(l, "Ck_date"), CheckBox).Checked = False
+        Check(Ink(Pages(l, "docToPrint")(0), New Rectangle(0, 0, 827, 1169)) < dated, "date left off")
+    End Sub
 End Class
