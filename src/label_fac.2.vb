@@ -317,6 +317,7 @@ Partial Public Class label_fac
                     If XX > 200 Then Exit Do
                 Loop
             End With
+            tB.Close() : coNn.Close()
         End If
         Me.Cursor = Cursors.Default
     End Sub
