@@ -138,6 +138,7 @@ Public Class User
                 If tB.Read Then
                     sN = tB.Item("serial") + 1
                 End If
+                tB.Close()
 
                 sQL2 = " insert into insa ("
                 sQL2 += "serial,name,team,company,won_tb,sabun,pass,p20,[date],[access],p1"
@@ -172,7 +173,6 @@ Public Class User
                 coMm.Parameters.AddWithValue("?", Font_Name)
                 coMm.ExecuteNonQuery()
 
-                tB.Close()
                 coNn.Close()
                 Me.Cursor = Cursors.Default
             End If
