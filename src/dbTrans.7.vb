@@ -66,8 +66,8 @@ Partial Public Class dbTrans
                     If Len(strx) > 1 Then aa2 = aa2 & strx & vbCrLf
                 Next j
 
-                ll2 = tB("L1")
-                ll5 = tB("L5")
+                ll2 = tB("L1") & ""
+                ll5 = tB("L5") & ""
 
                 ' Any text shorter than two characters is stored as "-", so these columns never
                 ' receive an empty string.
@@ -526,13 +526,13 @@ Partial Public Class dbTrans
             coMm2.Parameters.AddWithValue("@w_memo6", aa)
             ' Left cuts each value to at most this many characters; shorter values pass through
             ' unchanged.
-            coMm2.Parameters.AddWithValue("@w_fx1", Strings.Left(tB("solubility"), 80))
-            coMm2.Parameters.AddWithValue("@w_fx2", Strings.Left(tB("solubility2"), 80))
-            coMm2.Parameters.AddWithValue("@w_fx3", Strings.Left(tB("mf"), 40))
-            coMm2.Parameters.AddWithValue("@w_fx4", Strings.Left(tB("cas"), 20))
-            coMm2.Parameters.AddWithValue("@w_fx5", Strings.Left(tB("fema"), 20))
-            coMm2.Parameters.AddWithValue("@w_fx6", Strings.Left(tB("e_no"), 20))
-            coMm2.Parameters.AddWithValue("@w_fx7", Strings.Left(tB("jecfa"), 20))
+            coMm2.Parameters.AddWithValue("@w_fx1", Strings.Left(tB("solubility") & "", 80))
+            coMm2.Parameters.AddWithValue("@w_fx2", Strings.Left(tB("solubility2") & "", 80))
+            coMm2.Parameters.AddWithValue("@w_fx3", Strings.Left(tB("mf") & "", 40))
+            coMm2.Parameters.AddWithValue("@w_fx4", Strings.Left(tB("cas") & "", 20))
+            coMm2.Parameters.AddWithValue("@w_fx5", Strings.Left(tB("fema") & "", 20))
+            coMm2.Parameters.AddWithValue("@w_fx6", Strings.Left(tB("e_no") & "", 20))
+            coMm2.Parameters.AddWithValue("@w_fx7", Strings.Left(tB("jecfa") & "", 20))
             i = coMm2.ExecuteNonQuery
 
         Loop

@@ -14,6 +14,7 @@ Public Class DbTransTests
            "insert into wonspec values('100001','  sweet.','bp 285','mp 81','white','note.');" &
            "insert into wonspec values('100002',' x.',NULL,NULL,NULL,NULL);" &
            "insert into additive values(1,'Citric acid','C2','C3','C4','C5','산미료','allergen','acid','A-1','99%','note','powder','153','310','-','1.4','1.66','water','ethanol','C6H8O7','77-92-9','2306','E330','218');" &
+           "insert into additive(serial,name1,name2,name3,name4,name5) values(2,'Malic acid','M2','M3','M4','M5');" &
            "insert into [1st] values(1,'A-1','F-9','Maker Co',12.5,'15000');" &
            "insert into density values(1,'Vanillin','ERP-A',160,170,140,150);")
         Click(d, "B_wongen", "B_newspec", "B_wontrans", "B_chspec", "B_wonchem", "B_ch_cost", "B_chnspec",
@@ -25,6 +26,8 @@ Public Class DbTransTests
         ' Slip: Button6 updated n_won_spec, which has no w_tx columns.
         Same("allergen| A-1 Citric acid|F-9|11|Maker Co|12.5 -> 15000", Db("wfragrance", "select class2||'|'||wname||'|'||w_tx1||'|'||w_v3||'|'||w_tx7||'|'||w_tx8 from n_won_gen where wcode='500001'"), "additive, price, KFDA")
         Same("77-92-9", Db("wfragrance", "select w_fx4 from n_won_spec where wcode='500001'"), "additive-> spec")
+        ' Slip: a null text column stopped the copy.
+        Same("Malic acid|", Db("wfragrance", "select wname||'|'||w_fx1 from n_won_spec where wcode='500002'"), "null additive fields")
     End Sub
 
     <Fact> Public Sub Products()
@@ -36,13 +39,14 @@ Public Class DbTransTests
            "insert into mix values('B10001M12001','Peach mix',2,'300011','-','-',100,1,0,1,100),('B10001S12001','sub',1,'300012',NULL,NULL,10,1,0,1,100);" &
            "insert into recipe(rcode,wonno,W11,W12,Q11,Q12) values('B10001M1P2001',2,'300011','669042',60,40),('B10001M1P20012',2,NULL,NULL,55,45);" &
            "insert into semi_recipe(semi_code,semi_name,s_by,s_date,s_wonno,s_yield,w11,w12,q11,q12) values('A00001','Semi base','홍길동','2005-03-01',2,98,'300011','669042',70,30);" &
-           "insert into huga(pcode,L1,l2,L5,p1) values('B10001','Peach label','line2','L5 text','p one');")
+           "insert into huga(pcode,L1,l2,L5,p1) values('B10001','Peach label','line2','L5 text','p one'),('C10001',NULL,NULL,NULL,NULL);")
         Click(d, "B_nmaster", "B_N_mix", "B_mmaster_trans", "B_mix_trans", "B_semirecipe", "B_semimix", "B_pinfotrans",
               "Button1", "B_tans_smix", "B_semiqq", "B_semipinfo", "Button3", "B_noHistory")
         Same("Peach|2005-03-01|Peach flavor|5000.0|40.0|홍길동|Peach label|L5 text|2.0|1", Db("P_fragrance", "select m_title||'|'||rdate||'|'||p_name||'|'||p_price||'|'||no_box||'|'||s15||'|'||s0||'|'||s2||'|'||m_eval||'|'||s_no from n_master where mcode='B100012001'"), "master, pinfo, huga")
         ' Slips: null fields wrote the previous product's name, or repeated lines of the label texts.
         Same("-", Db("P_fragrance", "select p_name from n_master where mcode='C100012001'"), "null pname")
         Same("line2" & vbCrLf & "|p one" & vbCrLf, Db("P_fragrance", "select s9||'|'||s10 from n_master where mcode='B100012001'"), "huga lines")
+        Same("-|-", Db("P_fragrance", "select s0||'|'||s2 from n_master where mcode='C100012001'"), "null L1, L5")
         Same("3.0|반제품|Semi base", Db("P_fragrance", "select (select m_eval from n_master where mcode='B100016001')||'|'||p_class||'|'||p_name from n_master where mcode='A000012001'"), "6000 ->e_val, semi master")
         Same("|300012,10,1,0", Db("P_fragrance", "select s_recipe from n_master where mcode='B100012001'"), "S_recipe")
         Same("2|Peach mix|300011|2|" & "|300011" & us & us & "60" & us & "55" & us & "0" & us & "0" & us & "0" & us & "0|669042" & us & us & "40" & us & "45" & us & "0" & us & "0" & us & "0" & us & "0", Db("P_fragrance", "select t_wonno||'|'||m_name||'|'||woncode||'|'||no_mix||'|'||t_recipe from n_mix where mcode='B10001M12001'"), "Mix, T_recipe")
