@@ -89,6 +89,7 @@ Partial Public Class dbTrans
                 Next
                 Dim sret As Short = coMm2.ExecuteNonQuery()
             End While
+            tB3.Close()
         End While
         tB.Close()
         coNn.Close()
@@ -396,6 +397,7 @@ Partial Public Class dbTrans
                             ' S_no slots of the form "|woncode,volratio,density,or".
                             v_recipe &= "| -,0,0,0"
                         End If
+                        tB2.Close()
                     Next
                     sQL3 &= " where mcode =?"
                     t3.Text = sQL3
@@ -403,6 +405,7 @@ Partial Public Class dbTrans
                     coMm2.Parameters.AddWithValue("?", v_recipe)
                     coMm2.Parameters.AddWithValue("?", v_mcode)
                     tB2 = coMm2.ExecuteReader
+                    tB2.Close()
 
                 End If
             End If

@@ -99,6 +99,7 @@ Partial Public Class dbTrans
                 j = coMm2.ExecuteNonQuery
 
             Loop
+            tB3.Close()
 
         Loop
         tB.Close()
@@ -598,6 +599,7 @@ Partial Public Class dbTrans
                 i = coMm2.ExecuteNonQuery
 
             Loop
+            tB3.Close()
         Loop
         tB.Close()
 
