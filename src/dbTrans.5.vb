@@ -243,7 +243,8 @@ Partial Public Class dbTrans
                 ' The comments are sent as long Unicode text to match the ntext columns.
                 coMm2.Parameters.Add("?", OleDbType.LongVarWChar).Value = v_c1
                 coMm2.Parameters.Add("?", OleDbType.LongVarWChar).Value = v_c2
-                Dim sret As Short = coMm2.ExecuteNonQuery()
+                Dim sret As Short = 0
+                sret = coMm2.ExecuteNonQuery()
                 ' A zero row count appends the SQL to T_4 as a record of the failed insert.
                 If sret = 0 Then T_4.Text &= sQL2
             Else
