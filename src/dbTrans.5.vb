@@ -14,9 +14,9 @@ Partial Public Class dbTrans
         coNn = New OleDbConnection(Sql_P)
         coNn.Open()
 
-        ' Any failing statement is skipped and the loop goes on, so a row whose update fails is
-        ' passed over with no message.
-        On Error Resume Next
+        ' Any failing statement jumps to label 100, which shows the last statement built and
+        ' ends the run without reporting it as completed.
+        On Error GoTo 100
         sQL = "select * from n_product order by pcode"
         coMm = New OleDbCommand(sQL, coNn)
         tB = coMm.ExecuteReader
@@ -39,7 +39,7 @@ Partial Public Class dbTrans
                 Dim aa2 As String = "-"
                 Dim vals As New List(Of Object)
 
-                aa2 = tB.Item("pname")
+                If IsDBNull(tB.Item("pname")) = False Then aa2 = tB.Item("pname")
                 aa2 = Replace(aa2, Chr(39), "’")
 
                 sQL2 = " update n_master set "
@@ -95,6 +95,10 @@ Partial Public Class dbTrans
         coNn.Close()
         Me.Cursor = System.Windows.Forms.Cursors.Default
         MsgBox("작업 완료")
+        Exit Sub
+
+100:
+        MsgBox(sQL2)
     End Sub
 #End Region
 #Region " Mix Table "
@@ -354,7 +358,7 @@ Partial Public Class dbTrans
     ''' Builds s_recipe for each master code from its S sub-mix rows in the Mix table.
     ''' </summary>
     Private Sub B_tans_smix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_tans_smix.Click
-        On Error Resume Next
+        On Error GoTo 100
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         coNn = New OleDbConnection(Sql_P)
 
@@ -375,7 +379,8 @@ Partial Public Class dbTrans
                 t1.Text = WNo
                 Application.DoEvents()
 
-                S_no = tB.Item("s_no")
+                S_no = 0
+                If IsDBNull(tB.Item("s_no")) = False Then S_no = tB.Item("s_no")
                 If S_no > 0 Then
 
                     P_Code = Strings.Left(v_mcode, 6)
