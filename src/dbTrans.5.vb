@@ -14,9 +14,9 @@ Partial Public Class dbTrans
         coNn = New OleDbConnection(Sql_P)
         coNn.Open()
 
-        ' Any failing statement is skipped and the loop goes on, so a row whose update fails is
-        ' passed over with no message.
-        On Error Resume Next
+        ' Any failing statement jumps to label 100, which shows the last statement built and
+        ' ends the run without reporting it as completed.
+        On Error GoTo 100
         sQL = "select * from n_product order by pcode"
         coMm = New OleDbCommand(sQL, coNn)
         tB = coMm.ExecuteReader
@@ -39,7 +39,7 @@ Partial Public Class dbTrans
                 Dim aa2 As String = "-"
                 Dim vals As New List(Of Object)
 
-                aa2 = tB.Item("pname")
+                If IsDBNull(tB.Item("pname")) = False Then aa2 = tB.Item("pname")
                 aa2 = Replace(aa2, Chr(39), "’")
 
                 sQL2 = " update n_master set "
@@ -89,11 +89,16 @@ Partial Public Class dbTrans
                 Next
                 Dim sret As Short = coMm2.ExecuteNonQuery()
             End While
+            tB3.Close()
         End While
         tB.Close()
         coNn.Close()
         Me.Cursor = System.Windows.Forms.Cursors.Default
         MsgBox("작업 완료")
+        Exit Sub
+
+100:
+        MsgBox(sQL2)
     End Sub
 #End Region
 #Region " Mix Table "
@@ -242,7 +247,8 @@ Partial Public Class dbTrans
                 ' The comments are sent as long Unicode text to match the ntext columns.
                 coMm2.Parameters.Add("?", OleDbType.LongVarWChar).Value = v_c1
                 coMm2.Parameters.Add("?", OleDbType.LongVarWChar).Value = v_c2
-                Dim sret As Short = coMm2.ExecuteNonQuery()
+                Dim sret As Short = 0
+                sret = coMm2.ExecuteNonQuery()
                 ' A zero row count appends the SQL to T_4 as a record of the failed insert.
                 If sret = 0 Then T_4.Text &= sQL2
             Else
@@ -352,7 +358,7 @@ Partial Public Class dbTrans
     ''' Builds s_recipe for each master code from its S sub-mix rows in the Mix table.
     ''' </summary>
     Private Sub B_tans_smix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_tans_smix.Click
-        On Error Resume Next
+        On Error GoTo 100
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         coNn = New OleDbConnection(Sql_P)
 
@@ -373,7 +379,8 @@ Partial Public Class dbTrans
                 t1.Text = WNo
                 Application.DoEvents()
 
-                S_no = tB.Item("s_no")
+                S_no = 0
+                If IsDBNull(tB.Item("s_no")) = False Then S_no = tB.Item("s_no")
                 If S_no > 0 Then
 
                     P_Code = Strings.Left(v_mcode, 6)
@@ -396,6 +403,7 @@ Partial Public Class dbTrans
                             ' S_no slots of the form "|woncode,volratio,density,or".
                             v_recipe &= "| -,0,0,0"
                         End If
+                        tB2.Close()
                     Next
                     sQL3 &= " where mcode =?"
                     t3.Text = sQL3
@@ -403,6 +411,7 @@ Partial Public Class dbTrans
                     coMm2.Parameters.AddWithValue("?", v_recipe)
                     coMm2.Parameters.AddWithValue("?", v_mcode)
                     tB2 = coMm2.ExecuteReader
+                    tB2.Close()
 
                 End If
             End If
