@@ -78,32 +78,29 @@ Public Class mySet
         coNn = New OleDbConnection(Sql_P)
         coNn.Open()
 
-        Try
-            sQL = "update N_set set "
-            sQL = sQL & " sv2=" & Cu_Cur(3)
-            sQL = sQL & ",sv3=" & Cu_Cur(4)
-            sQL = sQL & ",sv4=" & Cu_Cur(5)
-            sQL = sQL & ",sv5=" & Cu_Cur(6)
-            sQL = sQL & ",sv6=" & Cu_Cur(7)
-            sQL = sQL & ",sv7=" & Cu_Cur(8)
-            sQL = sQL & ",sv8=" & Cu_Cur(9)
-            sQL = sQL & ",sv9=" & Cu_Cur(10)
+        sQL = "update N_set set "
+        sQL = sQL & " sv2=" & Cu_Cur(3)
+        sQL = sQL & ",sv3=" & Cu_Cur(4)
+        sQL = sQL & ",sv4=" & Cu_Cur(5)
+        sQL = sQL & ",sv5=" & Cu_Cur(6)
+        sQL = sQL & ",sv6=" & Cu_Cur(7)
+        sQL = sQL & ",sv7=" & Cu_Cur(8)
+        sQL = sQL & ",sv8=" & Cu_Cur(9)
+        sQL = sQL & ",sv9=" & Cu_Cur(10)
 
-            sQL = sQL & " where id =100"
-            coMm = New OleDbCommand(sQL, coNn)
-            coMm.ExecuteNonQuery()
-            sQL = "update N_set set "
-            sQL = sQL & " sv1=" & Cu_Fob(1)
-            sQL = sQL & ",sv2=" & Cu_Fob(2)
-            sQL = sQL & ",sv3=" & Cu_Fob(3)
+        sQL = sQL & " where id =100"
+        coMm = New OleDbCommand(sQL, coNn)
+        coMm.ExecuteNonQuery()
+        sQL = "update N_set set "
+        sQL = sQL & " sv1=" & Cu_Fob(1)
+        sQL = sQL & ",sv2=" & Cu_Fob(2)
+        sQL = sQL & ",sv3=" & Cu_Fob(3)
 
-            sQL = sQL & " where id =101"
-            coMm = New OleDbCommand(sQL, coNn)
-            coMm.ExecuteNonQuery()
-            MsgBox("변경 저장 완료")
-        Finally
-            coNn.Close()
-        End Try
+        sQL = sQL & " where id =101"
+        coMm = New OleDbCommand(sQL, coNn)
+        coMm.ExecuteNonQuery()
+        MsgBox("변경 저장 완료")
+        coNn.Close()
     End Sub
     Private Sub B_changePass_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_changePass.Click
         coNn = New OleDbConnection(Sql_U)
