@@ -30,6 +30,7 @@ Partial Public Class Won
             While tB.Read()
                 sN = sN + 1
                 MultiText = tB.Item("T_Recipe")
+                M_wonNo(0) = 0
                 If Len(MultiText) > 2 Then
                     ' A recipe is a "|" separated list of "code,quantity" entries. Recipes of two
                     ' characters or fewer are skipped, and so are entries of three characters or
