@@ -102,7 +102,7 @@ Partial Public Class Won
         '
         For y = 1 To 14
             ' These are zeroed so that a material without a nutrition row shows zeros.
-            Nu_Pt(y) = 0
+            Nu_Pt(y) = 0 : Nu_Vita(y) = 0 : Nu_Mine(y) = 0
         Next
         '
         '-----------------------------------------
