@@ -298,6 +298,7 @@ Partial Public Class Won
             For y = 0 To 4
                 .Item(3, y).Value = CoST(y + 1, 1) * X
                 .Item(4, y).Value = Format(CoST(y + 1, 1), sC)
+                .Item(4, y).Tag = CoST(y + 1, 1)
                 .Item(5, y).Value = Format(CoST(y + 1, 2), sC)
             Next
         End With
@@ -367,14 +368,14 @@ Partial Public Class Won
             sQL &= ",wNAME4=?" : coMm.Parameters.AddWithValue("@wname4", .Item(1, 3).Value & "")
             sQL &= ",wNAME5=?" : coMm.Parameters.AddWithValue("@wname5", .Item(1, 4).Value & "")
             For y = 1 To 5
-                aa = .Item(4, y - 1).Value
-                ' Commas from the display format are removed first, since Val stops at a comma:
-                ' "1,250" would read as 1.
+                ' The cell's Tag holds the exact price shown, since currency 2 is shown rounded.
+                aa = .Item(4, y - 1).Tag
+                ' Commas are removed first, since Val stops at a comma: "1,250" would read as 1.
                 aa = Replace(aa, ",", "")
                 sQL &= ",w_COST" & Trim(Str(y)) & "=" & Val(aa)
                 ' History shifts only when a price differs from the loaded one, so saving
                 ' unchanged prices keeps the history intact.
-                If Val(aa) <> CoST(y, 4) Then 'ราคาเดิม
+                If CSng(Val(aa)) <> CoST(y, 4) Then 'ราคาเดิม
                     CoST(y, 3) = CoST(y, 2) ''ราคา ซื้อ แพงกว่า
                     CoST(y, 2) = CoST(y, 4) ''ราคา นำไปคำนวณ
                     CoST(y, 4) = Val(aa)
