@@ -62,7 +62,7 @@ Partial Public Class product
                 ' Ingredient i goes to grid row i - 1 + yTy. With yTy = 2, ingredient 1 sits in
                 ' row 2. The header row 0 is written only when yTy > 1.
                 Rw = i - 1 + yTy
-                If Rw > .RowCount - 1 Then Exit Sub
+                If Rw > .RowCount - 1 Then Exit For
                 W_iN(sX, i) = i
                 Select Case W_Add(sX, i)
                     Case 0, 1, 2, 3 : W_Cr_insert = 1 'Q,▲,추가, 다음에 삽입

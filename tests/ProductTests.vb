@@ -213,6 +213,17 @@ Public Class ProductTests
         Same(f.T_wonNo.Text, G(f, 0, CInt(f.T_wonNo.Text) + 1), "raw cache view to its last entry")
     End Sub
 
+    ' A mix with more lines than the grid has rows (left so by the raw cache view) is redrawn by
+    ' a name style pick and still takes edits.
+    <Fact> Public Sub LongMixAfterRawView()
+        Db("P_fragrance", "update n_mix set md_calc=0, t_wonno=12, t_recipe=@p0", String.Concat(Enumerable.Repeat("|300011" & Chr(31) & "-" & Chr(31) & "50" & Chr(31) & "0" & Chr(31) & "0" & Chr(31) & "0" & Chr(31) & "0" & Chr(31) & "0", 12)))
+        Dim f = Open()
+        Raise(f.L_status, "OnClick", EventArgs.Empty)
+        f.Ms_wname1.PerformClick()
+        Edit(f, 8, 2, "70")
+        Same("620", f.T_Total.Text, "total after the edit")
+    End Sub
+
     <Fact> Public Sub EditsQuantitiesAndMixes()
         Db("P_fragrance", "update n_mix set m_tank=200")
         Dim f = Open()
