@@ -422,9 +422,9 @@ Partial Public Class product
         ' Columns 2, 4 and 5 have no case; the redisplay below writes over what was typed there.
         Select Case Cn
             Case 0
-                ' Ta is still 0 here, so every existing position moves up by one before the edited
-                ' row takes the typed number. The list is then sorted with key 4, reread and
-                ' renumbered 1 to M_wonNo.
+                ' Positions from the typed number Ta on move up by one before the edited row takes
+                ' it. The list is then sorted with key 4, reread and renumbered 1 to M_wonNo.
+                Ta = Val(Strx)
                 For jJ = 1 To M_wonNo(S_Recipe)
                     If W_iN(S_Recipe, jJ) >= Ta Then W_iN(S_Recipe, jJ) = W_iN(S_Recipe, jJ) + 1
                 Next
