@@ -177,7 +177,7 @@ Partial Public Class product
 
             ' Rows were over-allocated to 105 for writing; this trims the grid to the rows used,
             ' including the two summary rows.
-            .RowCount = iG_II + 3
+            .RowCount = iG_II + 4
         End With
     End Sub
 
