@@ -270,7 +270,7 @@ Partial Public Class product
     Public Sub Won_Delete()
         Dim aa As Short
         Dim j As Short
-        If K_Row < 1 Then Return
+        If K_Row < 1 Or K_Row > M_wonNo(S_Recipe) Then Return
         sX = S_Recipe
 
         ' The row is pushed onto the undo arrays before it is cleared, so it can be restored.

@@ -185,6 +185,10 @@ Public Class ProductTests
         Cell(f, 6, 2)
         f.Tool_Mix_delete.PerformClick()
         Same(5, f.T_wonNo.Text, "line count")
+        Dim kept = Names(f)
+        Cell(f, 6, 8)
+        f.B_delWon.PerformClick()
+        Same(kept, Names(f), "a row below the last line deletes nothing")
     End Sub
     ' A line's cells move with it when a position or add flag is typed. Setting the line count
     ' keeps the last line (T_wonNo + Enter); the raw cache view (L_status) shows every entry.
