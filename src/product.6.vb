@@ -21,10 +21,11 @@ Partial Public Class product
         If tB.Read = True Then
             aa = tB("pcode")
             ' The new code is the first character plus the last five characters read as a number
-            ' plus one. For example, "B12345" becomes "B12346".
+            ' plus one, kept at five digits. For example, "B12345" becomes "B12346" and "B00123"
+            ' becomes "B00124".
             aa2 = Microsoft.VisualBasic.Right(aa, 5)
             sN = Val(aa2) + 1
-            P_Code = Microsoft.VisualBasic.Left(aa, 1) + Trim(Str(sN))
+            P_Code = Microsoft.VisualBasic.Left(aa, 1) + Format(sN, "00000")
             sQL2 = " insert into n_product ("
             sQL2 = sQL2 & "pcode,pname,price,class"
             sQL2 = sQL2 & ",pro,no_reg,no_test,p_by,p_date,sel_now"

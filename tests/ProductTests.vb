@@ -102,13 +102,14 @@ Public Class ProductTests
 
     ' Also: a new version's n_mix row keeps the mix weight in weight mode (the seeded mix has density
     ' 0.8, so its volume differs), and the factory grid reads back unchanged after save and reload.
+    ' The new product's code keeps the zeros of the highest code.
     <Fact> Public Sub RegistersSavesAndDeletes()
-        Db("P_fragrance", "update n_mix set m_density=0.8")
+        Db("P_fragrance", "update n_mix set m_density=0.8; create table p as select * from n_product; update p set pcode='B00123'; insert into n_product select * from p")
         Dim f = Open()
         f.Right_Main.SelectedIndex = 1
         f.T_pname.Text = "새 이름"
         CType(f.Controls.Find("B_Save_Pspec", True)(0), Button).PerformClick()
-        Same("새 이름", Db("P_fragrance", "select pname from n_product"), "header saved")
+        Same("새 이름", Db("P_fragrance", "select pname from n_product where pcode='A10001'"), "header saved")
         Check(f.Text.StartsWith("새 이름 :"), "title " & f.Text)
         f.T_title2.Text = "T2"
         f.g_Fac.CurrentCell = f.g_Fac(0, 0)
@@ -130,12 +131,12 @@ Public Class ProductTests
         Same("A100012001", Texts(f.L_mixHistory), "versions left")
         Runner.Answers.Enqueue("새 제품")
         f.NewProductToolStripMenuItem.PerformClick()
-        Same("새 제품", Db("P_fragrance", "select pname from n_product where pcode='A10002'"), "new product")
-        Same(1, Db("P_fragrance", "select count(*) from n_mix where mcode='A10002M18001'"), "its mix")
+        Same("새 제품", Db("P_fragrance", "select pname from n_product where pcode='B00124'"), "new product")
+        Same(1, Db("P_fragrance", "select count(*) from n_mix where mcode='B00124M18001'"), "its mix")
         Runner.Answers.Enqueue(DialogResult.Yes) : Runner.Answers.Enqueue(DialogResult.Yes)
         f.ToolStrip_delproduct.PerformClick()
-        Same(0, Db("P_fragrance", "select count(*) from n_master where mcode like 'A10002%'"), "product deleted")
-        Same("A10001", Db("P_fragrance", "select group_concat(pcode) from n_product"), "other product kept")
+        Same(0, Db("P_fragrance", "select count(*) from n_master where mcode like 'B00124%'"), "product deleted")
+        Same("A10001,B00123", Db("P_fragrance", "select group_concat(pcode) from n_product"), "other products kept")
     End Sub
     ''' <summary>Names of the lines of the shown mix, from grid row 2 on.</summary>
     Private Shared Function Names(f As WindowsApplication1.product) As String
