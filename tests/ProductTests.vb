@@ -102,13 +102,14 @@ Public Class ProductTests
 
     ' Also: a new version's n_mix row keeps the mix weight in weight mode (the seeded mix has density
     ' 0.8, so its volume differs), and the factory grid reads back unchanged after save and reload.
+    ' The new product's code keeps the zeros of the highest code.
     <Fact> Public Sub RegistersSavesAndDeletes()
-        Db("P_fragrance", "update n_mix set m_density=0.8")
+        Db("P_fragrance", "update n_mix set m_density=0.8; create table p as select * from n_product; update p set pcode='B00123'; insert into n_product select * from p")
         Dim f = Open()
         f.Right_Main.SelectedIndex = 1
         f.T_pname.Text = "새 이름"
         CType(f.Controls.Find("B_Save_Pspec", True)(0), Button).PerformClick()
-        Same("새 이름", Db("P_fragrance", "select pname from n_product"), "header saved")
+        Same("새 이름", Db("P_fragrance", "select pname from n_product where pcode='A10001'"), "header saved")
         Check(f.Text.StartsWith("새 이름 :"), "title " & f.Text)
         f.T_title2.Text = "T2"
         f.g_Fac.CurrentCell = f.g_Fac(0, 0)
@@ -130,16 +131,16 @@ Public Class ProductTests
         Same("A100012001", Texts(f.L_mixHistory), "versions left")
         Runner.Answers.Enqueue("새 제품")
         f.NewProductToolStripMenuItem.PerformClick()
-        Same("새 제품", Db("P_fragrance", "select pname from n_product where pcode='A10002'"), "new product")
-        Same(1, Db("P_fragrance", "select count(*) from n_mix where mcode='A10002M18001'"), "its mix")
-        Db("P_fragrance", "create table p as select * from n_product where pcode='A10001'; update p set pcode='A100020'; insert into n_product select * from p;" &
-           "create table t as select * from n_master where mcode='A100012001'; update t set mcode='A1000202001'; insert into n_master select * from t;" &
-           "create table u as select * from n_mix where mcode='A10001M12001'; update u set mcode='A100020M12001'; insert into n_mix select * from u")
+        Same("새 제품", Db("P_fragrance", "select pname from n_product where pcode='B00124'"), "new product")
+        Same(1, Db("P_fragrance", "select count(*) from n_mix where mcode='B00124M18001'"), "its mix")
+        Db("P_fragrance", "create table p2 as select * from n_product where pcode='A10001'; update p2 set pcode='B001240'; insert into n_product select * from p2;" &
+           "create table t as select * from n_master where mcode='A100012001'; update t set mcode='B0012402001'; insert into n_master select * from t;" &
+           "create table u as select * from n_mix where mcode='A10001M12001'; update u set mcode='B001240M12001'; insert into n_mix select * from u")
         Runner.Answers.Enqueue(DialogResult.Yes) : Runner.Answers.Enqueue(DialogResult.Yes)
         f.ToolStrip_delproduct.PerformClick()
-        Same(0, Db("P_fragrance", "select count(*) from n_master where mcode like 'A10002____'"), "product deleted")
-        Same("A10001,A100020", Db("P_fragrance", "select group_concat(pcode) from n_product"), "other products kept")
-        Same(2, Db("P_fragrance", "select (select count(*) from n_master where mcode='A1000202001')+(select count(*) from n_mix where mcode='A100020M12001')"), "its rows kept")
+        Same(0, Db("P_fragrance", "select count(*) from n_master where mcode like 'B00124____'"), "product deleted")
+        Same("A10001,B00123,B001240", Db("P_fragrance", "select group_concat(pcode) from n_product"), "other products kept")
+        Same(2, Db("P_fragrance", "select (select count(*) from n_master where mcode='B0012402001')+(select count(*) from n_mix where mcode='B001240M12001')"), "its rows kept")
     End Sub
     ''' <summary>Names of the lines of the shown mix, from grid row 2 on.</summary>
     Private Shared Function Names(f As WindowsApplication1.product) As String
@@ -189,6 +190,10 @@ Public Class ProductTests
         Cell(f, 6, 2)
         f.Tool_Mix_delete.PerformClick()
         Same(5, f.T_wonNo.Text, "line count")
+        Dim kept = Names(f)
+        Cell(f, 6, 8)
+        f.B_delWon.PerformClick()
+        Same(kept, Names(f), "a row below the last line deletes nothing")
     End Sub
     ' A line's cells move with it when a position or add flag is typed. Setting the line count
     ' keeps the last line (T_wonNo + Enter); the raw cache view (L_status) shows every entry.
@@ -199,6 +204,9 @@ Public Class ProductTests
         Same("메모,정제수,주정,", Names(f), "sorted by quantity")
         Edit(f, 0, 4, "1")
         Same("주정,메모,정제수,|60", Names(f) & "|" & G(f, 14, 2), "moved to the top with its %")
+        Edit(f, 0, 2, "3")
+        Same("메모,주정,정제수,", Names(f), "moved down before the third")
+        Edit(f, 0, 3, "1")
         Edit(f, 1, 2, "1")
         Same("메모,정제수,주정,|60", Names(f) & "|" & G(f, 14, 4), "add flag sorts it last with its %")
         f.B_sort_P.PerformClick()
@@ -215,6 +223,17 @@ Public Class ProductTests
         Same("300011", Db("P_fragrance", "select woncode from n_mix"), "balance line")
         Raise(f.L_status, "OnClick", EventArgs.Empty)
         Same(f.T_wonNo.Text, G(f, 0, CInt(f.T_wonNo.Text) + 1), "raw cache view to its last entry")
+    End Sub
+
+    ' A mix with more lines than the grid has rows (left so by the raw cache view) is redrawn by
+    ' a name style pick and still takes edits.
+    <Fact> Public Sub LongMixAfterRawView()
+        Db("P_fragrance", "update n_mix set md_calc=0, t_wonno=12, t_recipe=@p0", String.Concat(Enumerable.Repeat("|300011" & Chr(31) & "-" & Chr(31) & "50" & Chr(31) & "0" & Chr(31) & "0" & Chr(31) & "0" & Chr(31) & "0" & Chr(31) & "0", 12)))
+        Dim f = Open()
+        Raise(f.L_status, "OnClick", EventArgs.Empty)
+        f.Ms_wname1.PerformClick()
+        Edit(f, 8, 2, "70")
+        Same("620", f.T_Total.Text, "total after the edit")
     End Sub
 
     <Fact> Public Sub EditsQuantitiesAndMixes()
