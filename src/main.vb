@@ -1693,7 +1693,7 @@ Module main
 
     Public Sub Anal_TWonlist(ByRef Wcode As String)
         Dim Fc As String = UCase(Left(Wcode, 1))
-        sSs = P_mixNo
+        Dim sSs As Short = P_mixNo
         Dim i As Short, j As Short
         If Fc >= "A" And Fc < "X" Then
             For X = 1 To P_IncPro
@@ -1797,7 +1797,6 @@ Module main
                     Next
                 End If
                 If cK_Find = 1 Then
-                    ' Recu works only while sSs is 10 or less, and leaves it at 11 to 30.
                     sSs = 0
                     Anal_P_TotalWon_Use_Recu(Wc, Q, md)
                 Else
@@ -1842,6 +1841,7 @@ Module main
         Dim Fc As String
         Dim c As Short, d As Short
         Dim Yr As Single
+        Dim sSs As Short
         If sSs <= 10 Then
             Fc = UCase(Left(Wcode, 1))
             If Fc >= "A" And Fc < "X" Then

@@ -36,8 +36,15 @@ Public Class TotalListTests
         Near(102, f.g_1.Item(18, 0).Value, "density total")
     End Sub
 
-    ''' <summary>Seeds the products (mix 2 as "|code,qty|..."), logs in, finds 완제품 and clicks it.</summary>
-    Private Function Open(mix2 As String) As WindowsApplication1.product
+    ' B10000#2001 holding D10000#2001 (100003 100) 60 and 100004 40 is spread down to D's line:
+    ' B gets 60*.1/.8 = 7.5, D 7.5*.6/.5 = 9, so 100003 = 15 + 9, and B's line after D is kept.
+    <Fact> Public Sub NestedIntermediateSpreadsToRawLines()
+        Open("|100002,50|100003,50", "|D10000#2001,60|100004,40")
+        SameList("|200001,10|100001,45|100002,37.5|100003,24|100004,6", M_wonNo(0), Function(j) W_Code(0, j), Function(j) W_Quan(0, j))
+    End Sub
+
+    ''' <summary>Seeds the products (mix 2 and B's mix as "|code,qty|..."), logs in, finds 완제품 and clicks it.</summary>
+    Private Function Open(mix2 As String, Optional mixB As String = "|100001,40|100004,60") As WindowsApplication1.product
         For Each m In {({"100001", "120", "150"}), ({"100002", "100", "100"}), ({"100003", "110", "140"}), ({"100004", "90", "130"}), ({"200001", "100", "100"})}
             Db("wfragrance", "create temp table t as select * from n_won_gen where wcode='669042';update t set wcode=@p0,w_c6=@p2,w_c7=@p2,w_c8=@p1,w_c9=@p1;insert into n_won_gen select * from t", m(0), m(1), m(2))
         Next
@@ -45,7 +52,7 @@ Public Class TotalListTests
         For Each m In {({"B100002001", 1, 0, "-"}), ({"D100002001", 1, 0, "-"}), ({"C100002001", 2, 1, "|200001,100,1,0"})}
             Db("P_fragrance", "create temp table t as select * from n_master where mcode='A100012001';update t set mcode=@p0,m_no=@p1,s_no=@p2,s_recipe=@p3;insert into n_master select * from t", m(0), m(1), m(2), m(3))
         Next
-        For Each m In {({"B10000M12001", "100", "50", "|100001,40|100004,60"}), ({"D10000M12001", "100", "0", "|100003,100"}), ({"C10000M12001", "600", "20", "|100001,60|100002,30|B10000#2001,10"}), ({"C10000M22001", "300", "0", mix2})}
+        For Each m In {({"B10000M12001", "100", "50", mixB}), ({"D10000M12001", "100", "0", "|100003,100"}), ({"C10000M12001", "600", "20", "|100001,60|100002,30|B10000#2001,10"}), ({"C10000M22001", "300", "0", mix2})}
             Dim u = Chr(31), r = ""
             For Each l In m(3).Substring(1).Split("|"c)
                 r &= "|" & l.Replace(",", u & "-" & u) & u & "0" & u & "0" & u & "0" & u & "0" & u & "0"
