@@ -293,7 +293,7 @@ Module main
         If P_Semi > 0 Then
             For i = 1 To P_Semi
                 M_wonNo(10) = M_wonNo(10) + 1
-                Wwk_Code(M_wonNo(10)) = M_wonCode(20 + i)
+                Wwk_Code(M_wonNo(10)) = W_Code(31, i)
             Next
         End If
         For n = 1 To P_mixNo
@@ -353,17 +353,17 @@ Module main
             For n = 1 To P_Semi
                 cK_Find = 0
                 For i = 1 To M_wonNo(10)
-                    If M_wonCode(n + 20) = Wwk_Code(i) Then cK_Find = 1
+                    If W_Code(31, n) = Wwk_Code(i) Then cK_Find = 1
                 Next
                 If cK_Find = 0 Then
                     If M_wonNo(10) < 120 Then
                         M_wonNo(10) = M_wonNo(10) + 1
-                        Wwk_Code(M_wonNo(10)) = M_wonCode(n + 20)
+                        Wwk_Code(M_wonNo(10)) = W_Code(31, n)
                     End If
                 End If
             Next
         End If
-        For j = 1 To 100
+        For j = 1 To 120
             Wwk_Ratio(j) = 0
         Next
         For j = 1 To M_wonNo(10)
@@ -388,8 +388,7 @@ Module main
                                             ' A line inside an intermediate product is scaled by
                                             ' both levels. A 20% line in a mix with a 50% share,
                                             ' with a 25% sub-line, gives 20*50/100*0.25 = 2.5.
-                                            If Cw_Ratio(sSs, X) > 0 Then aa = Cw_Ratio(n, i) * M_WtPct(n) / 100 / Yr * (Cw_Ratio(sSs, X) / 100 / Yr2)
-                                            Wwk_Ratio(j) = Wwk_Ratio(j) + aa
+                                            If Cw_Ratio(sSs, X) > 0 Then Wwk_Ratio(j) = Wwk_Ratio(j) + Cw_Ratio(n, i) * M_WtPct(n) / 100 / Yr * (Cw_Ratio(sSs, X) / 100 / Yr2)
                                             W_Name(j) = W_Name2(X)
                                         End If
                                     Next
@@ -412,9 +411,9 @@ Module main
             ' Semi-products add their own weight share directly, without expansion.
             If P_Semi > 0 Then
                 For n = 1 To P_Semi
-                    If Wwk_Code(j) = M_wonCode(n + 20) Then
-                        Wwk_Ratio(j) = Wwk_Ratio(j) + M_WtPct(n + 20)
-                        W_Name(j) = M_wonName(n + 20)
+                    If Wwk_Code(j) = W_Code(31, n) Then
+                        Wwk_Ratio(j) = Wwk_Ratio(j) + W_Qu_X(31, 5, n)
+                        W_Name(j) = W_Cmt(31, n)
                     End If
                 Next
             End If

@@ -43,6 +43,21 @@ Public Class TotalListTests
         SameList("|200001,10|100001,45|100002,37.5|100003,24|100004,6", M_wonNo(0), Function(j) W_Code(0, j), Function(j) W_Quan(0, j))
     End Sub
 
+    ' Mix 1 analysed as one line (G_s column 0), the label tab binds the list twice. Mix 2 has 100
+    ' empty lines first, then 100002 50 and B10000#2001 50, whose 100003 line is 0. The semi-product
+    ' comes first with its share; entries past 100 start from 0 each time.
+    <Fact> Public Sub LabelBindsAnalysedMixSemiAndIntermediate()
+        Dim z = String.Concat(Enumerable.Range(1, 100).Select(Function(k) "|" & (700000 + k) & ",0"))
+        Dim f = Open(z & "|100002,50|B10000#2001,50", "|100001,40|100004,60|100003,0")
+        f.Right_Main.SelectedIndex = 1
+        Steps.Edit(f.G_s, 0, 0, "1")
+        For Each c In {1, 2}
+            f.Right_Main.SelectedIndex = 3
+            Raise(f.Right_Main, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Next
+        SameList("|200001,10" & z & "|100002,15|100001,6|100004,9|100003,0|++++1,60", M_wonNo(10), Function(j) Wwk_Code(j), Function(j) Wwk_Ratio(j))
+    End Sub
+
     ''' <summary>Seeds the products (mix 2 and B's mix as "|code,qty|..."), logs in, finds 완제품 and clicks it.</summary>
     Private Function Open(mix2 As String, Optional mixB As String = "|100001,40|100004,60") As WindowsApplication1.product
         For Each m In {({"100001", "120", "150"}), ({"100002", "100", "100"}), ({"100003", "110", "140"}), ({"100004", "90", "130"}), ({"200001", "100", "100"})}
