@@ -640,7 +640,7 @@ Module main
                 Rw_FpDf(FrNo) = T(sX, 17) / 100
                 Rw_Dens(FrNo) = T(sX, 18) / 100
                 Rw_Refl(FrNo) = T(sX, 19) / 100
-                Rw_FpDf(FrNo) = T(sX, 9) / 100
+                Rw_FpDf(FrNo) = T(sX, 9)
                 Rw_Spec(FrNo) = " "
                 Rw_Label(FrNo) = " "
                 Rw_KFDA(FrNo) = " "

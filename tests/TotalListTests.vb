@@ -24,12 +24,15 @@ Public Class TotalListTests
 
     ' With a second intermediate D10000#2001 (100003 100: density 1.1, refraction 1.4) in mix 2,
     ' B is calculated on its own lines and slot: density 40*1.2+60*.9 = 102, refraction 138, in
-    ' its cache entry (/100) and in its tab's total row (refraction column 17, density 18).
-    <Fact> Public Sub IntermediateKeepsOwnDensityAndRefraction()
+    ' its cache entry (/100) and in its tab's total row (refraction column 17, density 18). With
+    ' every material's FpDf at 50 (w_c15), B's cached FpDf is 0.5 too.
+    <Fact> Public Sub IntermediateKeepsOwnAnalysis()
+        Db("wfragrance", "update n_won_gen set w_c15=50 where wcode='669042'")
         Dim f = Open("|100002,50|100003,40|D10000#2001,10")
         Dim i = Array.IndexOf(Rw_Code, "B10000#2001")
         Near(1.02, Rw_Dens(i), "B density")
         Near(1.38, Rw_Refl(i), "B refraction")
+        Near(0.5, Rw_FpDf(i), "B FpDf")
         f.Tab_selMix.SelectedIndex = 3
         GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Tab_selMix, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
         Near(138, f.g_1.Item(17, 0).Value, "refraction total")
