@@ -293,7 +293,7 @@ Module main
         If P_Semi > 0 Then
             For i = 1 To P_Semi
                 M_wonNo(10) = M_wonNo(10) + 1
-                Wwk_Code(M_wonNo(10)) = M_wonCode(20 + i)
+                Wwk_Code(M_wonNo(10)) = W_Code(31, i)
             Next
         End If
         For n = 1 To P_mixNo
@@ -353,17 +353,17 @@ Module main
             For n = 1 To P_Semi
                 cK_Find = 0
                 For i = 1 To M_wonNo(10)
-                    If M_wonCode(n + 20) = Wwk_Code(i) Then cK_Find = 1
+                    If W_Code(31, n) = Wwk_Code(i) Then cK_Find = 1
                 Next
                 If cK_Find = 0 Then
                     If M_wonNo(10) < 120 Then
                         M_wonNo(10) = M_wonNo(10) + 1
-                        Wwk_Code(M_wonNo(10)) = M_wonCode(n + 20)
+                        Wwk_Code(M_wonNo(10)) = W_Code(31, n)
                     End If
                 End If
             Next
         End If
-        For j = 1 To 100
+        For j = 1 To 120
             Wwk_Ratio(j) = 0
         Next
         For j = 1 To M_wonNo(10)
@@ -388,8 +388,7 @@ Module main
                                             ' A line inside an intermediate product is scaled by
                                             ' both levels. A 20% line in a mix with a 50% share,
                                             ' with a 25% sub-line, gives 20*50/100*0.25 = 2.5.
-                                            If Cw_Ratio(sSs, X) > 0 Then aa = Cw_Ratio(n, i) * M_WtPct(n) / 100 / Yr * (Cw_Ratio(sSs, X) / 100 / Yr2)
-                                            Wwk_Ratio(j) = Wwk_Ratio(j) + aa
+                                            If Cw_Ratio(sSs, X) > 0 Then Wwk_Ratio(j) = Wwk_Ratio(j) + Cw_Ratio(n, i) * M_WtPct(n) / 100 / Yr * (Cw_Ratio(sSs, X) / 100 / Yr2)
                                             W_Name(j) = W_Name2(X)
                                         End If
                                     Next
@@ -412,9 +411,9 @@ Module main
             ' Semi-products add their own weight share directly, without expansion.
             If P_Semi > 0 Then
                 For n = 1 To P_Semi
-                    If Wwk_Code(j) = M_wonCode(n + 20) Then
-                        Wwk_Ratio(j) = Wwk_Ratio(j) + M_WtPct(n + 20)
-                        W_Name(j) = M_wonName(n + 20)
+                    If Wwk_Code(j) = W_Code(31, n) Then
+                        Wwk_Ratio(j) = Wwk_Ratio(j) + W_Qu_X(31, 5, n)
+                        W_Name(j) = W_Cmt(31, n)
                     End If
                 Next
             End If
@@ -641,7 +640,7 @@ Module main
                 Rw_FpDf(FrNo) = T(sX, 17) / 100
                 Rw_Dens(FrNo) = T(sX, 18) / 100
                 Rw_Refl(FrNo) = T(sX, 19) / 100
-                Rw_FpDf(FrNo) = T(sX, 9) / 100
+                Rw_FpDf(FrNo) = T(sX, 9)
                 Rw_Spec(FrNo) = " "
                 Rw_Label(FrNo) = " "
                 Rw_KFDA(FrNo) = " "
@@ -1693,7 +1692,7 @@ Module main
 
     Public Sub Anal_TWonlist(ByRef Wcode As String)
         Dim Fc As String = UCase(Left(Wcode, 1))
-        sSs = P_mixNo
+        Dim sSs As Short = P_mixNo
         Dim i As Short, j As Short
         If Fc >= "A" And Fc < "X" Then
             For X = 1 To P_IncPro
@@ -1797,7 +1796,6 @@ Module main
                     Next
                 End If
                 If cK_Find = 1 Then
-                    ' Recu works only while sSs is 10 or less, and leaves it at 11 to 30.
                     sSs = 0
                     Anal_P_TotalWon_Use_Recu(Wc, Q, md)
                 Else
@@ -1842,6 +1840,7 @@ Module main
         Dim Fc As String
         Dim c As Short, d As Short
         Dim Yr As Single
+        Dim sSs As Short
         If sSs <= 10 Then
             Fc = UCase(Left(Wcode, 1))
             If Fc >= "A" And Fc < "X" Then
