@@ -19,7 +19,7 @@ Partial Public Class dbTrans
         Do While tB.Read
             WNo += 1
             t1.Text = WNo 'Textbox로 표시
-            t2.Text = tB.Item("wname")
+            t2.Text = tB.Item("wname") & ""
             sQL2 = " insert into n_won_gen ("
             sQL2 += "wcode"
             sQL2 += ",class"
@@ -88,13 +88,13 @@ Partial Public Class dbTrans
             Dim w_tx5 As String
             Dim w_tx9 As String
             Dim W_tx10 As String
-            ' These names are not checked for DBNull; converting a null to String throws, which
-            ' ends the run. A single quote becomes ’, so stored names differ from the source.
-            Dim wname As String = Replace(tB.Item("wname"), "'", "’")
-            Dim wname2 As String = Replace(tB.Item("wname2"), "'", "’")
-            Dim wname3 As String = Replace(tB.Item("wname3"), "'", "’")
-            Dim wname4 As String = Replace(tB.Item("wname4"), "'", "’")
-            Dim wname5 As String = Replace(tB.Item("wname5"), "'", "’")
+            ' A null name is stored as an empty text. A single quote becomes ’, so stored names
+            ' differ from the source.
+            Dim wname As String = Replace(tB.Item("wname") & "", "'", "’")
+            Dim wname2 As String = Replace(tB.Item("wname2") & "", "'", "’")
+            Dim wname3 As String = Replace(tB.Item("wname3") & "", "'", "’")
+            Dim wname4 As String = Replace(tB.Item("wname4") & "", "'", "’")
+            Dim wname5 As String = Replace(tB.Item("wname5") & "", "'", "’")
             sQL2 += (",'" & wname & "'")  '제품명.
             sQL2 += (",'" & wname2 & "'")  '제품명.
             sQL2 += (",'" & wname3 & "'")  '제품명.
@@ -126,10 +126,9 @@ Partial Public Class dbTrans
             sQL2 += ",1" 'cost5
 
             sQL2 += ",2" 'KG
-            ' pack_unit and wuse1 are inserted unquoted, so they must be numeric; a null leaves an
-            ' empty slot, the statement fails and the run ends at label 100.
-            sQL2 += "," & tB.Item("pack_unit") & ""
-            sQL2 += "," & tB.Item("wuse1") & "" '년간사용량.
+            ' pack_unit and wuse1 are inserted unquoted as numbers; a null goes in as 0.
+            sQL2 += "," & Val(tB.Item("pack_unit") & "")
+            sQL2 += "," & Val(tB.Item("wuse1") & "") '년간사용량.
             sQL2 += ",1" '매출점유율.
             sQL2 += ",1" '매출전망.
             sQL2 += ",1" '수입여부
@@ -159,7 +158,7 @@ Partial Public Class dbTrans
                 If Len(w_tx1) < 2 Then w_tx1 = "-"
             Else : w_tx1 = "-"
             End If
-            Dim w_tx3 As String = Replace(tB.Item("w_tx3"), "'", "’") 'I. C. D. 코드.
+            Dim w_tx3 As String = Replace(tB.Item("w_tx3") & "", "'", "’") 'I. C. D. 코드.
             If Len(w_tx3) < 2 Then w_tx3 = "-"
             If Not IsDBNull(tB.Item("w_tx5")) Then
                 w_tx5 = Replace(tB.Item("w_tx5"), "'", " ")
@@ -171,7 +170,7 @@ Partial Public Class dbTrans
                 If Len(w_tx9) < 2 Then w_tx9 = "-"
             Else : w_tx9 = "-"
             End If
-            W_tx10 = Replace(tB.Item("w_tx10"), "'", "’")
+            W_tx10 = Replace(tB.Item("w_tx10") & "", "'", "’")
             If Len(W_tx10) < 2 Then W_tx10 = "-"
 
             ' Source fields land in different target columns: w_tx10 goes to w_tx1, w_tx3 to
@@ -222,23 +221,23 @@ Partial Public Class dbTrans
         Do While tB.Read
             WNo += 1
             t1.Text = WNo 'Textbox로 표시
-            t2.Text = tB.Item("wname")
+            t2.Text = tB.Item("wname") & ""
             Won_Code = tB.Item("wcode")
             sQL2 = " update n_won_gen set "
-            sQL2 += (" w_v1= " & tB.Item("v1") & "")
-            sQL2 += (",w_v5= " & tB.Item("v5") & "")
-            sQL2 += (",w_v6= " & tB.Item("v6") & "")
+            sQL2 += (" w_v1= " & Val(tB.Item("v1") & ""))
+            sQL2 += (",w_v5= " & Val(tB.Item("v5") & ""))
+            sQL2 += (",w_v6= " & Val(tB.Item("v6") & ""))
 
             ' Fractions are stored times 100, so 0.25 becomes 25. Source and target numbers
             ' differ; for example, c13 goes to w_c15.
-            sQL2 += (",w_c3= " & tB.Item("c10") * 100 & "")
-            sQL2 += (",w_c10=" & tB.Item("c11") * 100 & "")
-            sQL2 += (",w_c11=" & tB.Item("c12") * 100 & "")
+            sQL2 += (",w_c3= " & Val(tB.Item("c10") & "") * 100)
+            sQL2 += (",w_c10=" & Val(tB.Item("c11") & "") * 100)
+            sQL2 += (",w_c11=" & Val(tB.Item("c12") & "") * 100)
 
-            sQL2 += (",w_c12=" & tB.Item("c14") * 100 & "")
-            sQL2 += (",w_c13=" & tB.Item("c17") * 100 & "")
-            sQL2 += (",w_c14=" & tB.Item("c18") * 100 & "")
-            sQL2 += (",w_c15=" & tB.Item("c13") * 100 & "")
+            sQL2 += (",w_c12=" & Val(tB.Item("c14") & "") * 100)
+            sQL2 += (",w_c13=" & Val(tB.Item("c17") & "") * 100)
+            sQL2 += (",w_c14=" & Val(tB.Item("c18") & "") * 100)
+            sQL2 += (",w_c15=" & Val(tB.Item("c13") & "") * 100)
 
             sQL2 += (" where wcode='" & Replace(Won_Code, "'", "''") & "'")
             t3.Text = sQL2
@@ -269,14 +268,14 @@ Partial Public Class dbTrans
             t1.Text = WNo 'Textbox로 표시
             Won_Code = tB.Item("wcode")
             sQL2 = " update n_won_gen set "
-            sQL2 += (" M_cur= " & tB.Item("currency") & "")
-            sQL2 += (",M_fob= " & tB.Item("fob") & "")
-            sQL2 += (",w_cost1= " & tB.Item("cost_11") & "")
+            sQL2 += (" M_cur= " & Val(tB.Item("currency") & ""))
+            sQL2 += (",M_fob= " & Val(tB.Item("fob") & ""))
+            sQL2 += (",w_cost1= " & Val(tB.Item("cost_11") & ""))
 
-            sQL2 += (",w_cost2= " & tB.Item("cost_12") & "")
-            sQL2 += (",w_cost3= " & tB.Item("cost_13") & "")
-            sQL2 += (",w_cost4= " & tB.Item("cost_14") & "")
-            sQL2 += (",w_cost5= " & tB.Item("cost_15") & "")
+            sQL2 += (",w_cost2= " & Val(tB.Item("cost_12") & ""))
+            sQL2 += (",w_cost3= " & Val(tB.Item("cost_13") & ""))
+            sQL2 += (",w_cost4= " & Val(tB.Item("cost_14") & ""))
+            sQL2 += (",w_cost5= " & Val(tB.Item("cost_15") & ""))
 
             sQL2 += (" where wcode='" & Replace(Won_Code, "'", "''") & "'")
             t3.Text = sQL2
@@ -286,17 +285,17 @@ Partial Public Class dbTrans
             Eror_occur = coMm2.ExecuteNonQuery
 
             sQL2 = " update n_won_spec set "
-            sQL2 += (" w_cost6= " & tB.Item("cost_21") & "")
-            sQL2 += (",w_cost7= " & tB.Item("cost_22") & "")
-            sQL2 += (",w_cost8= " & tB.Item("cost_23") & "")
-            sQL2 += (",w_cost9= " & tB.Item("cost_24") & "")
-            sQL2 += (",w_cost10= " & tB.Item("cost_25") & "")
+            sQL2 += (" w_cost6= " & Val(tB.Item("cost_21") & ""))
+            sQL2 += (",w_cost7= " & Val(tB.Item("cost_22") & ""))
+            sQL2 += (",w_cost8= " & Val(tB.Item("cost_23") & ""))
+            sQL2 += (",w_cost9= " & Val(tB.Item("cost_24") & ""))
+            sQL2 += (",w_cost10= " & Val(tB.Item("cost_25") & ""))
 
-            sQL2 += (",w_cost11= " & tB.Item("cost_31") & "")
-            sQL2 += (",w_cost12= " & tB.Item("cost_32") & "")
-            sQL2 += (",w_cost13= " & tB.Item("cost_33") & "")
-            sQL2 += (",w_cost14= " & tB.Item("cost_34") & "")
-            sQL2 += (",w_cost15= " & tB.Item("cost_35") & "")
+            sQL2 += (",w_cost11= " & Val(tB.Item("cost_31") & ""))
+            sQL2 += (",w_cost12= " & Val(tB.Item("cost_32") & ""))
+            sQL2 += (",w_cost13= " & Val(tB.Item("cost_33") & ""))
+            sQL2 += (",w_cost14= " & Val(tB.Item("cost_34") & ""))
+            sQL2 += (",w_cost15= " & Val(tB.Item("cost_35") & ""))
             sQL2 += (" where wcode='" & Replace(Won_Code, "'", "''") & "'")
             ' Shows the first update's row count next to the second statement.
             t3.Text = Eror_occur & " " & sQL2

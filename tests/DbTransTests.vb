@@ -9,8 +9,11 @@ Public Class DbTransTests
         Db("wfragrance", "drop table n_won_gen; drop table n_won_spec;" &
            "insert into won_gen values('100001','12','Vanillin','V2','V3','V4','V5','홍길동','김철수','2005-03-01','2006-04-02',25,300,'ICD1','memo tx2','K-1','t5','t9','ERP1','ERP-A','m1','m2','m3','m4');" &
            "insert into won_gen values('100002','3','Citral','C2','C3','C4','C5','-','-','2005-03-01','2006-04-02',1,2,'-','-','-','-','-','-',NULL,NULL,NULL,NULL,NULL);" &
+           "insert into won_gen values('100003','3','Linalool',NULL,NULL,NULL,NULL,'-','-','2005-03-01','2006-04-02',NULL,2,'-','-',NULL,'-','-',NULL,NULL,NULL,NULL,NULL,NULL);" &
            "insert into won_chem values('100001','Vanillin',3,4,5,0.25,0.5,0,0,0,0,0);" &
+           "insert into won_chem values('100003','Linalool',3,NULL,5,0.5,NULL,0,0,0,0,0);" &
            "insert into won_cost values('100001',2,1,10,11,12,13,14,21,22,23,24,25,31,32,33,34,35);" &
+           "insert into won_cost values('100003',2,1,10,NULL,12,13,14,NULL,22,23,24,25,31,32,33,34,35);" &
            "insert into wonspec values('100001','  sweet.','bp 285','mp 81','white','note.');" &
            "insert into wonspec values('100002',' x.',NULL,NULL,NULL,NULL);" &
            "insert into additive values(1,'Citric acid','C2','C3','C4','C5','산미료','allergen','acid','A-1','99%','note','powder','153','310','-','1.4','1.66','water','ethanol','C6H8O7','77-92-9','2306','E330','218');" &
@@ -19,6 +22,8 @@ Public Class DbTransTests
         Click(d, "B_wongen", "B_newspec", "B_wontrans", "B_chspec", "B_wonchem", "B_ch_cost", "B_chnspec",
               "Button2", "Button4", "Button5", "Button6", "Button7", "Button8")
         Same("12|Vanillin|-|ERP-A|K-1|25|25.0|2|sweet  |160.0", Db("wfragrance", "select class||'|'||wname||'|'||class2||'|'||w_tx1||'|'||w_tx2||'|'||w_v2||'|'||w_c3||'|'||m_cur||'|'||w_tx6||'|'||w_c8 from n_won_gen where wcode='100001'"), "won_gen, chem, cost, spec, ERPc, density")
+        ' Slips: null names, codes and numbers stopped the copies at that row.
+        Same("Linalool||-|0|50.0|0.0|0.0|22.0", Db("wfragrance", "select n.wname||'|'||n.wname2||'|'||n.w_tx2||'|'||n.w_v2||'|'||n.w_c3||'|'||n.w_c10||'|'||n.w_cost2||'|'||s.w_cost7 from n_won_gen n, n_won_spec s where s.wcode=n.wcode and n.wcode='100003'"), "null won_gen, chem, cost fields")
         Same("memo tx2|21.0|bp 285", Db("wfragrance", "select w_memo1||'|'||w_cost6||'|'||w_memo3 from n_won_spec where wcode='100001'"), "gen-> spec, cost, spec->nspec")
         ' Slip: null fields wrote the previous row's text.
         Same("||", Db("wfragrance", "select w_memo3||'|'||w_memo4||'|'||w_memo6 from n_won_spec where wcode='100002'"), "null wonspec fields")
