@@ -324,15 +324,17 @@ Partial Public Class dbTrans
         Dim r1 As Short
         Dim z0, z1 As String
         Dim z2 As Short
-        ' A failing statement does not stop the run. Execution moves on to the next statement, and
+        ' A failure to open the connection or the reader ends the run at label 100. After that a
+        ' failing statement does not stop the run. Execution moves on to the next statement, and
         ' the loop carries on with later rows.
-        On Error Resume Next
+        On Error GoTo 100
         Me.Cursor = Cursors.WaitCursor
         coNn = New OleDbConnection(Sql_P)
         coNn.Open()
         sQL = "select * from m_master order by m_code"
         coMm = New OleDbCommand(sQL, coNn)
         tB = coMm.ExecuteReader()
+        On Error Resume Next
         WNo = 0
         Do While tB.Read
             z0 = tB("m_code")
@@ -453,6 +455,8 @@ Partial Public Class dbTrans
                 t3.Text = sQL2
                 Application.DoEvents()
                 coMm2 = New OleDbCommand(sQL2, coNn)
+                ' A failed insert leaves r1 at 0, so its statement is logged to T_4.
+                r1 = 0
                 r1 = coMm2.ExecuteNonQuery
                 If r1 = 0 Then
                     T_4.Text = T_4.Text & sQL2

@@ -35,14 +35,17 @@ Public Class DbTransTests
     <Fact> Public Sub Products()
         Dim us = Chr(31), d = Open()
         Db("P_fragrance", "drop table n_master; drop table n_mix;" &
-           "insert into m_master(m_code,m_title,m_date,m_no,s_no) values('B100012001','Peach','2005-03-01',1,1),('B100016001','Peach 2','2006-01-01',1,0),('C100012001','Plum','2005-03-01',1,0);" &
+           "insert into m_master(m_code,m_title,m_date,m_no,s_no) values('B100012001','Peach','2005-03-01',1,1),('B100016001','Peach 2','2006-01-01',1,0),('C100012001','Plum','2005-03-01',1,0),('D100012001','Pear','2005-03-01',NULL,0);" &
            "insert into n_product values('B10001','Peach flavor',5000,'향료','검토',0,0,'홍길동','2005-03-01','2001',1.2,95,1000,40,10,20);" &
            "insert into n_product(pcode,pname,no_test) values('C10001',NULL,0);" &
            "insert into mix values('B10001M12001','Peach mix',2,'300011','-','-',100,1,0,1,100),('B10001S12001','sub',1,'300012',NULL,NULL,10,1,0,1,100);" &
            "insert into recipe(rcode,wonno,W11,W12,Q11,Q12) values('B10001M1P2001',2,'300011','669042',60,40),('B10001M1P20012',2,NULL,NULL,55,45);" &
            "insert into semi_recipe(semi_code,semi_name,s_by,s_date,s_wonno,s_yield,w11,w12,q11,q12) values('A00001','Semi base','홍길동','2005-03-01',2,98,'300011','669042',70,30);" &
            "insert into huga(pcode,L1,l2,L5,p1) values('B10001','Peach label','line2','L5 text','p one');")
-        Click(d, "B_nmaster", "B_N_mix", "B_mmaster_trans", "B_mix_trans", "B_semirecipe", "B_semimix", "B_pinfotrans",
+        Click(d, "B_nmaster", "B_N_mix", "B_mmaster_trans")
+        ' Slip: a failed insert kept the previous row's count and was not logged.
+        Check(CType(Part(d, "T_4"), TextBox).Text.Contains("D100012001"), "failed master insert logged")
+        Click(d, "B_mix_trans", "B_semirecipe", "B_semimix", "B_pinfotrans",
               "Button1", "B_tans_smix", "B_semiqq", "B_semipinfo", "Button3", "B_noHistory")
         Same("Peach|2005-03-01|Peach flavor|5000.0|40.0|홍길동|Peach label|L5 text|2.0|1", Db("P_fragrance", "select m_title||'|'||rdate||'|'||p_name||'|'||p_price||'|'||no_box||'|'||s15||'|'||s0||'|'||s2||'|'||m_eval||'|'||s_no from n_master where mcode='B100012001'"), "master, pinfo, huga")
         ' Slips: null fields wrote the previous product's name, or repeated lines of the label texts.
