@@ -39,6 +39,9 @@ Partial Public Class dbTrans
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Me.Cursor = Cursors.WaitCursor
+        ' Both buttons stay off while the loop runs, so a click let through below cannot
+        ' replace the shared connection and readers under it.
+        Button7.Enabled = False : Button8.Enabled = False
 
         coNn = New OleDbConnection(Sql_W)
         coNn.Open()
@@ -85,6 +88,7 @@ Partial Public Class dbTrans
         Loop
         tB.Close()
         coNn.Close()
+        Button7.Enabled = True : Button8.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
 End Class

@@ -20,7 +20,10 @@ Public Class DbTransTests
            "insert into [1st] values(1,'A-1','F-9','Maker Co',12.5,'15000');" &
            "insert into density values(1,'Vanillin','ERP-A',160,170,140,150);")
         Click(d, "B_wongen", "B_newspec", "B_wontrans", "B_chspec", "B_wonchem", "B_ch_cost", "B_chnspec",
-              "Button2", "Button4", "Button5", "Button6", "Button7", "Button8")
+              "Button2", "Button4", "Button5", "Button6", "Button7")
+        ' Slip: a second click let through while the density loop ran replaced its reader.
+        d.BeginInvoke(New MethodInvoker(AddressOf CType(Part(d, "Button8"), Button).PerformClick))
+        Click(d, "Button8")
         Same("12|Vanillin|-|ERP-A|K-1|25|25.0|2|sweet  |160.0", Db("wfragrance", "select class||'|'||wname||'|'||class2||'|'||w_tx1||'|'||w_tx2||'|'||w_v2||'|'||w_c3||'|'||m_cur||'|'||w_tx6||'|'||w_c8 from n_won_gen where wcode='100001'"), "won_gen, chem, cost, spec, ERPc, density")
         ' Slips: null names, codes and numbers stopped the copies at that row.
         Same("Linalool||-|0|50.0|0.0|0.0|22.0", Db("wfragrance", "select n.wname||'|'||n.wname2||'|'||n.w_tx2||'|'||n.w_v2||'|'||n.w_c3||'|'||n.w_c10||'|'||n.w_cost2||'|'||s.w_cost7 from n_won_gen n, n_won_spec s where s.wcode=n.wcode and n.wcode='100003'"), "null won_gen, chem, cost fields")
