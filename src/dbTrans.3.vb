@@ -359,7 +359,11 @@ Partial Public Class dbTrans
         sQL += ",CONSTRAINT [PK_Product] PRIMARY KEY CLUSTERED (wcode))"
 
         coMm2 = New OleDb.OleDbCommand(sQL, coNn2)
-        coMm2.ExecuteNonQuery()
+        Try
+            coMm2.ExecuteNonQuery()
+        Finally
+            coNn2.Close()
+        End Try
         MsgBox("Table 작성완료")
     End Sub
 

@@ -317,7 +317,11 @@ Partial Public Class dbTrans
         ' again fails once the table exists.
         sQL += ",CONSTRAINT [PK_Product] PRIMARY KEY CLUSTERED (mcode))"
         coMm2 = New OleDbCommand(sQL, coNn2)
-        r1 = coMm2.ExecuteNonQuery
+        Try
+            r1 = coMm2.ExecuteNonQuery
+        Finally
+            coNn2.Close()
+        End Try
         MsgBox("Table 작성완료")
     End Sub
     Private Sub B_mmaster_trans_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_mmaster_trans.Click

@@ -132,6 +132,8 @@ Partial Public Class dbTrans
 
             t1.Text = WNo
         Loop
+        tB3.Close()
+        coNn3.Close()
         ' The title shows the last row processed; P_Name and Mix_title are not set in this
         ' handler.
         Me.Text = P_Name & " : " & Mix_title & " (" & P_Code & "-" & Sel_Now & ")"
