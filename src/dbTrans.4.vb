@@ -169,12 +169,12 @@ Partial Public Class dbTrans
         Me.Cursor = Cursors.WaitCursor
         coNn = New OleDbConnection(Sql_W)
         coNn.Open()
-        ' From here on a failing statement is skipped. For example, a null or empty s11 or s16
-        ' raises an error in Left, and the text is then left empty.
-        On Error Resume Next
         sQL = "select * from wonspec order by woncode"
         coMm = New OleDbCommand(sQL, coNn)
         tB = coMm.ExecuteReader()
+        ' From here on a failing statement is skipped. For example, a null or empty s11 or s16
+        ' raises an error in Left, and the text is then left empty.
+        On Error Resume Next
         WNo = 0
         Me.T_4.Text = ""
         Do While tB.Read

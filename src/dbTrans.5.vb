@@ -142,7 +142,6 @@ Partial Public Class dbTrans
     ''' Copies mix rows into n_mix. Only 12-character codes with "M" in position 7 are inserted.
     ''' </summary>
     Private Sub B_mix_trans_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_mix_trans.Click
-        On Error Resume Next
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         coNn = New OleDbConnection(Sql_P)
 
@@ -150,6 +149,7 @@ Partial Public Class dbTrans
         sQL = "select * from Mix order by mcode"
         coMm = New OleDbCommand(sQL, coNn)
         tB = coMm.ExecuteReader
+        On Error Resume Next
         WNo = 0
 
         Dim v_mname As String
