@@ -1,5 +1,4 @@
 Partial Public Class Print
-    Inherits System.Windows.Forms.Form
     ''-----------------------------------------------------------
     Sub P_Brief(ByVal sender As System.Object, ByVal e As  _
                        System.Drawing.Printing.PrintPageEventArgs) Handles docBrief.PrintPage

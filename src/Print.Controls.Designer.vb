@@ -1,6 +1,4 @@
 Partial Class Print
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents T_qs As System.Windows.Forms.TextBox
     Friend WithEvents T_Fontsize As System.Windows.Forms.TextBox

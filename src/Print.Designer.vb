@@ -1,6 +1,4 @@
 Partial Class Print
-    Inherits System.Windows.Forms.Form
-
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.

@@ -1,8 +1,6 @@
 Option Explicit On
 Imports Microsoft.Office.Interop
 Partial Public Class Print
-    Inherits System.Windows.Forms.Form
-
     ''' <summary>
     ''' Sets, for the layout code in main.Print_Obj, the column count X_no, the widths Xn (from
     ''' index 2), the titles Ts(k, 1) and A_c per column. Nothing is cleared first, so entries above

@@ -2,8 +2,6 @@ Imports Excel = Microsoft.Office.Interop.Excel   ' excel
 
 
 Partial Public Class Print
-    Inherits System.Windows.Forms.Form
-
     Public Sub CK_Title(ByVal sX As Short)
         ' Row 201 of each recipe holds its totals, so the merged list must stay within 201 rows.
         ' Each sub-recipe adds its line count plus 3 rows (header, total, blank); two sub-recipes

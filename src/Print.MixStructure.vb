@@ -1,6 +1,4 @@
 Partial Public Class Print
-    Inherits System.Windows.Forms.Form
-
     Private Sub D_Box(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal b_line As Integer, ByVal c_line As Integer, ByVal x_line As Integer)
         Dim xp1, xp2 As Single
         Dim i, p1, p2, d As Short

@@ -1,7 +1,5 @@
 Imports System.Drawing.Printing
 Partial Public Class Print
-    Inherits System.Windows.Forms.Form
-
     Public Sub A_Print(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles docToPrint.PrintPage
 
         Dim X As Short

@@ -1,5 +1,4 @@
 Partial Public Class Print
-    Inherits System.Windows.Forms.Form
     Public sX_L2 As Integer = mL + 8 * cTc
     Public Dx As Integer = mL + 5 * cTc
     Public Dx2 As Integer = mL + 10 * cTc

@@ -1,6 +1,4 @@
 Partial Class Won
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents Split_Master As System.Windows.Forms.SplitContainer
     Friend WithEvents Tab_detail As System.Windows.Forms.TabControl
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage

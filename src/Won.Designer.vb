@@ -1,6 +1,4 @@
 Partial Class Won
-    Inherits System.Windows.Forms.Form
-
     '참고: 다음 프로시저는 Windows Form 디자이너에 필요합니다.
     '수정하려면 Windows Form 디자이너를 사용하십시오.  
     '코드 편집기를 사용하여 수정하지 마십시오.

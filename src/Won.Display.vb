@@ -3,8 +3,6 @@ Imports System.Data.OleDb
 Imports WindowsApplication1.main
 
 Partial Public Class Won
-    Inherits System.Windows.Forms.Form
-
     'แก้ไขรายชื่อวัตถุดิบ
     '*******************************************************
     Private Sub Read_Dis_Wongen()

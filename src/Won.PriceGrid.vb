@@ -1,6 +1,4 @@
 Partial Public Class Won
-    Inherits System.Windows.Forms.Form
-
     Private Sub G_Price_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles G_Price.CellEndEdit
         With G_Price
             ' Grid rows start at 0 but CoST rows start at 1, so grid row 0 is stored as CoST(1,

@@ -2,7 +2,6 @@ Imports System.Data.OleDb
 Imports System.Math
 Imports Microsoft.Office.Interop
 Partial Public Class Won
-    Inherits System.Windows.Forms.Form
     Private Sub B_Create_Teamwon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Create_Teamwon.Click
         ' MsgBox returns 2 for Cancel, which ends the job before any connection is opened.
         Dim Re_Cast As Short = MsgBox("수분 소요되는 작업입니다. 계속 하시겠습니까 ? ", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Database 작업")

@@ -1,7 +1,5 @@
 Imports System.Data.OleDb
 Partial Public Class Won
-    Inherits System.Windows.Forms.Form
-
     Dim P_kguse(13) As Single
     Dim Wc_txt(30) As String
     Dim w_Memo(20) As String

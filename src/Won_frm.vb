@@ -1,8 +1,6 @@
 Imports System.Data.OleDb
 Imports Microsoft.Office.Interop
 Partial Public Class Won
-    Inherits System.Windows.Forms.Form
-
     Dim s_buf() As String
     ''' <summary>
     ''' Fills G_wonlist by mode: 0 lists the materials gathered from product recipes, 1 lists the

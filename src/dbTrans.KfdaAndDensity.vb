@@ -1,8 +1,6 @@
 Imports System.Data.OleDb
 
 Partial Public Class dbTrans
-    Inherits System.Windows.Forms.Form
-
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Me.Cursor = Cursors.WaitCursor
         coNn = New OleDbConnection(Sql_W)

@@ -2,8 +2,6 @@ Imports System.Data.OleDb
 Imports Microsoft.Office.Interop
 
 Partial Public Class dbTrans
-    Inherits System.Windows.Forms.Form
-
 #Region " main transfer "
     ''' <summary>
     ''' Copies product details from each n_product row into every matching n_master row.

@@ -2,8 +2,6 @@ Imports System.Data.OleDb
 Imports Excel = Microsoft.Office.Interop.Excel
 
 Partial Public Class dbTrans
-    Inherits System.Windows.Forms.Form
-
     ''' <summary>
     ''' Loads one material group sX of the current recipe into the shared W_ arrays. It reads the
     ''' base record, the extra record, and the quantity versions 2..rNo.

@@ -1,6 +1,4 @@
 Partial Public Class dbTrans
-    Inherits System.Windows.Forms.Form
-
     ''' <summary>
     ''' Copies every won_gen row into n_won_gen in wcode order, filling columns with no source with
     ''' fixed 1, 2 or "-" values.

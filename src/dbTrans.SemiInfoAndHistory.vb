@@ -1,7 +1,5 @@
 Imports System.Data.OleDb
 Partial Public Class dbTrans
-    Inherits System.Windows.Forms.Form
-
     ''' <summary>
     ''' For each huga row, updates every n_master row whose mcode starts with that pcode. s0 comes
     ''' from L1, s2 from L5, s9 is l2, l3, l6, e1 and e2 joined, and s10 is p1 to p14 joined.

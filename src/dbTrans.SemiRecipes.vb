@@ -1,6 +1,4 @@
 Partial Public Class dbTrans
-    Inherits System.Windows.Forms.Form
-
     Private Sub tw_recipe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tw_recipe.Click
         Dim A4 As Short
         Dim Z(), W_re_current As String

@@ -1,8 +1,6 @@
 Imports System.Data.OleDb
 
 Partial Public Class dbTrans
-    Inherits System.Windows.Forms.Form
-
     Dim rpcode(10000) As String
     Public Rp_rNo(10000) As Short
     Dim multi(10000) As String

@@ -1,6 +1,4 @@
 Partial Class label_fac
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents ss_main As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer

@@ -1,6 +1,4 @@
 Partial Public Class label_fac
-    Inherits System.Windows.Forms.Form
-
     Private Sub B_print_Click(sender As System.Object, e As System.EventArgs) Handles B_print.Click
         ' PrintPage increments Pg_No to decide when to stop, so it must restart at zero before
         ' each print or preview.

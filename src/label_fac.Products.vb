@@ -1,8 +1,6 @@
 Imports System.Data.OleDb
 Imports System.Drawing.Printing
 Partial Public Class label_fac
-    Inherits System.Windows.Forms.Form
-
     ''' <summary>
     ''' Splits the ingredient text in T_won0 on commas and lists the kfda rows whose names occur in
     ''' it, then the colouring and fixed lines, in T_won1. Text of one character or less only clears

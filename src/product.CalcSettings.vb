@@ -2,8 +2,6 @@ Imports System.Math
 Imports Excel = Microsoft.Office.Interop.Excel
 Imports System.Data.OleDb
 Partial Public Class product
-    Inherits System.Windows.Forms.Form
-
     Sub Won_search()
         ' Matching uses CompareMethod.Text, which ignores case, so the raw text is searched again
         ' below; this upper-cased copy only serves the empty check.

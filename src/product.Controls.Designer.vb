@@ -1,6 +1,4 @@
 Partial Class product
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label

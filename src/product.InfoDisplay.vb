@@ -3,7 +3,6 @@ Option Explicit On
 
 Imports System.Data.OleDb
 Partial Public Class product
-    Inherits System.Windows.Forms.Form
     Sub Dis_Pinfo()
 
         ' P_Price2 is kept at 1 or more, and P_Price is never below it. Dis_pPack multiplies by

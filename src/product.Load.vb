@@ -1,8 +1,6 @@
 Imports System.Data.OleDb
 
 Partial Public Class product
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents T_P_produc As System.Windows.Forms.TextBox
     Friend WithEvents Ck_tyield As System.Windows.Forms.CheckBox
     Friend WithEvents L_Mix_Rhistory As System.Windows.Forms.ListView

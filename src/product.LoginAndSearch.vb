@@ -1,8 +1,6 @@
 Imports System.Data.OleDb
 
 Partial Public Class product
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents T_Find_Title As System.Windows.Forms.TextBox
     Friend WithEvents T_Find_code2 As System.Windows.Forms.TextBox
     Friend WithEvents T_Find_concept As System.Windows.Forms.TextBox

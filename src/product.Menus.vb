@@ -1,7 +1,5 @@
 Imports Microsoft.Office.Interop
 Partial Public Class product
-    Inherits System.Windows.Forms.Form
-
     Private Sub ToolStrip_delproductMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStrip_delproduct.Click
         Msg = P_Name + " 제품의 모든 정보를 삭제 하겠습니까 ?"
         Dim ans As Int16

@@ -1,8 +1,6 @@
 Imports System.Data.OleDb
 
 Partial Public Class product
-    Inherits System.Windows.Forms.Form
-
     ''' <summary>
     ''' On Enter, the mix count is clamped to 1..19. Any newly added mixes start as copies of mix 1,
     ''' except that volume and weight reset to 1.

@@ -2,8 +2,6 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Imports VB = Microsoft.VisualBasic
 Imports System.Data.OleDb
 Partial Public Class product
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents T_concept As System.Windows.Forms.TextBox
     Friend WithEvents T_flavor As System.Windows.Forms.TextBox
 

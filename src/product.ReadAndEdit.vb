@@ -1,6 +1,4 @@
 Partial Public Class product
-    Inherits System.Windows.Forms.Form
-
     Private No_user As Short
     Friend WithEvents T_Mcomment1 As System.Windows.Forms.TextBox
     Friend WithEvents T_Mcomment2 As System.Windows.Forms.TextBox

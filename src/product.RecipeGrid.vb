@@ -1,6 +1,4 @@
 Partial Public Class product
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents T_Mtyield As System.Windows.Forms.TextBox
     Friend WithEvents T_P_water As System.Windows.Forms.TextBox
 

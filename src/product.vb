@@ -1,8 +1,6 @@
 Imports System.Data.OleDb
 
 Partial Public Class product
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents GP_mix2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GP_mix3 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Gp_mix4 As System.Windows.Forms.DataGridViewTextBoxColumn
