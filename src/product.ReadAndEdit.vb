@@ -238,11 +238,11 @@ Partial Public Class product
     End Sub
 
     Private Sub List_won_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles List_won.MouseClick
-        Dim milkshake As ListViewItem
-        milkshake = List_won.GetItemAt(e.X, e.Y)
+        Dim itm As ListViewItem
+        itm = List_won.GetItemAt(e.X, e.Y)
         ' Only items with text longer than 4 characters are taken as codes.
-        If Len(milkshake.Text) > 4 Then
-            Won_Code = milkshake.Text
+        If Len(itm.Text) > 4 Then
+            Won_Code = itm.Text
             If M_wonNo(S_Recipe) > 200 Then
                 MsgBox("배합당 최대 원료수가 200개 입니다" & Chr(13) & "원료를 추가할 수 없습니다")
                 Return
@@ -522,24 +522,23 @@ Partial Public Class product
         Dim G As DataGridView = G_Pspec
 
         ' Grid rows are 0-based, while the pWw arrays are 1-based.
-        Dim X As Short = CShort(G.CurrentCellAddress.Y + 1)
-        Dim K As String = G.CurrentCell.Value
+        Dim iY As Short = G.CurrentCellAddress.Y + 1
+        Dim SText As String = G.CurrentCell.Value
         ' Columns 0, 1 and 2 map to pWwT, pWwR and pWwM. Edits in any other column are not stored.
         Select Case G.CurrentCellAddress.X
             Case 0
-                pWwT(X) = K
+                pWwT(iY) = SText
             Case 1
-                pWwR(X) = K
+                pWwR(iY) = SText
             Case 2
-                pWwM(X) = K
+                pWwM(iY) = SText
         End Select
     End Sub
 
     Private Sub G_pInfo_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles G_pInfo.CellEndEdit
         Dim G As DataGridView = G_pInfo
-        Dim X As Short = CShort(G.CurrentCellAddress.Y + 1)
-        Dim K As String = G.CurrentCell.Value
-        Txt_Huga(X) = K
+        Dim iY As Short = G.CurrentCellAddress.Y + 1
+        Txt_Huga(iY) = G.CurrentCell.Value
     End Sub
 
 End Class
