@@ -207,8 +207,7 @@ Partial Public Class product
     Private Sub product_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
-        Dim p01 As New Point(50, 0)
-        Me.DesktopLocation = p01
+        Me.DesktopLocation = New Point(50, 0)
 
         Dim j, Jx As Short
 
@@ -288,9 +287,7 @@ Partial Public Class product
         No_user = 0
         coNn = New OleDbConnection(Sql_U) : coNn.Open()
 
-        Dim SqL_x As String
-        SqL_x = "select sabun,pass from insa"
-        Dim cOm As New OleDbCommand(SqL_x, coNn)
+        Dim cOm As New OleDbCommand("select sabun,pass from insa", coNn)
         Dim tB As OleDbDataReader = cOm.ExecuteReader
 
         Do While tB.Read
@@ -359,7 +356,6 @@ Partial Public Class product
             .Cells(1, 9) = "Allergy"
             .Columns(9).ColumnWidth = 10
             For Js = 1 To M_wonNo(sX)
-                jst = Js + 1
                 aa = W_Name2(Js)
                 If Len(Trim(W_Cmt(sX, Js))) > 1 Then aa = W_Name2(Js) & " : " & Trim(W_Cmt(sX, Js))
                 If W_Code(sX, Js) = "300000" Then aa = Trim(W_Cmt(sX, Js))
@@ -445,7 +441,6 @@ Partial Public Class product
     End Sub
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 실험배합표추가ToolStripMenuItem.Click, B_recipeAdd.Click
         Dim MnoAdd As Integer, js As Short
-        aa = " "
         aa = InputBox("배합 제목(2자 이상)을 입력 하시요", "배합표 추가")
         If Len(aa) > 2 Then
             Mix_title = Microsoft.VisualBasic.Left(aa, 50)

@@ -166,7 +166,7 @@ Partial Public Class product
             pWwM(i) = ""
         Next
         Dim stx(), bit() As String
-        Dim lev, ro, co As Integer
+        Dim lev As Integer
         Dim chk(), stz() As String
 
         MultiText = (Txt_Huga(19))
@@ -196,7 +196,6 @@ Partial Public Class product
         Next
 
         MultiText = (Txt_Huga(20))
-        lev = Len(MultiText)
         ' Slot 20 is parsed only when it is longer than 10 characters; otherwise the F_ arrays
         ' stay empty.
         If Len(MultiText) > 10 Then

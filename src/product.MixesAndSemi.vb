@@ -283,10 +283,9 @@ Partial Public Class product
         W_Code(30, M_wonNo(30) + 1) = "합계"
     End Sub
     Private Sub Tool_mix_set100_Click(sender As System.Object, e As System.EventArgs) Handles Tool_mix_set100.Click
-        Dim kR As Short = K_Row
         ' Only ingredient rows 1..M_wonNo of the current mix are accepted.
-        If kR > 0 And kR <= M_wonNo(S_Recipe) Then
-            M_wonCode(S_Recipe) = W_Code(S_Recipe, kR)
+        If K_Row > 0 And K_Row <= M_wonNo(S_Recipe) Then
+            M_wonCode(S_Recipe) = W_Code(S_Recipe, K_Row)
             Call Calc_Recipe(S_Recipe)
             Call Dis_Recipe(S_Recipe)
         End If
@@ -354,8 +353,7 @@ Partial Public Class product
                     M(3) = mLine(3)
                     M(4) = mLine(4)
                     M(5) = mLine(5)
-                    Dim t As String() = M
-                    lvt = New ListViewItem(t)
+                    lvt = New ListViewItem(M)
                     List_won_s.Items.Add(lvt)
                     If WNo = 1 Then Ls_Code = Trim(mLine(0))
                     ' The listing stops once more than 150 matches have been added.
