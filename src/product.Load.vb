@@ -421,7 +421,7 @@ Partial Public Class product
         If Len(aa) > 1 Then
             Dim js As Short
             sN = MsgBox(aa & "를 등록합니다", MsgBoxStyle.OkCancel, "신제품 등록")
-            If sN = 1 Then
+            If sN = MsgBoxResult.Ok Then
                 P_Name = aa : Mix_title = "최초 등록" : T_mix_name.Text = Mix_title
                 Sel_Now = "8001"
                 Me.Cursor = Cursors.WaitCursor

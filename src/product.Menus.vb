@@ -4,13 +4,13 @@ Partial Public Class product
         Msg = P_Name + " 제품의 모든 정보를 삭제 하겠습니까 ?"
         Dim ans As Int16
         ans = MsgBox(Msg, vbYesNo, "제품 삭제")
-        ' 6 is the Yes result; two separate confirmations are required before anything is deleted.
-        If ans <> 6 Then
+        ' Two separate confirmations are required before anything is deleted.
+        If ans <> vbYes Then
             Exit Sub
         Else
             Msg = "삭제 후 복구가 불가능 합니다 !!" & vbNewLine & "그래도 삭제 하겠습니까 ?"
             ans = MsgBox(Msg, vbYesNo, "제품 삭제 ")
-            If ans <> 6 Then Exit Sub
+            If ans <> vbYes Then Exit Sub
             coNn = New OleDb.OleDbConnection(Sql_P)
             coNn.Open()
             aa = P_Code + Sel_Now

@@ -215,12 +215,11 @@ Partial Public Class product
         Dim ans As Short
         Msg = Mix_title & "을(를) 삭제 하겠습니까 ?"
         ans = MsgBox(Msg, MsgBoxStyle.YesNo, "현이력 삭제")
-        ' 6 is the Yes result of MsgBox. Two confirmations are required before anything is
-        ' deleted.
-        If ans <> 6 Then Exit Sub
+        ' Two confirmations are required before anything is deleted.
+        If ans <> MsgBoxResult.Yes Then Exit Sub
         Msg = "이력 삭제 후 복구가 불가능 합니다 !!"
         ans = MsgBox(Msg, MsgBoxStyle.YesNo, "현이력 삭제 ")
-        If ans <> 6 Then Exit Sub
+        If ans <> MsgBoxResult.Yes Then Exit Sub
         coNn = New OleDbConnection(Sql_P)
         coNn.Open()
         sQL = "delete from n_master where mcode = ?"
