@@ -674,11 +674,9 @@ Module main
         P_vol = 0
         P_wt = 0
         P_wt2 = 0
-        Dim Dv As Short, i As Short
+        Dim i As Short
         For i = 1 To P_mixNo
-            Dv = 1
             If M_t_yield(i) < 1 Then M_t_yield(i) = 100
-            If Dv = 0 Then Dv = 1
             If Md_Vol = 1 Then
                 P_vol += M_Vol(i)
                 ' Volume mode derives weight as volume * density / (1 + overrun/100). Volume 1000,
@@ -687,10 +685,10 @@ Module main
                 P_wt += M_Wt(i)
                 ' P_wt2 is the weight before the theoretical-yield loss. A t_yield below 1 counts
                 ' as 100.
-                P_wt2 += M_Wt(i) / M_t_yield(i) * 100 / Dv
+                P_wt2 += M_Wt(i) / M_t_yield(i) * 100
             Else
                 P_wt += M_Wt(i)
-                P_wt2 += M_Wt(i) / M_t_yield(i) * 100 / Dv
+                P_wt2 += M_Wt(i) / M_t_yield(i) * 100
                 If M_Density(i) > 0 Then M_Vol(i) = M_Wt(i) / M_Density(i) * ((100 + M_OverRun(i)) / 100)
                 P_vol += M_Vol(i)
             End If
