@@ -1730,7 +1730,6 @@ Module main
         Dim i As Short
         Dim Fc As String
         Dim j As Short
-        Dim Wc As String
         If P_Semi > 0 Then
             For i = 1 To P_Semi
                 Wno_Huga = Wno_Huga + 1
@@ -1749,8 +1748,7 @@ Module main
                     Fc = UCase(Left(W_Code(n, i), 1))
                     If Fc >= "A" And Fc < "X" Then
                         Won_Code = W_Code(n, i)
-                        Wc = Won_Code
-                        Anal_TWonlist(Wc)
+                        Anal_TWonlist(Won_Code)
                     Else
                         cK_Find = 0
                         For j = 1 To Wno_Huga
