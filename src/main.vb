@@ -674,11 +674,9 @@ Module main
         P_vol = 0
         P_wt = 0
         P_wt2 = 0
-        Dim Dv As Short, i As Short
+        Dim i As Short
         For i = 1 To P_mixNo
-            Dv = 1
             If M_t_yield(i) < 1 Then M_t_yield(i) = 100
-            If Dv = 0 Then Dv = 1
             If Md_Vol = 1 Then
                 P_vol += M_Vol(i)
                 ' Volume mode derives weight as volume * density / (1 + overrun/100). Volume 1000,
@@ -687,10 +685,10 @@ Module main
                 P_wt += M_Wt(i)
                 ' P_wt2 is the weight before the theoretical-yield loss. A t_yield below 1 counts
                 ' as 100.
-                P_wt2 += M_Wt(i) / M_t_yield(i) * 100 / Dv
+                P_wt2 += M_Wt(i) / M_t_yield(i) * 100
             Else
                 P_wt += M_Wt(i)
-                P_wt2 += M_Wt(i) / M_t_yield(i) * 100 / Dv
+                P_wt2 += M_Wt(i) / M_t_yield(i) * 100
                 If M_Density(i) > 0 Then M_Vol(i) = M_Wt(i) / M_Density(i) * ((100 + M_OverRun(i)) / 100)
                 P_vol += M_Vol(i)
             End If
@@ -1732,7 +1730,6 @@ Module main
         Dim i As Short
         Dim Fc As String
         Dim j As Short
-        Dim Wc As String
         If P_Semi > 0 Then
             For i = 1 To P_Semi
                 Wno_Huga = Wno_Huga + 1
@@ -1751,8 +1748,7 @@ Module main
                     Fc = UCase(Left(W_Code(n, i), 1))
                     If Fc >= "A" And Fc < "X" Then
                         Won_Code = W_Code(n, i)
-                        Wc = Won_Code
-                        Anal_TWonlist(Wc)
+                        Anal_TWonlist(Won_Code)
                     Else
                         cK_Find = 0
                         For j = 1 To Wno_Huga
