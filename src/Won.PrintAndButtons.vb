@@ -4,8 +4,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class Won
     Private Sub B_Create_Teamwon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Create_Teamwon.Click
         ' MsgBox returns 2 for Cancel, which ends the job before any connection is opened.
-        Dim Re_Cast As Short = MsgBox("수분 소요되는 작업입니다. 계속 하시겠습니까 ? ", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Database 작업")
-        If Re_Cast = 2 Then Exit Sub
+        If MsgBox("수분 소요되는 작업입니다. 계속 하시겠습니까 ? ", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Database 작업") = 2 Then Exit Sub
         ' The leading space keeps every match at position 2 or later, which the "> 1" test below
         ' depends on.
         Dim En_won As String = " "
@@ -88,9 +87,6 @@ Partial Public Class Won
     End Sub
     '원료 서식 출력
     Public Sub A_Print(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles dspectoPrint.PrintPage
-        Dim TT_Pro As String = ""
-        Dim Shpe_out As New Pen(Color.Black, 3)
-        Dim Shpe_in As New Pen(Color.Black, 5)
         Dim bY_line, bx_g, by_g As Short
         Dim bX_line As Single
         Dim i As Short

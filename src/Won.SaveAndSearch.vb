@@ -499,16 +499,11 @@ Partial Public Class Won
     End Sub
     Private Sub G_wonlist_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles G_wonlist.MouseClick
         Me.Cursor = Cursors.WaitCursor
-        Dim Lp As Short = 0
         Dim itt As ListViewItem
         Dim ct As String
         itt = G_wonlist.GetItemAt(e.X, e.Y)
         ct = itt.Text
 
-
-        Dim c2 = 9
-        If ck_use1.Checked = True Then c2 = 5
-        If Ck_use2.Checked = True Then c2 = -1
 
         ' Codes shorter than two characters are ignored, and the detail panel and buttons stay as
         ' they were.
