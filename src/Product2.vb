@@ -13,7 +13,7 @@ Public Class Product2
     Private Sub L_Product_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles L_Product.MouseClick
         Dim lstTSelect As ListViewItem
         Dim lstT As ListViewItem
-        Dim Str_edate, Str_rdate, Str_mname, Str_m3cmt As String
+        Dim Str_edate, Str_rdate, Str_suffix, Str_mcode As String
 
         Dim Li As String
 
@@ -43,8 +43,8 @@ Public Class Product2
         tB = coMm.ExecuteReader
 
         Do While tB.Read()
-            Str_m3cmt = CStr(tB!mcode)
-            Str_mname = Microsoft.VisualBasic.Right(Str_m3cmt, 4)
+            Str_mcode = CStr(tB!mcode)
+            Str_suffix = Microsoft.VisualBasic.Right(Str_mcode, 4)
 
             ' Turns a "yyyy-mm-dd..." value into "yy.mm.dd".
             Str_edate = Microsoft.VisualBasic.Left(CStr(tB!edate), 10)
@@ -57,7 +57,7 @@ Public Class Product2
 
             ' Order must match the L_mixHistory columns; the first column is zero-width but holds
             ' the mcode read on click.
-            Dim SItems() As String = {Str_m3cmt, Str_mname, CStr(tB!m_title), CStr(tB!m_title2), CStr(tB!m_concept), _
+            Dim SItems() As String = {Str_mcode, Str_suffix, CStr(tB!m_title), CStr(tB!m_title2), CStr(tB!m_concept), _
             Str_edate, Str_rdate, CStr(tB!eby), CStr(tB!p_sales), CStr(tB!m_eval)}
 
             lstT = New ListViewItem(SItems, 1)
