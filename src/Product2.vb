@@ -147,11 +147,9 @@ Public Class Product2
     ''' </summary>
     Public Sub Dis_p2_recipe(ByRef sX As Int16)
         Dim I As Int16
-        Dim p_wonno As Int16
         Dim nR As Int32
 
-        p_wonno = 30
-        Read_Won(p_wonno)
+        Read_Won(30)
         nR = 0
         ' One grid row per ingredient, plus two spare rows.
         G_p2.Rows.Clear()
@@ -277,7 +275,7 @@ Public Class Product2
 
     Private Sub Tab_selmix_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Tab_selmix.MouseClick
         ' Tab index is 0-based and mix numbers 1-based; tabs past the mix count hide the grid.
-        sX = CInt(Tab_selmix.SelectedIndex) + 1
+        sX = Tab_selmix.SelectedIndex + 1
         If sX > 0 And sX < P2_mixno + 1 Then
             G_p2.Visible = True
             Read_P2_recipe(sX)
