@@ -13,7 +13,7 @@ Public Class Product2
     Private Sub L_Product_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles L_Product.MouseClick
         Dim lstTSelect As ListViewItem
         Dim lstT As ListViewItem
-        Dim Str_edate, Str_rdate, Str_mname, Str_m3cmt As String
+        Dim Str_edate, Str_rdate, Str_suffix, Str_mcode As String
 
         Dim Li As String
 
@@ -43,8 +43,8 @@ Public Class Product2
         tB = coMm.ExecuteReader
 
         Do While tB.Read()
-            Str_m3cmt = CStr(tB!mcode)
-            Str_mname = Microsoft.VisualBasic.Right(Str_m3cmt, 4)
+            Str_mcode = CStr(tB!mcode)
+            Str_suffix = Microsoft.VisualBasic.Right(Str_mcode, 4)
 
             ' Turns a "yyyy-mm-dd..." value into "yy.mm.dd".
             Str_edate = Microsoft.VisualBasic.Left(CStr(tB!edate), 10)
@@ -57,7 +57,7 @@ Public Class Product2
 
             ' Order must match the L_mixHistory columns; the first column is zero-width but holds
             ' the mcode read on click.
-            Dim SItems() As String = {Str_m3cmt, Str_mname, CStr(tB!m_title), CStr(tB!m_title2), CStr(tB!m_concept), _
+            Dim SItems() As String = {Str_mcode, Str_suffix, CStr(tB!m_title), CStr(tB!m_title2), CStr(tB!m_concept), _
             Str_edate, Str_rdate, CStr(tB!eby), CStr(tB!p_sales), CStr(tB!m_eval)}
 
             lstT = New ListViewItem(SItems, 1)
@@ -147,11 +147,9 @@ Public Class Product2
     ''' </summary>
     Public Sub Dis_p2_recipe(ByRef sX As Int16)
         Dim I As Int16
-        Dim p_wonno As Int16
         Dim nR As Int32
 
-        p_wonno = 30
-        Read_Won(p_wonno)
+        Read_Won(30)
         nR = 0
         ' One grid row per ingredient, plus two spare rows.
         G_p2.Rows.Clear()
@@ -277,7 +275,7 @@ Public Class Product2
 
     Private Sub Tab_selmix_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Tab_selmix.MouseClick
         ' Tab index is 0-based and mix numbers 1-based; tabs past the mix count hide the grid.
-        sX = CInt(Tab_selmix.SelectedIndex) + 1
+        sX = Tab_selmix.SelectedIndex + 1
         If sX > 0 And sX < P2_mixno + 1 Then
             G_p2.Visible = True
             Read_P2_recipe(sX)
