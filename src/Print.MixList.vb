@@ -8,8 +8,7 @@ Partial Public Class Print
         ' of 10 lines give 26 rows.
         Dim ary(10, 201) As Single
         Dim ary2(10, 201) As String
-        Dim i, jL, L, iX, nNo, lX, NoM As Integer
-        Dim T_text As String
+        Dim i, iX, nNo, lX, NoM As Integer
         Dim Tx As String
         Dim nX As Short
 

@@ -7,7 +7,6 @@ Partial Public Class Print
         Dim LnT, no_line As Integer
         Dim j As Integer
         Dim qty As Single
-        Dim stPg As Integer
         Dim TotCostUnit As Single 'Total Cost Unit
         Dim kok2 As Single
         Dim CKkok As String
@@ -127,8 +126,6 @@ Partial Public Class Print
         Else
             e.HasMorePages = False
         End If
-
-        stPg = Pg_No
 
 
         ' Rows j..y are this page's slice of the ingredient list, e.g. 10 lines per page on page 2

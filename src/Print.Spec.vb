@@ -6,11 +6,9 @@ Partial Public Class Print
     Public Sub P_Spec(ByVal sender As Object, _
     ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles docPspec.PrintPage
         Dim i As Integer
-        Dim sX_L2 As Single
         ' This local hides the Pg_No field, and D_isoTitle reads the field for the footer page
         ' number.
         Dim Pg_No As Integer
-        sX_L2 = mL + 10 * cTc
 
         printFont = New Font("굴림", 12)
         ' Print_Obj 7 makes D_isoTitle skip its title text block, so the sheet title is drawn on
@@ -283,8 +281,6 @@ Partial Public Class Print
 
     Private Sub D_isoTitle(ByVal b_line As Short, ByVal T_1 As String, ByVal T_2 As String, ByVal dt As Short, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim Sp As String = ""
-        Dim Pen1 As New System.Drawing.Pen(Color.Black, 3)
-        Dim Pen2 As New System.Drawing.Pen(Color.Black, 5)
 
         ' The sign block is the right-most 48 units: a 6-wide label column and three 14-wide cells
         ' at offsets 6, 20 and 34.
