@@ -6,9 +6,6 @@ Partial Public Class Print
     Public Sub P_Spec(ByVal sender As Object, _
     ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles docPspec.PrintPage
         Dim i As Integer
-        ' This local hides the Pg_No field, and D_isoTitle reads the field for the footer page
-        ' number.
-        Dim Pg_No As Integer
 
         printFont = New Font("굴림", 12)
         ' Print_Obj 7 makes D_isoTitle skip its title text block, so the sheet title is drawn on
@@ -61,7 +58,6 @@ Partial Public Class Print
         y_Spc = 30
         Py = y_Spc
 
-        Pg_No = 0
         nY = sY_Body + 20
         CuX = Dx
         CuY = nY
