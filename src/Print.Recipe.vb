@@ -7,7 +7,7 @@ Partial Public Class Print
         Dim LnT, no_line As Integer
         Dim j As Integer
         Dim qty As Single
-        Dim TotCostUnit As Single 'Total Cost Unit
+        Dim TotYield As Single 'Total Yield
         Dim kok2 As Single
         Dim CKkok As String
         Dim Note_Txt As String
@@ -51,8 +51,8 @@ Partial Public Class Print
 
         ' Yield scaled by P_yield, then cost per unit at that yield, then the markup; e.g. yield
         ' 90 and P_yield 100 give 90, cost 1000 gives 1111.1, and 10% markup gives 1222.2.
-        TotCostUnit = M_Yield(sX) / 100 * P_yield
-        kok2 = M_kgcost(sX) / TotCostUnit * 100
+        TotYield = M_Yield(sX) / 100 * P_yield
+        kok2 = M_kgcost(sX) / TotYield * 100
         CKkok = Format((kok2 * (1 + p_UpPct / 100)), Fm_Cost)
 
         nY = sY_Body
@@ -66,10 +66,10 @@ Partial Public Class Print
                 TxT = "원료비 : " + Format(T(sX, 10), Fm_Cost)
                 ' Below 100% yield the yield-adjusted cost is shown; otherwise only the yield
                 ' figure.
-                If TotCostUnit < 100 Then
-                    TxT = TxT + " ,   " + Format(TotCostUnit, "0") + "% 수율 : " + Format(kok2, Fm_Cost)
+                If TotYield < 100 Then
+                    TxT = TxT + " ,   " + Format(TotYield, "0") + "% 수율 : " + Format(kok2, Fm_Cost)
                 Else
-                    TxT = TxT + " , 수율 : " + Format(TotCostUnit, "0")
+                    TxT = TxT + " , 수율 : " + Format(TotYield, "0")
                 End If
                 If p_UpPct > 0 Then TxT = TxT & " ,  + " & p_UpPct & "% : " & CKkok
                 CuX = mL + 160
