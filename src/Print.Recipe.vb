@@ -4,7 +4,7 @@ Partial Public Class Print
 
         Dim X As Short
         Dim y As Integer
-        Dim LnT, no_line As Integer
+        Dim LnT, Pg_Last As Integer
         Dim j As Integer
         Dim qty As Single
         Dim TotYield As Single 'Total Yield
@@ -105,7 +105,7 @@ Partial Public Class Print
 
         ' Page count is Int(count / lines per page) + 1, e.g. 25 ingredients at 10 per page gives
         ' 3 pages; exactly 20 also gives 3, and the third page holds only the totals.
-        no_line = Int(M_wonNo(sX) / LnT) + 1
+        Pg_Last = Int(M_wonNo(sX) / LnT) + 1
 
         ' The font is reloaded only after the header is drawn and the row spacing is set, so those
         ' use the font in effect from the previous call.
@@ -121,7 +121,7 @@ Partial Public Class Print
         Pg_No = Pg_No + 1
 
         ' More pages are requested until the page counter reaches the computed page count.
-        If Pg_No < no_line Then
+        If Pg_No < Pg_Last Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
@@ -321,7 +321,7 @@ Partial Public Class Print
 
         ' The totals row and notes appear only on the last page and only for sX below 30; the
         ' totals row follows the last ingredient.
-        If Pg_No = no_line And sX < 30 Then
+        If Pg_No = Pg_Last And sX < 30 Then
 
             X = M_wonNo(sX) + 1
             ' This writes the total label into the shared name array at the totals index.
