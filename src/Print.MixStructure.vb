@@ -34,7 +34,7 @@ Partial Public Class Print
 
     Public Sub Print_Mix_Structure(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim i As Short
-        Dim S_amt, sAmt As Single
+        Dim S_amt, S_yld As Single
         X_no = 10 : Y_no = 2 + 0
         ' The grid has one header row, P_Total item rows and one totals row, so the totals row
         ' index 2 + P_Total equals Y_no.
@@ -57,7 +57,7 @@ Partial Public Class Print
             Ts(7, 1) = "수 율" : Ts(8, 1) = "kg단가" : Ts(9, 1) = "원료비"
         End If
         S_no = 1 : Call D_Txt(1, e)
-        S_amt = 0 : sAmt = 0
+        S_amt = 0 : S_yld = 0
         For i = 1 To P_mixNo 'mixer
             X = i : CuY = nY + Dy + y_Spc * i
             ' A zero total weight becomes 1 to avoid dividing by zero, and that 1 is then also
@@ -88,7 +88,7 @@ Partial Public Class Print
             End If
             ' Adds the combined yield weighted by weight share: 90% mix yield times 95% product
             ' yield is 85.50, and at a 0.6 share it adds 51.30.
-            sAmt = sAmt + M_Yield(X) * P_yield / 100 * M_Wt(X) / P_wt
+            S_yld = S_yld + M_Yield(X) * P_yield / 100 * M_Wt(X) / P_wt
             Ts(9, i + 1) = Format(M_Cost(X), "0.00") : S_no = i + 1 : Call D_Txt(1, e)
         Next
         If P_Semi > 0 Then
@@ -116,7 +116,7 @@ Partial Public Class Print
                     Ts(8, X + 1) = Format(S_kgcost(i) / P_yield * 100, "0.00")
                 End If
                 ' Semi rows add only the product yield, weighted by their share.
-                sAmt = sAmt + P_yield * W_Qu_X(31, 4, i) / P_wt
+                S_yld = S_yld + P_yield * W_Qu_X(31, 4, i) / P_wt
 
                 ' Semi cost is kg cost times grams / 1000, divided by the yield fraction: 5.00 at
                 ' 200 g and 95% gives 5.00 * 200 / 10 / 95 = 1.05.
@@ -132,16 +132,16 @@ Partial Public Class Print
                 Ts(5, 2 + P_Total) = Format(P_wt, "0.000")
                 Ts(6, 2 + P_Total) = "100.000"
                 Ts(7, 2 + P_Total) = Format(S_amt, "0.00")
-                Ts(8, 2 + P_Total) = Format(sAmt, "0.00")
+                Ts(8, 2 + P_Total) = Format(S_yld, "0.00")
             Else
                 Ts(2, 2 + P_Total) = Format(P_wt, "0.000")
                 Ts(3, 2 + P_Total) = "100.000"
                 Ts(4, 2 + P_Total) = Format(S_amt, "0.00")
                 Ts(5, 2 + P_Total) = ""
                 Ts(6, 2 + P_Total) = ""
-                Ts(7, 2 + P_Total) = Format(sAmt, "0.00")
+                Ts(7, 2 + P_Total) = Format(S_yld, "0.00")
                 ' Blended kg cost over blended yield: 3.20 / 85.50 * 100 = 3.74.
-                Ts(8, 2 + P_Total) = Format(S_amt / sAmt * 100, "0.00")
+                Ts(8, 2 + P_Total) = Format(S_amt / S_yld * 100, "0.00")
             End If
             ' The total cost is taken from P_WonRYO, not summed from the printed rows.
             Ts(9, 2 + P_Total) = Format(P_WonRYO, "0.00")
