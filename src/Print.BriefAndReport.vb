@@ -2,10 +2,10 @@ Partial Public Class Print
     ''-----------------------------------------------------------
     Sub P_Brief(ByVal sender As System.Object, ByVal e As  _
                        System.Drawing.Printing.PrintPageEventArgs) Handles docBrief.PrintPage
-        ' Cy is the x for indented detail lines, 7 * cTc to the right of Dx.
-        Dim Cy As Single
+        ' Cx is the x for indented detail lines, 7 * cTc to the right of Dx.
+        Dim Cx As Single
         Dim L_1 As Single
-        Cy = mL + 10 * cTc : L_1 = 80 * cTc
+        Cx = mL + 10 * cTc : L_1 = 80 * cTc
 
         Dx = mL + 3 * cTc
         Recipe_Title = "제품 개요"
@@ -16,11 +16,11 @@ Partial Public Class Print
         TxT = "1. 제품개요 "
         e.Graphics.DrawString(TxT, printFont, Brushes.Black, CuX, CuY)
         nY = nY + y_Spc
-        CuX = Cy : CuY = nY
+        CuX = Cx : CuY = nY
         TxT = "제품성상 : " & Txt_Huga(0)
         e.Graphics.DrawString(TxT, printFont, Brushes.Black, CuX, nY)
         nY = nY + y_Spc
-        CuX = Cy : CuY = nY
+        CuX = Cx : CuY = nY
         TxT = "소비자가 : " & P_Price & " (원)"
         e.Graphics.DrawString(TxT, printFont, Brushes.Black, CuX, CuY)
 
@@ -30,7 +30,7 @@ Partial Public Class Print
         TxT = "내 용 량 : " & Txt_Huga(2) & aa
         e.Graphics.DrawString(TxT, printFont, Brushes.Black, CuX + L_1, CuY)
         nY = nY + y_Spc
-        CuX = Cy : CuY = nY
+        CuX = Cx : CuY = nY
         TxT = "식품유형 : " & Txt_Huga(1)
         e.Graphics.DrawString(TxT, printFont, Brushes.Black, CuX, CuY)
         ' The row is printed only if the two fields together are longer than 4 characters, so two
@@ -172,13 +172,13 @@ Partial Public Class Print
         TxT = "5. 담 당 자"
         e.Graphics.DrawString(TxT, printFont, Brushes.Black, CuX, CuY)
         nY = nY + y_Spc
-        CuX = Cy : CuY = nY
+        CuX = Cx : CuY = nY
         TxT = "개발담당 : " & Txt_Huga(15)
         e.Graphics.DrawString(TxT, printFont, Brushes.Black, CuX, CuY)
-        CuX = Cy + 50 * cTc : CuY = nY
+        CuX = Cx + 50 * cTc : CuY = nY
         TxT = "포장담당 : " & Txt_Huga(16)
         e.Graphics.DrawString(TxT, printFont, Brushes.Black, CuX, CuY)
-        CuX = Cy + 100 * cTc : CuY = nY
+        CuX = Cx + 100 * cTc : CuY = nY
         TxT = "MKT담당 : " & Txt_Huga(17)
         e.Graphics.DrawString(TxT, printFont, Brushes.Black, CuX, CuY)
 
