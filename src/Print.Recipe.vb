@@ -4,11 +4,10 @@ Partial Public Class Print
 
         Dim X As Short
         Dim y As Integer
-        Dim LnT, no_line As Integer
+        Dim LnT, Pg_Last As Integer
         Dim j As Integer
         Dim qty As Single
-        Dim stPg As Integer
-        Dim TotCostUnit As Single 'Total Cost Unit
+        Dim TotYield As Single 'Total Yield
         Dim kok2 As Single
         Dim CKkok As String
         Dim Note_Txt As String
@@ -52,8 +51,8 @@ Partial Public Class Print
 
         ' Yield scaled by P_yield, then cost per unit at that yield, then the markup; e.g. yield
         ' 90 and P_yield 100 give 90, cost 1000 gives 1111.1, and 10% markup gives 1222.2.
-        TotCostUnit = M_Yield(sX) / 100 * P_yield
-        kok2 = M_kgcost(sX) / TotCostUnit * 100
+        TotYield = M_Yield(sX) / 100 * P_yield
+        kok2 = M_kgcost(sX) / TotYield * 100
         CKkok = Format((kok2 * (1 + p_UpPct / 100)), Fm_Cost)
 
         nY = sY_Body
@@ -67,10 +66,10 @@ Partial Public Class Print
                 TxT = "원료비 : " + Format(T(sX, 10), Fm_Cost)
                 ' Below 100% yield the yield-adjusted cost is shown; otherwise only the yield
                 ' figure.
-                If TotCostUnit < 100 Then
-                    TxT = TxT + " ,   " + Format(TotCostUnit, "0") + "% 수율 : " + Format(kok2, Fm_Cost)
+                If TotYield < 100 Then
+                    TxT = TxT + " ,   " + Format(TotYield, "0") + "% 수율 : " + Format(kok2, Fm_Cost)
                 Else
-                    TxT = TxT + " , 수율 : " + Format(TotCostUnit, "0")
+                    TxT = TxT + " , 수율 : " + Format(TotYield, "0")
                 End If
                 If p_UpPct > 0 Then TxT = TxT & " ,  + " & p_UpPct & "% : " & CKkok
                 CuX = mL + 160
@@ -106,7 +105,7 @@ Partial Public Class Print
 
         ' Page count is Int(count / lines per page) + 1, e.g. 25 ingredients at 10 per page gives
         ' 3 pages; exactly 20 also gives 3, and the third page holds only the totals.
-        no_line = Int(M_wonNo(sX) / LnT) + 1
+        Pg_Last = Int(M_wonNo(sX) / LnT) + 1
 
         ' The font is reloaded only after the header is drawn and the row spacing is set, so those
         ' use the font in effect from the previous call.
@@ -122,13 +121,11 @@ Partial Public Class Print
         Pg_No = Pg_No + 1
 
         ' More pages are requested until the page counter reaches the computed page count.
-        If Pg_No < no_line Then
+        If Pg_No < Pg_Last Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
         End If
-
-        stPg = Pg_No
 
 
         ' Rows j..y are this page's slice of the ingredient list, e.g. 10 lines per page on page 2
@@ -324,7 +321,7 @@ Partial Public Class Print
 
         ' The totals row and notes appear only on the last page and only for sX below 30; the
         ' totals row follows the last ingredient.
-        If Pg_No = no_line And sX < 30 Then
+        If Pg_No = Pg_Last And sX < 30 Then
 
             X = M_wonNo(sX) + 1
             ' This writes the total label into the shared name array at the totals index.
