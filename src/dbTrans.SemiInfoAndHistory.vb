@@ -223,7 +223,7 @@ Partial Public Class dbTrans
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim i As Short
-        Dim wcode As String
+        Dim wname As String
         Dim wname2 As String
         Dim wname3 As String
         Dim wname4 As String
@@ -311,7 +311,7 @@ Partial Public Class dbTrans
             ' w_tx6. w_tx1, w_tx7 and w_tx8 are fixed at '-'.
             sQL2 = sQL2 & ",?"
             sQL2 = sQL2 & ",?"
-            wcode = Replace(tB("name1"), "'", "’")
+            wname = Replace(tB("name1"), "'", "’")
             wname2 = Replace(tB("name2"), "'", "’")
             wname3 = Replace(tB("name3"), "'", "’")
             wname4 = Replace(tB("name4"), "'", "’")
@@ -387,7 +387,7 @@ Partial Public Class dbTrans
             ' Appending "" turns a null column into an empty string before binding.
             coMm2.Parameters.AddWithValue("@class", tB("sort") & "")
             coMm2.Parameters.AddWithValue("@class2", tB("sort2") & "")
-            coMm2.Parameters.AddWithValue("@wname", wcode)
+            coMm2.Parameters.AddWithValue("@wname", wname)
             coMm2.Parameters.AddWithValue("@wname2", wname2)
             coMm2.Parameters.AddWithValue("@wname3", wname3)
             coMm2.Parameters.AddWithValue("@wname4", wname4)
