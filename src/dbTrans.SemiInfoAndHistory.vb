@@ -8,7 +8,7 @@ Partial Public Class dbTrans
         Dim j As Short
         Dim Wstr As String
         Dim pcode2 As String
-        Dim ll2 As String
+        Dim ll1 As String
         Dim ll5 As String
 
         Me.Cursor = Cursors.WaitCursor
@@ -39,7 +39,7 @@ Partial Public Class dbTrans
                 Wstr = ""
                 aa2 = ""
                 aa = ""
-                ll2 = "-"
+                ll1 = "-"
                 ll5 = "-"
                 strx = tB("l2") & ""
                 ' A text is appended only when it is longer than one character, and each appended
@@ -64,14 +64,14 @@ Partial Public Class dbTrans
                     If Len(strx) > 1 Then aa2 = aa2 & strx & vbCrLf
                 Next j
 
-                ll2 = tB("L1") & ""
+                ll1 = tB("L1") & ""
                 ll5 = tB("L5") & ""
 
                 ' Any text shorter than two characters is stored as "-", so these columns never
                 ' receive an empty string.
                 If Len(aa) < 2 Then aa = "-"
                 If Len(aa2) < 2 Then aa2 = "-"
-                If Len(ll2) < 2 Then ll2 = "-"
+                If Len(ll1) < 2 Then ll1 = "-"
                 If Len(ll5) < 2 Then ll5 = "-"
 
                 sQL2 = " update n_master set "
@@ -89,7 +89,7 @@ Partial Public Class dbTrans
                 coMm2 = New OleDbCommand(sQL2, coNn)
                 ' OleDb binds the ? markers by position and ignores these names, so the
                 ' AddWithValue calls must stay in the same order as the markers in sQL2.
-                coMm2.Parameters.AddWithValue("@s0", ll2)
+                coMm2.Parameters.AddWithValue("@s0", ll1)
                 coMm2.Parameters.AddWithValue("@s2", ll5)
                 coMm2.Parameters.AddWithValue("@s9", aa)
                 coMm2.Parameters.AddWithValue("@s10", aa2)
