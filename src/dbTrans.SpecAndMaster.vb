@@ -20,7 +20,7 @@ Partial Public Class dbTrans
         WNo = 0
         z0 = " "
         Do While tB.Read
-            WNo = CInt(WNo) + 1
+            WNo = WNo + 1
             t1.Text = WNo
 
             ' A null wname leaves z0 at the previous row's name, or a single space on the first
@@ -176,7 +176,7 @@ Partial Public Class dbTrans
         WNo = 0
         Me.T_4.Text = ""
         Do While tB.Read
-            WNo = CInt(WNo) + 1
+            WNo = WNo + 1
             t1.Text = WNo
             Won_Code = tB("woncode") & ""
             z1 = LTrim(tB("s11") & "")
@@ -350,7 +350,7 @@ Partial Public Class dbTrans
             ' 1999 are copied. A code ending in "2005" passes, one ending in "1998" does not, and
             ' a non-numeric ending gives Val 0, so it is skipped.
             If Len(z0) = 10 And Val(Strings.Right(z0, 4)) > 1999 Then
-                WNo = CInt(WNo) + 1
+                WNo = WNo + 1
                 t1.Text = WNo
                 sQL2 = " insert into n_master ("
                 sQL2 += "mcode"
