@@ -24,7 +24,7 @@ Partial Public Class dbTrans
                 ' For example, "AB1" and "Hill" give " AB1 Hill". Each run prefixes again.
                 coMm.Parameters.AddWithValue("@wname", " " & tB("w_tx3") & " " & Strings.Left(tB("wname"), 75))
                 coMm.Parameters.AddWithValue("@wcode", Won_Code)
-                Dim aintI As Int16 = coMm.ExecuteNonQuery
+                coMm.ExecuteNonQuery()
                 T_4.Text = T_4.Text & sQL2
             End If
 

@@ -85,7 +85,7 @@ Partial Public Class dbTrans
                 For Each v As Object In vals
                     coMm2.Parameters.AddWithValue("?", v)
                 Next
-                Dim sret As Short = coMm2.ExecuteNonQuery()
+                coMm2.ExecuteNonQuery()
             End While
             tB3.Close()
         End While
@@ -132,7 +132,7 @@ Partial Public Class dbTrans
         sQL &= ",M_c2 ntext not null"
         sQL &= ",CONSTRAINT [PK_Product] PRIMARY KEY CLUSTERED (mcode))"
         coMm2 = New OleDbCommand(sQL, coNn2)
-        Dim sRet As Short = coMm2.ExecuteNonQuery
+        coMm2.ExecuteNonQuery()
         MsgBox("Table 작성완료")
     End Sub
 
@@ -462,7 +462,7 @@ Partial Public Class dbTrans
             coMm2 = New OleDbCommand(sQL2, coNn)
             coMm2.Parameters.AddWithValue("?", v_p20)
             coMm2.Parameters.AddWithValue("?", tB.Item("serial"))
-            Dim sret As Short = coMm2.ExecuteNonQuery()
+            coMm2.ExecuteNonQuery()
         End While
         tB.Close()
         coNn.Close()

@@ -194,8 +194,6 @@ Partial Public Class dbTrans
     End Sub
 
     Private Sub B_wongen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_wongen.Click
-        Dim pX As Short
-
         coNn2 = New OleDbConnection(Sql_W)
         coNn2.Open()
 
@@ -255,7 +253,7 @@ Partial Public Class dbTrans
         sQL = sQL & ",CONSTRAINT [PK_Product] PRIMARY KEY CLUSTERED (wcode))"
 
         coMm2 = New OleDbCommand(sQL, coNn2)
-        pX = coMm2.ExecuteNonQuery
+        coMm2.ExecuteNonQuery()
         MsgBox("Table 작성완료")
     End Sub
 

@@ -94,7 +94,7 @@ Partial Public Class dbTrans
                 coMm2.Parameters.AddWithValue("@s9", aa)
                 coMm2.Parameters.AddWithValue("@s10", aa2)
                 coMm2.Parameters.AddWithValue("@mcode", pcode2)
-                j = coMm2.ExecuteNonQuery
+                coMm2.ExecuteNonQuery()
 
             Loop
             tB3.Close()
@@ -167,8 +167,6 @@ Partial Public Class dbTrans
     ''' 1234560001, 1234560002 and then 1234570001 give 123456 a count of 2.
     ''' </summary>
     Private Sub B_noHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_noHistory.Click
-        Dim i As Short
-
         Me.Cursor = Cursors.WaitCursor
 
         coNn = New OleDbConnection(Sql_P)
@@ -195,7 +193,7 @@ Partial Public Class dbTrans
                     sQL2 += " where pcode=?"
                     coMm = New OleDbCommand(sQL2, coNn)
                     coMm.Parameters.AddWithValue("@pcode", px)
-                    i = coMm.ExecuteNonQuery
+                    coMm.ExecuteNonQuery()
                 End If
 
                 WNo = 1
@@ -211,7 +209,7 @@ Partial Public Class dbTrans
             coMm = New OleDbCommand("update n_product set no_test = ? where pcode=?", coNn)
             coMm.Parameters.AddWithValue("@no_test", WNo)
             coMm.Parameters.AddWithValue("@pcode", px)
-            i = coMm.ExecuteNonQuery
+            coMm.ExecuteNonQuery()
         End If
         tB.Close()
 
@@ -547,7 +545,6 @@ Partial Public Class dbTrans
     ''' w_tx3 equals kfda.
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Dim i As Short
         Me.Cursor = Cursors.WaitCursor
 
         coNn = New OleDbConnection(Sql_W)
@@ -594,7 +591,7 @@ Partial Public Class dbTrans
                 ' For example, price 12.5 and won 15000 give "12.5 -> 15000".
                 coMm2.Parameters.AddWithValue("@w_tx8", tB("price") & " -> " & tB("won"))
                 coMm2.Parameters.AddWithValue("@w_tx3", P_Code)
-                i = coMm2.ExecuteNonQuery
+                coMm2.ExecuteNonQuery()
 
             Loop
             tB3.Close()

@@ -243,8 +243,6 @@ Partial Public Class dbTrans
     End Sub
 
     Private Sub B_nmaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_nmaster.Click
-        Dim r1 As Short
-
         coNn2 = New OleDbConnection(Sql_P)
         coNn2.Open()
 
@@ -316,7 +314,7 @@ Partial Public Class dbTrans
         sQL += ",CONSTRAINT [PK_Product] PRIMARY KEY CLUSTERED (mcode))"
         coMm2 = New OleDbCommand(sQL, coNn2)
         Try
-            r1 = coMm2.ExecuteNonQuery
+            coMm2.ExecuteNonQuery()
         Finally
             coNn2.Close()
         End Try
