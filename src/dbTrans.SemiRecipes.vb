@@ -97,7 +97,6 @@ Partial Public Class dbTrans
                 Call Anal_P_TotalWon_List()
                 Call Anal_P_TotalWon_Use(0)
                 W_re_current = ""
-                A4 = 1
                 If M_wonNo(0) > 0 Then
                     For J = 1 To M_wonNo(0)
                         ' Each ingredient adds "|code,qty", so two ingredients give "|A,10|B,5", a
@@ -322,7 +321,7 @@ Partial Public Class dbTrans
     Private Sub B_semimix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_semimix.Click
         Me.Cursor = Cursors.WaitCursor
         Dim t_mname, t_class, t_mcode, t_md_date, t_wcode As String
-        Dim i, j As Short
+        Dim i As Short
         coNn = New OleDb.OleDbConnection(Sql_P)
         coNn.Open()
         ' Makes the matching n_mix record, keyed semi_code & "M12001", with default mixing values.
@@ -336,7 +335,6 @@ Partial Public Class dbTrans
             If IsDBNull(tB("semi_name")) <> True Then
                 t_mname = tB("semi_name")
             End If
-            j = 1
             t_wcode = "100001"
             t_md_date = "-"
             t_class = "-"
