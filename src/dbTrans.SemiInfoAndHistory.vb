@@ -8,7 +8,7 @@ Partial Public Class dbTrans
         Dim j As Short
         Dim Wstr As String
         Dim pcode2 As String
-        Dim ll2 As String
+        Dim ll1 As String
         Dim ll5 As String
 
         Me.Cursor = Cursors.WaitCursor
@@ -39,7 +39,7 @@ Partial Public Class dbTrans
                 Wstr = ""
                 aa2 = ""
                 aa = ""
-                ll2 = "-"
+                ll1 = "-"
                 ll5 = "-"
                 strx = tB("l2") & ""
                 ' A text is appended only when it is longer than one character, and each appended
@@ -64,14 +64,14 @@ Partial Public Class dbTrans
                     If Len(strx) > 1 Then aa2 = aa2 & strx & vbCrLf
                 Next j
 
-                ll2 = tB("L1") & ""
+                ll1 = tB("L1") & ""
                 ll5 = tB("L5") & ""
 
                 ' Any text shorter than two characters is stored as "-", so these columns never
                 ' receive an empty string.
                 If Len(aa) < 2 Then aa = "-"
                 If Len(aa2) < 2 Then aa2 = "-"
-                If Len(ll2) < 2 Then ll2 = "-"
+                If Len(ll1) < 2 Then ll1 = "-"
                 If Len(ll5) < 2 Then ll5 = "-"
 
                 sQL2 = " update n_master set "
@@ -89,12 +89,12 @@ Partial Public Class dbTrans
                 coMm2 = New OleDbCommand(sQL2, coNn)
                 ' OleDb binds the ? markers by position and ignores these names, so the
                 ' AddWithValue calls must stay in the same order as the markers in sQL2.
-                coMm2.Parameters.AddWithValue("@s0", ll2)
+                coMm2.Parameters.AddWithValue("@s0", ll1)
                 coMm2.Parameters.AddWithValue("@s2", ll5)
                 coMm2.Parameters.AddWithValue("@s9", aa)
                 coMm2.Parameters.AddWithValue("@s10", aa2)
                 coMm2.Parameters.AddWithValue("@mcode", pcode2)
-                j = coMm2.ExecuteNonQuery
+                coMm2.ExecuteNonQuery()
 
             Loop
             tB3.Close()
@@ -167,8 +167,6 @@ Partial Public Class dbTrans
     ''' 1234560001, 1234560002 and then 1234570001 give 123456 a count of 2.
     ''' </summary>
     Private Sub B_noHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_noHistory.Click
-        Dim i As Short
-
         Me.Cursor = Cursors.WaitCursor
 
         coNn = New OleDbConnection(Sql_P)
@@ -195,7 +193,7 @@ Partial Public Class dbTrans
                     sQL2 += " where pcode=?"
                     coMm = New OleDbCommand(sQL2, coNn)
                     coMm.Parameters.AddWithValue("@pcode", px)
-                    i = coMm.ExecuteNonQuery
+                    coMm.ExecuteNonQuery()
                 End If
 
                 WNo = 1
@@ -211,7 +209,7 @@ Partial Public Class dbTrans
             coMm = New OleDbCommand("update n_product set no_test = ? where pcode=?", coNn)
             coMm.Parameters.AddWithValue("@no_test", WNo)
             coMm.Parameters.AddWithValue("@pcode", px)
-            i = coMm.ExecuteNonQuery
+            coMm.ExecuteNonQuery()
         End If
         tB.Close()
 
@@ -223,7 +221,7 @@ Partial Public Class dbTrans
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim i As Short
-        Dim wcode As String
+        Dim wname As String
         Dim wname2 As String
         Dim wname3 As String
         Dim wname4 As String
@@ -311,7 +309,7 @@ Partial Public Class dbTrans
             ' w_tx6. w_tx1, w_tx7 and w_tx8 are fixed at '-'.
             sQL2 = sQL2 & ",?"
             sQL2 = sQL2 & ",?"
-            wcode = Replace(tB("name1"), "'", "’")
+            wname = Replace(tB("name1"), "'", "’")
             wname2 = Replace(tB("name2"), "'", "’")
             wname3 = Replace(tB("name3"), "'", "’")
             wname4 = Replace(tB("name4"), "'", "’")
@@ -387,7 +385,7 @@ Partial Public Class dbTrans
             ' Appending "" turns a null column into an empty string before binding.
             coMm2.Parameters.AddWithValue("@class", tB("sort") & "")
             coMm2.Parameters.AddWithValue("@class2", tB("sort2") & "")
-            coMm2.Parameters.AddWithValue("@wname", wcode)
+            coMm2.Parameters.AddWithValue("@wname", wname)
             coMm2.Parameters.AddWithValue("@wname2", wname2)
             coMm2.Parameters.AddWithValue("@wname3", wname3)
             coMm2.Parameters.AddWithValue("@wname4", wname4)
@@ -547,7 +545,6 @@ Partial Public Class dbTrans
     ''' w_tx3 equals kfda.
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Dim i As Short
         Me.Cursor = Cursors.WaitCursor
 
         coNn = New OleDbConnection(Sql_W)
@@ -594,7 +591,7 @@ Partial Public Class dbTrans
                 ' For example, price 12.5 and won 15000 give "12.5 -> 15000".
                 coMm2.Parameters.AddWithValue("@w_tx8", tB("price") & " -> " & tB("won"))
                 coMm2.Parameters.AddWithValue("@w_tx3", P_Code)
-                i = coMm2.ExecuteNonQuery
+                coMm2.ExecuteNonQuery()
 
             Loop
             tB3.Close()

@@ -20,7 +20,7 @@ Partial Public Class dbTrans
         WNo = 0
         z0 = " "
         Do While tB.Read
-            WNo = CInt(WNo) + 1
+            WNo = WNo + 1
             t1.Text = WNo
 
             ' A null wname leaves z0 at the previous row's name, or a single space on the first
@@ -176,7 +176,7 @@ Partial Public Class dbTrans
         WNo = 0
         Me.T_4.Text = ""
         Do While tB.Read
-            WNo = CInt(WNo) + 1
+            WNo = WNo + 1
             t1.Text = WNo
             Won_Code = tB("woncode") & ""
             z1 = LTrim(tB("s11") & "")
@@ -243,8 +243,6 @@ Partial Public Class dbTrans
     End Sub
 
     Private Sub B_nmaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_nmaster.Click
-        Dim r1 As Short
-
         coNn2 = New OleDbConnection(Sql_P)
         coNn2.Open()
 
@@ -316,7 +314,7 @@ Partial Public Class dbTrans
         sQL += ",CONSTRAINT [PK_Product] PRIMARY KEY CLUSTERED (mcode))"
         coMm2 = New OleDbCommand(sQL, coNn2)
         Try
-            r1 = coMm2.ExecuteNonQuery
+            coMm2.ExecuteNonQuery()
         Finally
             coNn2.Close()
         End Try
@@ -350,7 +348,7 @@ Partial Public Class dbTrans
             ' 1999 are copied. A code ending in "2005" passes, one ending in "1998" does not, and
             ' a non-numeric ending gives Val 0, so it is skipped.
             If Len(z0) = 10 And Val(Strings.Right(z0, 4)) > 1999 Then
-                WNo = CInt(WNo) + 1
+                WNo = WNo + 1
                 t1.Text = WNo
                 sQL2 = " insert into n_master ("
                 sQL2 += "mcode"
