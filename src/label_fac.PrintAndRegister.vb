@@ -41,18 +41,15 @@ Partial Public Class label_fac
         Dim NCP As Short = T_ncopy.Text
         ' A copy count of zero or less falls back to two pages.
         If NCP < 1 Then NCP = 2
-        Dim X, Mmx0, MaxX As Single
-        Dim i As Short
+        Dim Mmx0, MaxX As Single
         Mmx0 = cTc
         MaxX = cTc
         Pg_No += 1
 
-        X = NCP
         ' Pg_No counts up once per page, so NCP pages are produced in total. With NCP = 3, pages 1
         ' and 2 ask for more and page 3 ends the job.
-        If Pg_No < X Then e.HasMorePages = True Else e.HasMorePages = False
+        If Pg_No < NCP Then e.HasMorePages = True Else e.HasMorePages = False
 
-        Dim Pg As Single = Pg_No
         For ii = 1 To NCP
             pocX = T_left.Text * cTc
             by1 = T_top0.Text * cTc
@@ -199,12 +196,10 @@ Partial Public Class label_fac
     End Sub
 
     Private Sub g_kfda_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles g_kfda.MouseClick
-        Dim xk As Integer
         With g_kfda
             ' Adds one because the KFDA arrays are filled from index 1 while grid rows start at 0.
             ' Only rows 1 to 99 are used.
             i = .CurrentCellAddress.Y + 1
-            xk = .CurrentCellAddress.X
             If i > 0 And i < 100 Then
                 T_Idkfda.Text = KFDA_T(i)
                 T_use0.Text = kFDA_N(i)
@@ -446,8 +441,7 @@ Partial Public Class label_fac
             Me.Cursor = Cursors.WaitCursor
             coNn = New OleDb.OleDbConnection(Sql_L1) : coNn.Open()
             Dim n As Integer = 0
-            Dim strSQL As String = "select * from huga where "
-            sQL = strSQL
+            sQL = "select * from huga where "
 
             sQL &= " huganame like ?"
 

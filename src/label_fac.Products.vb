@@ -236,7 +236,6 @@ Partial Public Class label_fac
         ' The lot number has no leading zero on the month, so months 10 to 12 give one more
         ' character than 1 to 9.
         T_code1.Text = Format(Now, "yyyy.MM.dd") : T_code0.Text = Format(Now, "yyMdd") '로트번호
-        Dim SYM As String : SYM = "     "
         No_pro = 0
         Application.DoEvents() : Me.Cursor = Cursors.WaitCursor
         coNn = New OleDbConnection(Sql_L1) : coNn.Open()
