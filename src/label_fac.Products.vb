@@ -11,7 +11,7 @@ Partial Public Class label_fac
         ' Tokens use indexes 1 to 300, so a 301st comma-separated item throws
         ' IndexOutOfRangeException.
         Dim x_Kfda(300), STR_Kfda, XX As String
-        Dim Is_only_kfda, NN As Short
+        Dim Is_comma, NN As Short
         Dim XL, x1, x2 As Short
         Dim xx1, xl1, xl2, i11, Fx As Short
         Dim xno, MX, MX_L, MX1, Mt_L, ichk As String
@@ -41,11 +41,11 @@ Partial Public Class label_fac
                 ' the row. Its KFDA_L line is added once.
                 xl2 = Len(MX_L) : xx1 = 0
                 Do
-                    Is_only_kfda = 0
+                    Is_comma = 0
                     For k = 1 To xl2
-                        If Mid(MX_L, k, 1) = "," Then x2 = k : Is_only_kfda = 1 : Exit For
+                        If Mid(MX_L, k, 1) = "," Then x2 = k : Is_comma = 1 : Exit For
                     Next k
-                    If Is_only_kfda = 0 Then x2 = xl2
+                    If Is_comma = 0 Then x2 = xl2
                     Mt_L = Strings.Left(MX_L, x2)
                     MX1 = Replace(Mt_L, ",", "")
                     MX1 = Trim(MX1)
