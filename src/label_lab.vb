@@ -745,18 +745,18 @@ L0:
 
         GS = G_list.CurrentCell.Value
 
-        ' X is the column and Y the row. Cx converts the row to the 1-based entry index used by
+        ' X is the column and Y the row. Rx converts the row to the 1-based entry index used by
         ' Re_Text. Edits in column 0 are not stored and get overwritten by Re_Text.
-        Rx = G_list.CurrentCellAddress.X
+        Cx = G_list.CurrentCellAddress.X
 
-        Cx = G_list.CurrentCellAddress.Y + 1
-        Select Case Rx
+        Rx = G_list.CurrentCellAddress.Y + 1
+        Select Case Cx
             Case 1
-                Sname(Cx) = GS
+                Sname(Rx) = GS
             Case 2
-                Scode(Cx) = GS
+                Scode(Rx) = GS
             Case 3
-                Storage(Cx) = GS
+                Storage(Rx) = GS
         End Select
 
         Re_Text()
