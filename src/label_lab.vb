@@ -578,7 +578,7 @@ L0:
       Handles docToPrint.PrintPage
         Dim ix_left As Object
         Dim i_j As Integer
-        Dim ict, outty, outtx, pTx, L_top, L_left As Single
+        Dim ict, outty, outtx, pTx As Single
         Dim c_start, os_k, os_c, os_y As Short
         Dim ch_left As String
         Dim Start_line As Short = 0
@@ -586,11 +586,6 @@ L0:
         Lstart = Val(T_first.Text)
         Llast = Val(T_last.Text)
         c_start = Val(T_Sstart.Text) - 1
-        L_top = Val(T_top.Text)
-        L_left = Val(T_left.Text)
-
-        ict = (L_top + 3) * cTc
-        ix_left = (L_left + 11) * cTc
 
         ' HasMorePages is never set, so each job prints one sheet of at most 14 positions.
         For i_j = 1 To 14
@@ -602,7 +597,7 @@ L0:
             Else
                 If OP_mini = 0 Then
                     Start_line = 0
-                    os_k = CInt(i_j - 1)
+                    os_k = i_j - 1
                 Else
                     ' Two-column layout. Odd positions get Start_line 0 (left column) and even
                     ' positions get 1 (right column). os_k is the row, (i_j-1)\2. For i_j=4:
