@@ -581,7 +581,7 @@ L0:
         Dim ict, outty, outtx, pTx As Single
         Dim c_start, os_k, os_c, os_y As Short
         Dim ch_left As String
-        Dim Start_line As Short = 0
+        Dim Col_no As Short = 0
 
         Lstart = Val(T_first.Text)
         Llast = Val(T_last.Text)
@@ -596,22 +596,22 @@ L0:
             If i_j < Lstart Or i_j > Llast Or main.iX < 2 Then
             Else
                 If OP_mini = 0 Then
-                    Start_line = 0
+                    Col_no = 0
                     os_k = i_j - 1
                 Else
-                    ' Two-column layout. Odd positions get Start_line 0 (left column) and even
+                    ' Two-column layout. Odd positions get Col_no 0 (left column) and even
                     ' positions get 1 (right column). os_k is the row, (i_j-1)\2. For i_j=4:
                     ' Int(2)*2-4+1 = 1 and os_k = 2-1 = 1, so with height 40 and leftplus 85 the
                     ' label moves 40*cTc down and 85*cTc right.
-                    Start_line = Int(i_j / 2) * 2 - i_j + 1
-                    os_k = Int(i_j / 2) - Start_line
+                    Col_no = Int(i_j / 2) * 2 - i_j + 1
+                    os_k = Int(i_j / 2) - Col_no
 
                 End If
 
                 ' os_y and os_c are Short, so these products are rounded to whole units and must
                 ' stay within the Short range.
                 os_y = Val(T_height.Text) * os_k * cTc
-                os_c = Val(T_leftplus.Text) * Start_line * cTc
+                os_c = Val(T_leftplus.Text) * Col_no * cTc
                 ix_left = CDbl(T_left.Text) * cTc
 
                 ict = CDbl(T_top.Text) * cTc
