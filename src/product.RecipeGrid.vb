@@ -154,7 +154,7 @@ Partial Public Class product
         Dim n As Integer
         Dim hap1, hap15 As Single
         Dim Ta11o, ToX, pKg As Single
-        Dim Cw_tt, Cw_mt, Cw_mk, Cw_mn, Cw_rf, Cw_ph As Single
+        Dim Cw_tt, Cw_mt, Cw_mk, Cw_mn, Cw_snf, Cw_mf As Single
         Dim x1, x1p As Single
         Dim i, n2 As Integer
         ' sX is not declared in this method, so this also changes the sX seen outside it.
@@ -171,7 +171,7 @@ Partial Public Class product
         End If
         Call Calc_won_CPR()
         hap1 = 0
-        Cw_ph = 0 : Cw_rf = 0 : Cw_mn = 0 : Cw_mt = 0
+        Cw_mf = 0 : Cw_snf = 0 : Cw_mn = 0 : Cw_mt = 0
         Cw_mk = 0
         Cw_tt = 0
         hap15 = 0
@@ -189,8 +189,8 @@ Partial Public Class product
             Cw_tt = Cw_tt + (T(i, 14) * M_Wt(i) / ToX) '산도
             Cw_mk = Cw_mk + (T(i, 12) * M_Wt(i) / ToX) '감미도
             Cw_mn = Cw_mn + (T(i, 13) * M_Wt(i) / ToX) '염도
-            Cw_rf = Cw_rf + (T(i, 15) * M_Wt(i) / ToX) '굴절률
-            Cw_ph = Cw_ph + (T(i, 16) * M_Wt(i) / ToX) 'p h
+            Cw_snf = Cw_snf + (T(i, 15) * M_Wt(i) / ToX) '무지방 고형분
+            Cw_mf = Cw_mf + (T(i, 16) * M_Wt(i) / ToX) '유지방
         Next
 
         If P_Semi > 0 Then
@@ -289,16 +289,14 @@ Partial Public Class product
                     .Item(1, n).Value = T_old(sX, 15) '소수점 2자리  
                     .Item(2, n).Value = T(sX, 15)    '소수점 2자리  
                     .Item(3, n).Value = T(sX, 15) - T_old(sX, 15)
-                    ' In this case the accumulators named for refraction and pH hold T columns 15
-                    ' and 16, which are shown as MSNF and milk fat.
-                    .Item(4, n).Value = Cw_rf
+                    .Item(4, n).Value = Cw_snf
                     .Item(5, n).Value = T(0, 15)
 
                     n += 1 : .Item(0, n).Value = "유지방"
                     .Item(1, n).Value = T_old(sX, 16) '소수점 2자리  
                     .Item(2, n).Value = T(sX, 16)    '소수점 2자리  
                     .Item(3, n).Value = T(sX, 16) - T_old(sX, 16)
-                    .Item(4, n).Value = Cw_ph
+                    .Item(4, n).Value = Cw_mf
                     .Item(5, n).Value = T(0, 16)
 
                 Case Else  '일반,음료 물성
