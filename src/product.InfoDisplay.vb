@@ -376,7 +376,7 @@ Partial Public Class product
         '///////////////////////////////////////////////////////////////////////////////////
         Dim C1 As OleDbConnection
         Dim i As Int16
-        Dim sQl1 As String
+        Dim Nu_Txt As String
         Dim isam As Single
         Dim Jwm As Integer
 
@@ -470,20 +470,20 @@ Partial Public Class product
         tB.Close()
         C1.Close()
         '20070205 optimizing
-        sQl1 = "열량 kcal   : " & Format(nu_et(1) * P_wt / 100, "0 g")
+        Nu_Txt = "열량 kcal   : " & Format(nu_et(1) * P_wt / 100, "0 g")
         ' Dividing grams by 3.28 gives the percent of 328 g, so 65.6 g shows 20%. The divisors
         ' below follow the same pattern: 0.6 for 60 g, 0.5 for 50 g, 0.15 for 15 g, 3 for 300 mg
         ' and 35 for 3500 mg.
-        sQl1 = sQl1 & vbCrLf & "탄수화물    : " & Format(nu_et(2) * P_wt / 100, "0 g") & "   " & Format((nu_et(2) * P_wt / 100) / 3.28, "0") & "%"
-        sQl1 = sQl1 & vbCrLf & "  당 류     : " & Format(nu_et(3) * P_wt / 100, "0 g")
-        sQl1 = sQl1 & vbCrLf & "단백질      : " & Format(nu_et(5) * P_wt / 100, "0 g") & "   " & Format((nu_et(5) * P_wt / 100) / 0.6, "0") & "%"
-        sQl1 = sQl1 & vbCrLf & "지 방       : " & Format(nu_et(6) * P_wt / 100, "0 g") & "   " & Format((nu_et(6) * P_wt / 100) / 0.5, "0") & "%"
-        sQl1 = sQl1 & vbCrLf & "  포화지방  : " & Format(nu_et(7) * P_wt / 100, "0 g") & "   " & Format((nu_et(7) * P_wt / 100) / 0.15, "0") & "%"
-        sQl1 = sQl1 & vbCrLf & "  트랜스지방: " & Format(nu_et(8) * P_wt / 100, "0 g")
-        sQl1 = sQl1 & vbCrLf & "콜레스테롤  : " & Format(nu_et(9) * P_wt / 100, "0 mg") & "   " & Format((nu_et(9) * P_wt / 100) / 3, "0") & "%"
-        sQl1 = sQl1 & vbCrLf & "나트륨      : " & Format(nu_et(10) * P_wt / 100, "0 mg") & "   " & Format((nu_et(10) * P_wt / 100) / 35, "0") & "%"
+        Nu_Txt = Nu_Txt & vbCrLf & "탄수화물    : " & Format(nu_et(2) * P_wt / 100, "0 g") & "   " & Format((nu_et(2) * P_wt / 100) / 3.28, "0") & "%"
+        Nu_Txt = Nu_Txt & vbCrLf & "  당 류     : " & Format(nu_et(3) * P_wt / 100, "0 g")
+        Nu_Txt = Nu_Txt & vbCrLf & "단백질      : " & Format(nu_et(5) * P_wt / 100, "0 g") & "   " & Format((nu_et(5) * P_wt / 100) / 0.6, "0") & "%"
+        Nu_Txt = Nu_Txt & vbCrLf & "지 방       : " & Format(nu_et(6) * P_wt / 100, "0 g") & "   " & Format((nu_et(6) * P_wt / 100) / 0.5, "0") & "%"
+        Nu_Txt = Nu_Txt & vbCrLf & "  포화지방  : " & Format(nu_et(7) * P_wt / 100, "0 g") & "   " & Format((nu_et(7) * P_wt / 100) / 0.15, "0") & "%"
+        Nu_Txt = Nu_Txt & vbCrLf & "  트랜스지방: " & Format(nu_et(8) * P_wt / 100, "0 g")
+        Nu_Txt = Nu_Txt & vbCrLf & "콜레스테롤  : " & Format(nu_et(9) * P_wt / 100, "0 mg") & "   " & Format((nu_et(9) * P_wt / 100) / 3, "0") & "%"
+        Nu_Txt = Nu_Txt & vbCrLf & "나트륨      : " & Format(nu_et(10) * P_wt / 100, "0 mg") & "   " & Format((nu_et(10) * P_wt / 100) / 35, "0") & "%"
         '20070501 change
-        TL_auto_nutri.Text = sQl1
+        TL_auto_nutri.Text = Nu_Txt
         '///////////////////////////////////////////////////////////////////////////////////
     End Sub
 
