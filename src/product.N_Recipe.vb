@@ -23,7 +23,7 @@ Partial Public Class product
         Anal_P_TotalWon_Use(aX)
         '--- Recipe Formation
         If P_mixNo < 1 Then P_mixNo = 1
-        rcp = "" : xi = 1
+        rcp = ""
         For xi = 1 To M_wonNo(0)
             rcp = rcp & "|" & W_Code(0, xi) & "," & W_Qu_X(0, 1, xi)
         Next xi
@@ -261,7 +261,7 @@ Partial Public Class product
 
         '--- Recipe Formation
         If P_mixNo < 1 Then P_mixNo = 1
-        rstr = "" : xi = 1
+        rstr = ""
         For xi = 1 To M_wonNo(0)
             rstr = rstr & "|" & W_Code(0, xi) & "," & W_Qu_X(0, 1, xi)
         Next xi

@@ -355,7 +355,6 @@ Partial Public Class product
                 .Item(10, i - 1).Value = (M_kgcost(i) * M_Wt(i) / 1000)
             Next
             If P_Semi > 0 Then
-                n = P_mixNo
                 For i = 1 To P_Semi
                     ' Mix rows fill 0 to P_mixNo - 1, and semi-finished items start at row P_mixNo
                     ' + 1.
