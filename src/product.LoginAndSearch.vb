@@ -110,8 +110,7 @@ Partial Public Class product
         End If
         tB.Close() : coNn.Close()
 
-        Dim op As Integer = 0
-        Dis_P20(op)
+        Dis_P20(0)
 
         If Won_tb = "wfragrance" Then
             M_wonNo(9) = 5
