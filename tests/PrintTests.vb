@@ -6,8 +6,7 @@ Imports M = WindowsApplication1.main
 Public Class PrintTests
     Private Function OpenPrint() As WindowsApplication1.Print
         CType(Part(Open(), "PrintToolStripMenuItem"), ToolStripMenuItem).PerformClick()
-        Application.DoEvents()
-        Return Forms.Print
+        Return Active(Forms.Print)
     End Function
 
     Private Sub Click(ByVal form As Object, ByVal name As String)

@@ -29,6 +29,17 @@ Friend Module Steps
         Return f
     End Function
 
+    ''' <summary>Waits (at most 10 s) until the window manager has made the form active, so its Activated handler has run.</summary>
+    Public Function Active(Of T As Form)(ByVal f As T) As T
+        Dim until = Now.AddSeconds(10)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop Until Form.ActiveForm Is f OrElse Now > until
+        Application.DoEvents()
+        Return f
+    End Function
+
     ''' <summary>A control the form keeps Private, by name.</summary>
     Public Function Part(ByVal form As Object, ByVal name As String) As Object
         Return form.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form, Nothing)

@@ -6,14 +6,7 @@ Public Class UserTests
         For Each item As ToolStripItem In Part(LogIn(), "TS_Menu").DropDownItems
             If item.Text = text Then item.PerformClick()
         Next
-        ' The user list fills when the form is activated, which the window manager may do late.
-        Dim f = Application.OpenForms.Cast(Of Form)().Last(), until = Now.AddSeconds(10)
-        Do
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop Until Form.ActiveForm Is f OrElse Now > until
-        Application.DoEvents()
-        Return f
+        Return Active(Application.OpenForms.Cast(Of Form)().Last())
     End Function
 
     ' U1: list, add, show (serial 2: serials under 10 are selectable), save and delete a user;
