@@ -29,13 +29,18 @@ Friend Module Steps
         Return f
     End Function
 
-    ''' <summary>Waits (at most 10 s) until the window manager has made the form active, so its Activated handler has run.</summary>
-    Public Function Active(Of T As Form)(ByVal f As T) As T
-        Dim until = Now.AddSeconds(10)
-        Do
+    ''' <summary>Pumps events until ok holds, at most 5 s.</summary>
+    Public Sub WaitFor(ByVal ok As Func(Of Boolean))
+        Dim t = Now.AddSeconds(5)
+        Do Until ok() OrElse Now > t
             Application.DoEvents()
             Threading.Thread.Sleep(20)
-        Loop Until Form.ActiveForm Is f OrElse Now > until
+        Loop
+    End Sub
+
+    ''' <summary>Waits until the window manager has made the form active, so its Activated handler has run.</summary>
+    Public Function Active(Of T As Form)(ByVal f As T) As T
+        WaitFor(Function() Form.ActiveForm Is f)
         Application.DoEvents()
         Return f
     End Function
